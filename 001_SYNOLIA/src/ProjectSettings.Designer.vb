@@ -1,0 +1,10 @@
+Option Strict On
+
+<Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+ Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+Friend Module ProjectSettings
+    
+    Friend Function GetSettings() As Global.My.MySettings
+        Return Global.My.MySettings.Default
+    End Function
+End Module

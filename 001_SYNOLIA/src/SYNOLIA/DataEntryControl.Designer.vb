@@ -1,0 +1,65 @@
+Namespace SYNOLIA
+Partial Public NotInheritable Class DataEntryControl
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents _mainPanel As ComponentFactory.Krypton.Toolkit.KryptonPanel
+    Friend WithEvents _addressCheckBox As ComponentFactory.Krypton.Toolkit.KryptonCheckBox
+    Friend WithEvents _fsComboBox As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents _formatComboBox As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents _addressNumericUpDown As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
+    Friend WithEvents _addressLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _detectDecoderButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents _cvLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _valueLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _detectBackgroundWorker As System.ComponentModel.BackgroundWorker
+    Friend WithEvents _decoderComboBox As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents _typeLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _locoNameTextBox As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents _sVersionTextBox As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents _versionTextBox As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents _articleTextBox As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents _sVersionLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _sManufacturerLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _numberLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _articleLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _versionLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _titleLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _newDecoderGroupBox As ComponentFactory.Krypton.Toolkit.KryptonGroupBox
+    Friend WithEvents _infoGroupBox As ComponentFactory.Krypton.Toolkit.KryptonGroupBox
+    Friend WithEvents _productLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _powerButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents _saveProgLocoButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents _fDecCheckBox As ComponentFactory.Krypton.Toolkit.KryptonCheckBox
+    Friend WithEvents _susiComboBox As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents _resetDataButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents _manufacturerComboBox As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents _saveProgBackgroundWorker As System.ComponentModel.BackgroundWorker
+    Friend WithEvents _progLocoButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents _saveLocoButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents _locoPanel As DashboardPanel
+    Friend WithEvents _saveBackgroundWorker As System.ComponentModel.BackgroundWorker
+    Friend WithEvents _progBackgroundWorker As System.ComponentModel.BackgroundWorker
+    Friend WithEvents _progressLabel1 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _progressBar1 As Rendering.ExtendedRenderer.Toolkit.KryptonProgressBar
+    Friend WithEvents _progressLabel2 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _manufacturersBindingSource As BindingSource
+    Friend WithEvents _decoderDataSet As DecoderDataSet
+    Friend WithEvents _decoderTableBindingSource As BindingSource
+    Friend WithEvents _locoDecoderBindingSource As BindingSource
+    Friend WithEvents _belrebexDataDataSet As BELREBEXDataDataSet
+    Friend WithEvents _locoDecoderTableAdapter As LocoDecoderAdapter
+    Friend WithEvents _belrebexDataTableAdapterManager As TableAdapterManager3
+    Friend WithEvents _locoUserDataBindingSource As BindingSource
+    Friend WithEvents _locoUserDataTableAdapter As LocoUserDataTableAdapter
+    Friend WithEvents _progTypeLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _progTypeComboBox As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents _susiCheckBox As ComponentFactory.Krypton.Toolkit.KryptonCheckBox
+    Friend WithEvents _sManufacturerComboBox As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents _locoNoLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _locoNoNumericUpDown As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
+    Friend WithEvents _readAllBackgroundWorker As System.ComponentModel.BackgroundWorker
+    Friend WithEvents _writeAllBackgroundWorker As System.ComponentModel.BackgroundWorker
+    Friend WithEvents _paramTableBindingSource As BindingSource
+    Friend WithEvents _paramBitTableBindingSource As BindingSource
+End Class
+End Namespace

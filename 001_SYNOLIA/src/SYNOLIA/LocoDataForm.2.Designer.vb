@@ -1,0 +1,72 @@
+Namespace SYNOLIA
+Partial Class LocoDataForm
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents kryptonLabel39 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents locoDataSaveButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents locoDataCancelButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents belrebexDataDataSet As SYNOLIA.BELREBEXDataDataSet
+    Friend WithEvents locoCentralBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents locoCentralTableAdapter As BelrebexDataTableAdapter2
+    Friend WithEvents tableAdapterManager As TableAdapterManager3
+    Friend WithEvents opmodeNamesTableAdapter As DataAdapterHost
+    Friend WithEvents opmodeNamesBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents locoCustomBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents locoCustomTableAdapter As LocoCustomTableAdapter
+    Friend WithEvents translaterBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents translaterTableAdapter As LocoStatusSource
+    Friend WithEvents locoUserDataBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents locoUserDataTableAdapter As LocoUserDataTableAdapter
+    Friend WithEvents kryptonComboBox6 As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents kryptonMonthCalendar1 As ComponentFactory.Krypton.Toolkit.KryptonMonthCalendar
+    Friend WithEvents kryptonCheckButton1 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents kryptonTextBox7 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents kryptonCheckButton2 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents kryptonTextBox8 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents kryptonMonthCalendar2 As ComponentFactory.Krypton.Toolkit.KryptonMonthCalendar
+    Friend WithEvents kryptonLabel41 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents kryptonComboBox9 As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents kryptonComboBox8 As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents kryptonTextBox9 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents openPictureFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents kryptonLabel42 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents kryptonComboBox11 As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents pastePictureButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents kryptonLabel43 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents kryptonComboBox10 As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents showPictureOnControlCheckBox As ComponentFactory.Krypton.Toolkit.KryptonCheckBox
+    Friend WithEvents tabPageProgramming As System.Windows.Forms.TabPage
+    Friend WithEvents kryptonPanel5 As ComponentFactory.Krypton.Toolkit.KryptonPanel
+    Friend WithEvents locoDecoderBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents locoDecoderTableAdapter As LocoDecoderAdapter
+    Friend WithEvents kdccProgramControlEmbedded1 As CvProgrammerControl
+    Friend WithEvents ksX1ProgramControlEmbedded1 As ChannelConfigPanel
+    Friend WithEvents kChangeDecoderEmbedded1 As FormatChangeControl
+    Friend WithEvents kryptonGroup1 As ComponentFactory.Krypton.Toolkit.KryptonGroup
+    Friend WithEvents kryptonLabel7 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents kryptonGroup5 As ComponentFactory.Krypton.Toolkit.KryptonGroup
+    Friend WithEvents locoIconPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents loadIconButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents kryptonLabel8 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents pasteIconButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents customIconRadioButton As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents electricRadioButton As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents dieselRadioButton As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents steamRadioButton As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents functionNameGroup As ComponentFactory.Krypton.Toolkit.KryptonGroup
+    Friend WithEvents kryptonLabel21 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents kryptonLabel22 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents kryptonLabel23 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents kryptonLabel24 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents kryptonLabel25 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents kryptonLabel26 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents kryptonLabel27 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents kryptonLabel28 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents kryptonLabel20 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents kryptonLabel19 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents kryptonLabel18 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents kryptonLabel17 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents kryptonLabel16 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents kryptonLabel15 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+End Class
+End Namespace
