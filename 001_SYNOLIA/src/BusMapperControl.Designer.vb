@@ -28,7 +28,7 @@ Partial Class BusMapperControl
         Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(BusMapperControl))
         Me.KryptonPanel1 = New ComponentFactory.Krypton.Toolkit.KryptonPanel
-        Me.BusMapperKryptonGrid = New Rendering.ExtendedRenderer.Toolkit.KryptonGrid
+        Me.BusMapperKryptonGrid = New AC.ExtendedRenderer.Toolkit.KryptonGrid
         Me.DataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.DataGridViewCheckBoxColumn1 = New System.Windows.Forms.DataGridViewCheckBoxColumn
         Me.DataGridViewCheckBoxColumn2 = New System.Windows.Forms.DataGridViewCheckBoxColumn
@@ -355,7 +355,7 @@ Partial Class BusMapperControl
     Friend WithEvents BindingNavigatorMoveLastItem As System.Windows.Forms.ToolStripButton
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents BusMapperBindingNavigatorSaveItem As System.Windows.Forms.ToolStripButton
-    Friend WithEvents BusMapperKryptonGrid As Rendering.ExtendedRenderer.Toolkit.KryptonGrid
+    Friend WithEvents BusMapperKryptonGrid As AC.ExtendedRenderer.Toolkit.KryptonGrid
     Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewCheckBoxColumn1 As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents DataGridViewCheckBoxColumn2 As System.Windows.Forms.DataGridViewCheckBoxColumn

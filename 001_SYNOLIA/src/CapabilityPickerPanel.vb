@@ -114,7 +114,7 @@ Partial Public NotInheritable Class CapabilityPickerPanel
     Friend WithEvents SaveLocoButton As ComponentFactory.Krypton.Toolkit.KryptonButton
     Friend WithEvents SaveBackgroundWorker As System.ComponentModel.BackgroundWorker
     Friend WithEvents ProgressLabel1 As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents ProgressBar1 As Rendering.ExtendedRenderer.Toolkit.KryptonProgressBar
+    Friend WithEvents ProgressBar1 As AC.ExtendedRenderer.Toolkit.KryptonProgressBar
     Friend WithEvents ProgressLabel2 As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents ManufacturersBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents DecoderDataSet As SYNOLIA.DecoderDataSet

@@ -69,7 +69,7 @@ Partial Public Class CapabilityPickerPanel
 
         EnterBusyState()
 
-        DirectCast(GetProgressBar(), Rendering.StdControls.Toolkit.Common.ProgressBar).Value = 0
+        DirectCast(GetProgressBar(), AC.StdControls.Toolkit.Common.ProgressBar).Value = 0
         GetStatusLabel().Text = StringResources.LookupString(1433167070)
         GetTitleLabel().Text = StringResources.LookupString(1433166596)
 
@@ -99,7 +99,7 @@ Partial Public Class CapabilityPickerPanel
 
             ' The bar ends at 100 on both outcomes. Only the status text and colour tell them
             ' apart.
-            DirectCast(GetProgressBar(), Rendering.StdControls.Toolkit.Common.ProgressBar).Value = 100
+            DirectCast(GetProgressBar(), AC.StdControls.Toolkit.Common.ProgressBar).Value = 100
             GetTitleLabel().Text = StringResources.LookupString(1433167011)
 
         Else
@@ -108,7 +108,7 @@ Partial Public Class CapabilityPickerPanel
 
             ExitBusyState()
 
-            DirectCast(GetProgressBar(), Rendering.StdControls.Toolkit.Common.ProgressBar).Value = 100
+            DirectCast(GetProgressBar(), AC.StdControls.Toolkit.Common.ProgressBar).Value = 100
             GetTitleLabel().Text = StringResources.LookupString(1433167011)
 
             GetStatusLabel().Text = StringResources.LookupString(1433167032)
@@ -125,7 +125,7 @@ Partial Public Class CapabilityPickerPanel
     Private Sub ResetView()
         Me._isBusy = False
 
-        DirectCast(GetProgressBar(), Rendering.StdControls.Toolkit.Common.ProgressBar).Value = 0
+        DirectCast(GetProgressBar(), AC.StdControls.Toolkit.Common.ProgressBar).Value = 0
         GetStatusLabel().Text = StringResources.LookupString(1433145488)
         GetStatusLabel().StateCommon.ShortText.Color1 = GetTitleLabel().StateCommon.ShortText.Color1
         DirectCast(GetTitleLabel(), Control).Visible = False

@@ -7,7 +7,7 @@ Partial Public NotInheritable Class ChannelConfigPanel
     End Sub
 
     Private Sub WorkerProgressChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs)
-        CType(GetProgressBar(), Rendering.StdControls.Toolkit.Common.ProgressBar).Value = e.ProgressPercentage
+        CType(GetProgressBar(), AC.StdControls.Toolkit.Common.ProgressBar).Value = e.ProgressPercentage
         GetWarningLabel().Text = CStr(e.ProgressPercentage) & StringResources.LookupString(1433170933)
         GetInfoLabel().Text = e.UserState.ToString()
     End Sub

@@ -9,13 +9,13 @@ Partial Friend NotInheritable Class MainForm2
     Private WithEvents toolStripContainer As System.Windows.Forms.ToolStripContainer
     Private WithEvents kryptonSplitContainerMain As ComponentFactory.Krypton.Toolkit.KryptonSplitContainer
     Private WithEvents kryptonPanelMain As ComponentFactory.Krypton.Toolkit.KryptonPanel
-    Private WithEvents mainTabControl As Rendering.ExtendedRenderer.Navigator.KryptonEmptyTabControl
+    Private WithEvents mainTabControl As AC.ExtendedRenderer.Navigator.KryptonEmptyTabControl
     Private WithEvents tabPage1a As System.Windows.Forms.TabPage
     Private WithEvents tabPage2a As System.Windows.Forms.TabPage
-    Private WithEvents outlookBar As Rendering.ExtendedRenderer.Navigator.OutlookBar
+    Private WithEvents outlookBar As AC.ExtendedRenderer.Navigator.OutlookBar
     Private WithEvents headerCollapser As ComponentFactory.Krypton.Toolkit.KryptonHeader
     Private WithEvents headerGroup As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
-    Private WithEvents secondTabControl As Rendering.ExtendedRenderer.Navigator.KryptonEmptyTabControl
+    Private WithEvents secondTabControl As AC.ExtendedRenderer.Navigator.KryptonEmptyTabControl
     Private WithEvents tabPage1b As System.Windows.Forms.TabPage
     Private WithEvents tabPage2b As System.Windows.Forms.TabPage
     Private WithEvents menuStrip As System.Windows.Forms.MenuStrip

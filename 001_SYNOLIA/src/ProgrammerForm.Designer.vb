@@ -27,7 +27,7 @@ Partial Class ProgrammerForm
         Me.ResetButton = New ComponentFactory.Krypton.Toolkit.KryptonButton()
         Me.StatusLabel = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.ContinueButton = New ComponentFactory.Krypton.Toolkit.KryptonButton()
-        Me.ProgramProgressBar = New Rendering.ExtendedRenderer.Toolkit.KryptonProgressBar()
+        Me.ProgramProgressBar = New AC.ExtendedRenderer.Toolkit.KryptonProgressBar()
         Me.ReleaseCheckBox = New ComponentFactory.Krypton.Toolkit.KryptonCheckBox()
         Me.ProductLabel = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.ProgramButton = New ComponentFactory.Krypton.Toolkit.KryptonButton()
@@ -230,7 +230,7 @@ Partial Class ProgrammerForm
     Friend WithEvents ProductLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents ReleaseCheckBox As ComponentFactory.Krypton.Toolkit.KryptonCheckBox
     Friend WithEvents ContinueButton As ComponentFactory.Krypton.Toolkit.KryptonButton
-    Friend WithEvents ProgramProgressBar As Rendering.ExtendedRenderer.Toolkit.KryptonProgressBar
+    Friend WithEvents ProgramProgressBar As AC.ExtendedRenderer.Toolkit.KryptonProgressBar
     Friend WithEvents StatusLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents ProgramBackgroundWorker As System.ComponentModel.BackgroundWorker
     Friend WithEvents ResetButton As ComponentFactory.Krypton.Toolkit.KryptonButton

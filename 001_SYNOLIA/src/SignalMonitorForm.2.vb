@@ -24,7 +24,7 @@ Partial Friend NotInheritable Class SignalMonitorForm
     Friend WithEvents _addr2UpDown As KryptonNumericUpDown
     Friend WithEvents _addr1Label As KryptonLabel
     Friend WithEvents _addr1UpDown As KryptonNumericUpDown
-    Friend WithEvents _programProgressBar As Rendering.ExtendedRenderer.Toolkit.KryptonProgressBar
+    Friend WithEvents _programProgressBar As AC.ExtendedRenderer.Toolkit.KryptonProgressBar
     Friend WithEvents _logoPictureBox As PictureBox
     Friend WithEvents _footerLabel As KryptonLabel
 

@@ -25,7 +25,7 @@ Partial Public NotInheritable Class DataEntryControl
         ' Maps the worker's 0 to 100 onto the last third of the bar, 66 to 99. For example, 50
         ' gives 50 \ 3 + 66 = 82. Only the completion handler sets the bar to 100.
         Dim NewValue As Integer = e.ProgressPercentage \ 3 + 66
-        CType(ProgressIndicator, Rendering.StdControls.Toolkit.Common.ProgressBar).Value = NewValue
+        CType(ProgressIndicator, AC.StdControls.Toolkit.Common.ProgressBar).Value = NewValue
         PercentLabel.Text = CStr(NewValue) & StringResources.LookupString(1433170933)
         StatusLabel.Text = StringResources.LookupString(1433187188)
         ' Only finish reports are counted. Each item also sends a starting report with Succeeded
@@ -39,7 +39,7 @@ Partial Public NotInheritable Class DataEntryControl
         If e.Result = False Then
             StatusLabel.Text = StringResources.LookupString(1433187568)
         Else
-            CType(ProgressIndicator, Rendering.StdControls.Toolkit.Common.ProgressBar).Value = 100
+            CType(ProgressIndicator, AC.StdControls.Toolkit.Common.ProgressBar).Value = 100
             PercentLabel.Text = StringResources.LookupString(1433167011)
             StatusLabel.Text = StringResources.LookupString(1433187508)
             ' The failure count is reported only when the run as a whole succeeded.
@@ -143,7 +143,7 @@ Partial Public NotInheritable Class DataEntryControl
                 ' This stage fills the middle third of the bar, 33 to 66. For example, 45 gives 45
                 ' \ 3 + 33 = 48. Values outside 0 to 100 leave the bar unchanged.
                 Dim NewValue As Integer = ProgressPercent \ 3 + 33
-                CType(ProgressIndicator, Rendering.StdControls.Toolkit.Common.ProgressBar).Value = NewValue
+                CType(ProgressIndicator, AC.StdControls.Toolkit.Common.ProgressBar).Value = NewValue
                 PercentLabel.Text = CStr(NewValue) & StringResources.LookupString(1433170933)
         End Select
     End Sub

@@ -44,7 +44,7 @@ Partial Public NotInheritable Class CvProgrammerControl
     Friend WithEvents WarningLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents InfoLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents HintLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents ProgressBar As Rendering.ExtendedRenderer.Toolkit.KryptonProgressBar
+    Friend WithEvents ProgressBar As AC.ExtendedRenderer.Toolkit.KryptonProgressBar
     Friend WithEvents InputTextBox As ComponentFactory.Krypton.Toolkit.KryptonTextBox
     Friend WithEvents ApplyButton As ComponentFactory.Krypton.Toolkit.KryptonButton
     Friend WithEvents CancelButton As ComponentFactory.Krypton.Toolkit.KryptonButton

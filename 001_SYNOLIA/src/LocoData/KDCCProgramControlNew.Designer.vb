@@ -45,7 +45,7 @@ Partial Class KDCCProgramControlNew
     Friend WithEvents _paramRadioButton As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
     Friend WithEvents _progStatusPercentLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents _progStatusTextLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents _progProgressBar As Rendering.ExtendedRenderer.Toolkit.KryptonProgressBar
+    Friend WithEvents _progProgressBar As AC.ExtendedRenderer.Toolkit.KryptonProgressBar
     Friend WithEvents _descriptionTextBox As ComponentFactory.Krypton.Toolkit.KryptonTextBox
     Friend WithEvents _writeAllButton As ComponentFactory.Krypton.Toolkit.KryptonButton
     Friend WithEvents _readAllButton As ComponentFactory.Krypton.Toolkit.KryptonButton

@@ -40,7 +40,7 @@ Partial Public NotInheritable Class DataEntryControl
     Friend WithEvents _saveBackgroundWorker As System.ComponentModel.BackgroundWorker
     Friend WithEvents _progBackgroundWorker As System.ComponentModel.BackgroundWorker
     Friend WithEvents _progressLabel1 As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents _progressBar1 As Rendering.ExtendedRenderer.Toolkit.KryptonProgressBar
+    Friend WithEvents _progressBar1 As AC.ExtendedRenderer.Toolkit.KryptonProgressBar
     Friend WithEvents _progressLabel2 As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents _manufacturersBindingSource As BindingSource
     Friend WithEvents _decoderDataSet As DecoderDataSet

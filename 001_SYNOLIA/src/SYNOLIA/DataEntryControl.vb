@@ -21,7 +21,7 @@ Partial Public NotInheritable Class DataEntryControl
         Me.SetContentPanel(New ComponentFactory.Krypton.Toolkit.KryptonPanel())
         Me.SetProgressLabel(New ComponentFactory.Krypton.Toolkit.KryptonLabel())
         Me.SetStatusLabel(New ComponentFactory.Krypton.Toolkit.KryptonLabel())
-        Me.SetProgressIndicator(New Rendering.ExtendedRenderer.Toolkit.KryptonProgressBar())
+        Me.SetProgressIndicator(New AC.ExtendedRenderer.Toolkit.KryptonProgressBar())
         Me.SetDataSource(New DashboardPanel())
         Me.SetClickButtonFour(New ComponentFactory.Krypton.Toolkit.KryptonButton())
         Me.SetClickButtonFive(New ComponentFactory.Krypton.Toolkit.KryptonButton())
