@@ -523,6 +523,23 @@ Namespace ComponentFactory.Krypton.Toolkit
         Public ReadOnly Property Content As PaletteContent
     End Class
 
+    ''' <summary>The state object of a form: back, border and the caption header.</summary>
+    Public Class PaletteFormRedirect
+        Inherits PaletteDoubleRedirect
+
+        Public Sub New()
+            Me.New(Nothing)
+        End Sub
+
+        Friend Sub New(owner As Control)
+            MyBase.New(owner)
+            Header = New PaletteTriple()
+        End Sub
+
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public ReadOnly Property Header As PaletteTriple
+    End Class
+
     ''' <summary>Back, border and content.</summary>
     Public Class PaletteTriple
         Public Sub New()
