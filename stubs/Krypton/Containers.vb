@@ -900,7 +900,8 @@ Namespace ComponentFactory.Krypton.Toolkit
             If _pendingDistance < 0 Then Return
             If _inner.Size <> ClientSize Then _inner.Size = ClientSize
             Dim length = If(_inner.Orientation = Orientation.Vertical, _inner.Width, _inner.Height)
-            If _pendingDistance < _inner.Panel1MinSize OrElse _pendingDistance + _inner.SplitterWidth > length - _inner.Panel2MinSize Then Return
+            If _pendingDistance < _inner.Panel1MinSize Then _inner.Panel1MinSize = _pendingDistance
+            If _pendingDistance + _inner.SplitterWidth > length - _inner.Panel2MinSize Then Return
             Try
                 _inner.SplitterDistance = _pendingDistance
                 _pendingDistance = -1

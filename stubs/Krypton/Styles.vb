@@ -25,20 +25,21 @@ Namespace ComponentFactory.Krypton.Toolkit
         Inherit = 16
     End Enum
 
+    ''' <summary>The plain styles come first; the styles that change the font (bold, italic, title) stand apart.</summary>
     Public Enum LabelStyle
-        NormalControl
-        BoldControl
-        ItalicControl
-        TitleControl
-        NormalPanel
-        BoldPanel
-        ItalicPanel
-        TitlePanel
-        AlternateControl
-        AlternatePanel
-        GroupBoxPanel
-        GroupBoxCaption
-        Custom1
+        NormalControl = 0
+        NormalPanel = 1
+        AlternateControl = 2
+        AlternatePanel = 3
+        GroupBoxPanel = 4
+        GroupBoxCaption = 5
+        Custom1 = 6
+        BoldControl = 10
+        BoldPanel = 11
+        ItalicControl = 12
+        ItalicPanel = 13
+        TitleControl = 14
+        TitlePanel = 15
     End Enum
 
     Public Enum PaletteBackStyle
@@ -297,7 +298,9 @@ Namespace ComponentFactory.Krypton.Toolkit
             End Get
             Set(value As Color)
                 _color1 = value
-                If _owner IsNot Nothing AndAlso Not value.IsEmpty Then _owner.BackColor = value
+                If _owner IsNot Nothing Then
+                    If value.IsEmpty Then _owner.ResetBackColor() Else _owner.BackColor = value
+                End If
             End Set
         End Property
 
@@ -398,7 +401,9 @@ Namespace ComponentFactory.Krypton.Toolkit
             End Get
             Set(value As Font)
                 _font = value
-                If _owner IsNot Nothing AndAlso value IsNot Nothing Then _owner.Font = value
+                If _owner IsNot Nothing Then
+                    If value Is Nothing Then _owner.ResetFont() Else _owner.Font = value
+                End If
             End Set
         End Property
 
@@ -408,7 +413,9 @@ Namespace ComponentFactory.Krypton.Toolkit
             End Get
             Set(value As Color)
                 _color1 = value
-                If _owner IsNot Nothing AndAlso Not value.IsEmpty Then _owner.ForeColor = value
+                If _owner IsNot Nothing Then
+                    If value.IsEmpty Then _owner.ResetForeColor() Else _owner.ForeColor = value
+                End If
             End Set
         End Property
 
@@ -456,7 +463,9 @@ Namespace ComponentFactory.Krypton.Toolkit
             End Get
             Set(value As Font)
                 _font = value
-                If _owner IsNot Nothing AndAlso value IsNot Nothing Then _owner.Font = value
+                If _owner IsNot Nothing Then
+                    If value Is Nothing Then _owner.ResetFont() Else _owner.Font = value
+                End If
             End Set
         End Property
 
@@ -467,7 +476,9 @@ Namespace ComponentFactory.Krypton.Toolkit
             End Get
             Set(value As Color)
                 _color1 = value
-                If _owner IsNot Nothing AndAlso Not value.IsEmpty Then _owner.ForeColor = value
+                If _owner IsNot Nothing Then
+                    If value.IsEmpty Then _owner.ResetForeColor() Else _owner.ForeColor = value
+                End If
             End Set
         End Property
 
@@ -635,7 +646,7 @@ Namespace ComponentFactory.Krypton.Toolkit
             If common.ShortText.Font IsNot Nothing OrElse normal.ShortText.Font IsNot Nothing Then Return
             Dim baseFont = Control.DefaultFont
             Select Case style
-                Case LabelStyle.BoldControl, LabelStyle.BoldPanel, LabelStyle.GroupBoxCaption
+                Case LabelStyle.BoldControl, LabelStyle.BoldPanel
                     owner.Font = New Font(baseFont, FontStyle.Bold)
                 Case LabelStyle.ItalicControl, LabelStyle.ItalicPanel
                     owner.Font = New Font(baseFont, FontStyle.Italic)

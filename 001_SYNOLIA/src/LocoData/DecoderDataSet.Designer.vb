@@ -1,4 +1,4 @@
-Namespace LocoData
+Namespace SYNOLIA
 '''<summary>
 '''Represents a strongly typed in-memory cache of data.
 '''</summary>

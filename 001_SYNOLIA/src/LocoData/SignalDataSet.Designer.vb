@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-Namespace LocoData
+Namespace SYNOLIA
 Partial Public NotInheritable Class SignalDataSet
     Inherits Global.System.Data.DataSet
     

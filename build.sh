@@ -1,0 +1,26 @@
+#!/usr/bin/env bash
+# Builds every part, the stand-ins under stubs/ and the tests, then runs the tests under Mono and Xvfb
+# and closes with one line: "N passed, N failed". Exits non-zero when the build or a test fails.
+set -u
+cd "$(dirname "$0")"
+export MONO_IOMAP=all
+dotnet build SYNOLIA.sln -nologo -v:minimal -clp:ErrorsOnly || { echo "0 passed, 1 failed"; exit 1; }
+runner="$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+passed=0
+failed=0
+for tests in */tests/bin/Debug/*.Tests.dll; do
+    log=$(mktemp)
+    (cd "$(dirname "$tests")" && timeout 1200 xvfb-run -a -s "-screen 0 1280x1024x24" \
+        mono "$runner" "$(basename "$tests")" -parallel none -noappdomain) 2>&1 | tee "$log"
+    summary=$(grep -oE "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" "$log" | tail -1)
+    if [ -z "$summary" ]; then
+        failed=$((failed + 1))
+    else
+        read -r total errors fails skipped <<<"$(echo "$summary" | grep -oE "[0-9]+" | tr '\n' ' ')"
+        passed=$((passed + total - fails - skipped))
+        failed=$((failed + fails + errors))
+    fi
+    rm -f "$log"
+done
+echo "$passed passed, $failed failed"
+[ "$failed" -eq 0 ]
