@@ -135,6 +135,7 @@ Partial Public NotInheritable Class BitFlagEditor
         MyBase.New()
 
         InitializeComponent()
+        WireHandlers()
     End Sub
 
     'UserControl 重写了 Dispose，以清理组件列表。

@@ -258,7 +258,7 @@ Partial Friend NotInheritable Class DashboardPanel
         SyncSelectionFromList()
 
         ' Copied to a local so a detach between the check and the call cannot leave it Nothing.
-        Dim handler As DataRefreshedHandler = _dataRefreshed
+        Dim handler As DataRefreshedHandler = DataRefreshedEvent
         If handler IsNot Nothing Then
             handler.Invoke()
         End If
@@ -270,7 +270,7 @@ Partial Friend NotInheritable Class DashboardPanel
         Device.SetCounter(_categoryIndex, _activeChannel)
         RefreshDisplay()
 
-        Dim handler As IndexCallback = _lokState
+        Dim handler As IndexCallback = LokStateEvent
         If handler IsNot Nothing Then
             handler.Invoke(_activeChannel)
         End If

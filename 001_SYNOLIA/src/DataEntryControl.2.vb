@@ -4,13 +4,6 @@ Partial Public NotInheritable Class DataEntryControl
     Inherits UserControl
 
 #Region "Properties"
-    Friend WithEvents ParamBitTableBindingSource As BindingSource
-    Friend WithEvents ParamCommonNamesBindingSource As BindingSource
-    Friend WithEvents ParamDisplayTypesBindingSource As BindingSource
-    Friend WithEvents ParamGroupsBindingSource As BindingSource
-    Friend WithEvents SUSIManufacturersBindingSource As BindingSource
-    Private WithEvents CommandUnit As DeviceProtocol.ControlGroup
-    Private WithEvents DecoderLink As DeviceProtocol.BelrebexDevice
 
 #End Region
 

@@ -310,7 +310,7 @@ Partial Public NotInheritable Class DataEntryControl
         ' of _cvChanged and _itemKeys.
         _cvChanged(channel) = enabled
         GetRegionSelect().Visible = enabled
-        GetRegionLabel().Visible = enabled
+        GetFieldLabelTwo().Visible = enabled
         GetFieldLabelThree().Visible = enabled
         GetRegionHint().Visible = enabled
 

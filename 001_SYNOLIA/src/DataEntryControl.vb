@@ -143,6 +143,7 @@ Partial Public NotInheritable Class DataEntryControl
 
         ' This call is required by the Windows Form Designer.
         InitializeLayout()
+        InitializeHandlers()
 
     End Sub
 

@@ -7,6 +7,10 @@ Imports System.Data.SqlServerCe
 Module DecoderDataSetModule
     Public WithEvents MainDecoderDataSet As SYNOLIA.DecoderDataSet
 
+    Public Function GetDecoderDataSet() As SYNOLIA.DecoderDataSet
+        Return MainDecoderDataSet
+    End Function
+
     ''' <summary>
     ''' DecoderBackgroundTasks runs each transfer between the central, files and the database on its
     ''' own BackgroundWorker. It turns the worker's progress and completion into the class events.
@@ -2073,6 +2077,101 @@ Module DecoderDataSetModule
             Return value.Replace("'", "''")
         End Function
 
+        Public Function Verify() As Boolean
+            Return EnsureDatabaseSchema()
+        End Function
+
+        Public Sub Migrate()
+            MigrateDatabase()
+        End Sub
+
+        Public Function GetLicenseState(ByVal bFilter As Boolean) As Integer
+            Return CountDecoderRecords(bFilter)
+        End Function
+
+        Public Function ReadValue(ByVal tn As String, ByVal wn As String) As String
+            Return GetTextValue(tn, wn)
+        End Function
+
+        Public Function gzh(ByVal tn As String, ByVal wn As String) As String
+            Return GetTextValue(tn, wn)
+        End Function
+
+        Public Sub WriteValue(ByVal sWcond1 As String, ByVal sFldNam As String, ByVal sWcond As String)
+            SaveColumnValue(sWcond1, sFldNam, sWcond)
+        End Sub
+
+        Public Sub gzj(ByVal sWcond1 As String, ByVal sFldNam As String, ByVal sWcond As String)
+            SaveColumnValue(sWcond1, sFldNam, sWcond)
+        End Sub
+
+        Public Function ReadValues(ByVal sWcond1 As String, ByVal sWCFld As String, ByVal sWCM As String, ByVal sWCProp As String) As String()
+            Return GetFilteredValues(sWcond1, sWCFld, sWCM, sWCProp)
+        End Function
+
+        Public Function gzf(ByVal sWcond1 As String, ByVal sWCFld As String, ByVal sWCM As String, ByVal sWCProp As String) As String()
+            Return GetFilteredValues(sWcond1, sWCFld, sWCM, sWCProp)
+        End Function
+
+        Public Function ReadSection(ByVal tn As String, ByVal wn As String) As String(,)
+            Return GetKeyValuePairs(tn, wn)
+        End Function
+
+        Public Function gzi(ByVal tn As String, ByVal wn As String) As String(,)
+            Return GetKeyValuePairs(tn, wn)
+        End Function
+
+        Public Sub ResetSection(ByVal TbN As String)
+            ExecuteTableStatement(TbN)
+        End Sub
+
+        Public Sub FlushSection(ByVal TbN As String)
+            ExecuteIndexStatement(TbN)
+        End Sub
+
+        Public Function LookupValue(ByVal sWcond1 As String, ByVal sFldNam As String, ByVal sWcond As String, ByVal sWCProp As String) As String
+            Return GetFieldValue(sWcond1, sFldNam, sWcond, sWCProp)
+        End Function
+
+        Public Function ReadSetting(ByVal sWcond1 As String, ByVal sFldNam As String, ByVal sWcond As String, ByVal sWCProp As String) As String
+            Return GetFieldValue(sWcond1, sFldNam, sWcond, sWCProp)
+        End Function
+
+        Public Sub SetOption(ByVal pNr As Integer, ByVal bMit As Boolean)
+            UpdateDecoderEnabled(pNr, bMit)
+        End Sub
+
+        Public Sub gzq(ByVal pNr As Integer, ByVal bMit As Boolean)
+            UpdateDecoderEnabled(pNr, bMit)
+        End Sub
+
+        Public Sub MoveOption(ByVal GrIOd As Integer, ByVal GrIMk As Integer)
+            RenumberDecoderIds(GrIOd, GrIMk)
+        End Sub
+
+        Public Sub Renew(ByVal Rec As DeviceProtocol.BelrebexDevice.ChannelUpdate)
+            SaveDecoderEntry(Rec)
+        End Sub
+
+        Public Sub gzr(ByVal Rec As DeviceProtocol.BelrebexDevice.ChannelUpdate)
+            SaveDecoderEntry(Rec)
+        End Sub
+
+        Public Sub ReadLayout(ByRef tbl(,) As Integer)
+            LoadDecoderTable(tbl)
+        End Sub
+
+        Public Sub WriteLayout(ByVal tbl(,) As Integer)
+            SaveDecoderTable(tbl)
+        End Sub
+
+        Public Sub ReadBlock(ByVal PNr As Integer, ByRef Rcd() As Byte)
+            LoadDecoderBytes(PNr, Rcd)
+        End Sub
+
+        Public Sub WriteBlock(ByVal PNr As Integer, ByVal Rcd() As Byte)
+            SaveDecoderBytes(PNr, Rcd)
+        End Sub
     End Class
 
     ''' <summary>
@@ -2366,6 +2465,14 @@ Module DecoderDataSetModule
             DecoderTableBindingSource.Sort = StringResources.LookupString(1433147358)
         End Sub
 
+        Public Shared Sub AddDataChanged(ByVal handler As DataChangedHandler)
+            AddHandler DataChanged, handler
+        End Sub
+
+        Public Shared Sub RemoveDataChanged(ByVal handler As DataChangedHandler)
+            RemoveHandler DataChanged, handler
+        End Sub
+
         Public Delegate Sub DataChangedHandler()
     End Class
 
@@ -2401,6 +2508,10 @@ Module DecoderDataSetModule
             cmd1.Dispose()
             cn.Dispose()
             Return sret
+        End Function
+
+        Friend Function ReadValue(ByVal sWcond1 As String, ByVal sFldDfn As String) As String
+            Return GetSettingValue(sWcond1, sFldDfn)
         End Function
 
         ''' <summary>

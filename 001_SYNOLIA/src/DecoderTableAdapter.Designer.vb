@@ -517,4 +517,12 @@ Public NotInheritable Class DecoderTableAdapter
             End If
         End Try
     End Function
+    
+    Friend Function GetConnection() As Global.System.Data.SqlServerCe.SqlCeConnection
+        Return Me.Connection
+    End Function
+    
+    Public Sub SetClearBeforeFill(ByVal value As Boolean)
+        Me.ClearBeforeFill = value
+    End Sub
 End Class

@@ -25,7 +25,98 @@ Partial Friend Module DeviceProtocol
 
         Public MustOverride Property IsEnabled() As Boolean
 
-        Public MustOverride Property IsBusy() As Boolean
+        ''' <summary>
+        ''' Busy means the link is up and its poll loop may run. Heirs with their own flag override
+        ''' both; LegacyPortSource keeps its own IsBusy property.
+        ''' </summary>
+        Public Overridable Function IsBusy() As Boolean
+            Return _busyFlag
+        End Function
+
+        Public Overridable Sub SetBusy(ByVal value As Boolean)
+            _busyFlag = value
+        End Sub
+
+        Private _busyFlag As Boolean
+
+        ''' <summary>
+        ''' Track power. The default goes through the IsEnabled property.
+        ''' </summary>
+        Public Overridable Sub SetEnabled(ByVal value As Boolean, Optional ByVal force As Boolean = False)
+            IsEnabled = value
+        End Sub
+
+        ''' <summary>
+        ''' The open routine under its hidden name (ControlGroup calls it); the default opens with
+        ''' OpenPort.
+        ''' </summary>
+        Public Overridable Function __nf2feabf6f7df87533e7829b4(ByVal PortName As String, ByVal BaudRate As Integer) As Boolean
+            Return OpenPort(PortName, BaudRate)
+        End Function
+
+        ''' <summary>
+        ''' The close routine under its hidden name; the default closes with ClosePort.
+        ''' </summary>
+        Public Overridable Sub __nbd8009f9bc12bdab01309f3a()
+            ClosePort()
+        End Sub
+
+        Public Overridable Function SX1_Connect(ByVal COM As String, ByVal baud As Integer) As Boolean
+            Return OpenPort(COM, baud)
+        End Function
+
+        Public Overridable Sub SX1_Disconnect()
+            ClosePort()
+        End Sub
+
+        ''' <summary>
+        ''' Loads a firmware file for the update (hidden name). Drivers without an update report
+        ''' failure.
+        ''' </summary>
+        Friend Overridable Function __nf071befed12232204847f3bb(ByVal fileName As String) As Boolean
+            Return False
+        End Function
+
+        ''' <summary>
+        ''' Starts the firmware update (hidden name). Drivers without an update do nothing.
+        ''' </summary>
+        Friend Overridable Sub __nd8135d4d7916801dfde8c1c2(Optional ByVal verify As Boolean = True)
+        End Sub
+
+        Friend Function ValidateInfo(ByVal fileName As String) As Boolean
+            Return __nf071befed12232204847f3bb(fileName)
+        End Function
+
+        Friend Sub StartLiveUpdate(ByVal verify As Boolean)
+            __nd8135d4d7916801dfde8c1c2(verify)
+        End Sub
+
+        Friend Sub [Stop]()
+            __nbd8009f9bc12bdab01309f3a()
+        End Sub
+
+        ''' <summary>
+        ''' A failed update start is tried again (the caller counts the tries).
+        ''' </summary>
+        Friend Sub RetryConnection(ByVal verify As Boolean)
+            __nd8135d4d7916801dfde8c1c2(verify)
+        End Sub
+
+        Friend Sub AddProgressListener(ByVal handler As ProgressHandler)
+            AddHandler SomethingHappened, handler
+        End Sub
+
+        Friend Sub RemoveProgressListener(ByVal handler As ProgressHandler)
+            RemoveHandler SomethingHappened, handler
+        End Sub
+
+        Friend Sub AddStatusListener(ByVal handler As StatusHandler)
+            AddHandler FilterWatchdogReceived, handler
+        End Sub
+
+        Friend Sub RemoveStatusListener(ByVal handler As StatusHandler)
+            RemoveHandler FilterWatchdogReceived, handler
+        End Sub
 
         ''' <summary>
         ''' Subclasses that do not override this report failure and leave value unchanged.

@@ -18,6 +18,12 @@ Partial Friend Module DeviceProtocol
         DCC_CV = 16
         SX2_PARAM_POM = 32
         DCC_CV_POM = 64
+        DCC_RCN213 = 128
+        CVtrib = 256
+        AVR_CV = 512
+        ' The POM modes under the names the screens use.
+        SX_POM = SX2_PARAM_POM
+        DCC_POM = DCC_CV_POM
     End Enum
 
 #End Region

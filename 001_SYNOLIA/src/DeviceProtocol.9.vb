@@ -1,3 +1,4 @@
+Imports ProcessRule = DeviceProtocol.ServerListener
 Partial Friend Module DeviceProtocol
     Partial Friend NotInheritable Class DelayedCounter
         '####################################################################################

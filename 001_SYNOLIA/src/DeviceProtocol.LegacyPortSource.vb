@@ -124,7 +124,7 @@ Partial Friend Module DeviceProtocol
 
         End Sub
 
-        Public Overrides Property IsBusy() As Boolean
+        Public Shadows Property IsBusy() As Boolean
             Get
                 Return Interlocked.Read(_busy)
             End Get

@@ -17,7 +17,7 @@ Friend Module ImageResources2
     '''</summary>
     Friend Function GetResourceManager() As Global.System.Resources.ResourceManager
         If Object.ReferenceEquals(resourceMan, Nothing) Then
-            Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager(StringResources.LookupString(1433223946), GetType(ImageResources2).Assembly)
+            Dim temp As Global.System.Resources.ResourceManager = New PlaceholderResourceManager(StringResources.LookupString(1433223946), GetType(ImageResources2).Assembly)
             resourceMan = temp
         End If
         Return resourceMan

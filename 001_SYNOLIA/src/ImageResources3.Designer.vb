@@ -17,7 +17,7 @@ Friend NotInheritable Class ImageResources3
     '''</summary>
     Friend Shared Function GetResourceManager() As Global.System.Resources.ResourceManager
         If Object.ReferenceEquals(resourceMan, Nothing) Then
-            Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager(StringResources.LookupString(1433219336), GetType(ImageResources3).Assembly)
+            Dim temp As Global.System.Resources.ResourceManager = New PlaceholderResourceManager(StringResources.LookupString(1433219336), GetType(ImageResources3).Assembly)
             resourceMan = temp
         End If
         Return resourceMan

@@ -14,97 +14,97 @@ Partial Friend NotInheritable Class MainForm2
     'Wird vom Windows Form-Designer benötigt.
     Private _components As System.ComponentModel.IContainer
 
-    Friend WithEvents statusStrip As System.Windows.Forms.StatusStrip
-    Friend WithEvents headerGroup1 As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents StatusBar As System.Windows.Forms.StatusStrip
+    Friend WithEvents HeaderGroup4 As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
     Friend WithEvents buttonSpecHeaderGroup3 As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
     Friend WithEvents headerGroup2 As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
-    Friend WithEvents databaseMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents editMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents printLocoListMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents settingsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents belrebexSystemMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents sxSystemMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents virtualBelrebexInterfaceMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents virtualSxInterfaceMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents helpMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents designMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents office2007BlueMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents office2007SilverMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents office2007BlackMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents office2003MenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents systemMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents sparkleBlueMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents sparkleOrangeMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents sparklePurpleMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem21 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClickMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClickMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClickMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClickMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClickMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClickMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClickMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClickMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClickMenuItem12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClickMenuItem13 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClickMenuItem14 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClickMenuItem15 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents buttonSpecHeaderGroup2 As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
-    Friend WithEvents kryptonPanel1 As ComponentFactory.Krypton.Toolkit.KryptonPanel
-    Friend WithEvents kryptonPanel2 As ComponentFactory.Krypton.Toolkit.KryptonPanel
-    Friend WithEvents centralControlPanel As StatusPanel
+    Friend WithEvents SizeChangedPanel1 As ComponentFactory.Krypton.Toolkit.KryptonPanel
+    Friend WithEvents SizeChangedPanel2 As ComponentFactory.Krypton.Toolkit.KryptonPanel
+    Friend WithEvents ExtraComponent As StatusPanel
     Friend WithEvents buttonSpecHeaderGroup1 As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
     Friend WithEvents headerGroup3 As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
     Friend WithEvents buttonSpecHeaderGroup4 As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
-    Friend WithEvents kryptonPanel3 As ComponentFactory.Krypton.Toolkit.KryptonPanel
-    Friend WithEvents busMonitor As DeviceTestPanel
-    Friend WithEvents centralControlSmall As DecoderStatusControl
-    Friend WithEvents separator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents startStopMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents separator3 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents operationMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents showMonitorMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents showSwitchPanelMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents showThrottlePanelMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents tabPage4b As System.Windows.Forms.TabPage
-    Friend WithEvents tabPage3b As System.Windows.Forms.TabPage
-    Friend WithEvents locoTable As LocoTable
-    Friend WithEvents switchPanel As SwitchBoardControl
-    Friend WithEvents systemOptions As ActionPanel
-    Friend WithEvents joystickMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents debugModeMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents lastTestMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents toolMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents infoMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents customQueryMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents remoteSupportMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents office2010BlueMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents office2010SilverMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents office2010BlackMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents belrebexNetStatusLabel As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents changeLicenseMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents separator4 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents sortLocoListMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents StartToolStripButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents connectButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents dccCommanderMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents belrebexVisionThrottleMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents decoderTypesEditorMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents busMapperMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents locoFlowPanel1 As System.Windows.Forms.FlowLayoutPanel
-    Friend WithEvents flowPanel2 As System.Windows.Forms.FlowLayoutPanel
-    Friend WithEvents updateMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents windows7MenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents asphaltMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents chromeMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents creamMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents greenMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents hazelMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mcLaneMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents plasticMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents belrebexNetServerMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents decoderProgrammer As DecoderManagerControl
-    Friend WithEvents tabPage5b As System.Windows.Forms.TabPage
-    Friend WithEvents functionProgrammer As SettingsView
+    Friend WithEvents Panel3 As ComponentFactory.Krypton.Toolkit.KryptonPanel
+    Friend WithEvents ManagerComponent As DeviceTestPanel
+    Friend WithEvents StateComponent As DecoderStatusControl
+    Friend WithEvents Separator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CheckedMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Separator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckedMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckedMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckedMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage8 As System.Windows.Forms.TabPage
+    Friend WithEvents DataComponent As LocoTable
+    Friend WithEvents BindingComponent As SwitchBoardControl
+    Friend WithEvents SettingsComponent As ActionPanel
+    Friend WithEvents ClickMenuItem16 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckedMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem26 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem27 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClickMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem25 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem02 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem04 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem03 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusLabel01 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents MenuItem24 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Separator01 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItem06 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolButton01 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolButton02 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MenuItem07 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClickMenuItem17 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem09 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem08 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FlowPanel01 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents FlowPanel02 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents MenuItem05 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem13 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem14 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem15 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem16 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem17 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem18 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem19 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem20 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewHost As DecoderManagerControl
+    Friend WithEvents TabPage01 As System.Windows.Forms.TabPage
+    Friend WithEvents ContentHost As SettingsView
     ''' <summary>
     ''' A Windows Forms timer raises Tick on the UI thread, so its handler may touch controls
     ''' directly. It also cannot fire while that thread is busy.
     ''' </summary>
-    Friend WithEvents locoVisibleTimer As System.Windows.Forms.Timer
-    Friend WithEvents switcher As SettingsPage
-    Friend WithEvents profileManagerMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents designWindowFrameMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents closeAndShutDownMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents dummyLabel As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents throttleMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents openManualMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RefreshTimer As System.Windows.Forms.Timer
+    Friend WithEvents TileHost As SettingsPage
+    Friend WithEvents MenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckedMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem23 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusLabel02 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents MenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClickMenuItem18 As System.Windows.Forms.ToolStripMenuItem
     ''' <summary>
     ''' Each MainForm2 instance gets its own settings store, created before InitializeComponent.
     ''' </summary>
@@ -149,6 +149,7 @@ Partial Friend NotInheritable Class MainForm2
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        WireHandlers()
     End Sub
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.

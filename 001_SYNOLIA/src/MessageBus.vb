@@ -33,4 +33,20 @@ Friend NotInheritable Class MessageBus
 
     Friend Delegate Sub MessageHandler(ByVal p0 As Integer, ByVal p1 As String)
 
+    ''' <summary>
+    ''' The subscriber list as an event, so a WithEvents MessageBus can be handled (SplashForm).
+    ''' </summary>
+    Friend Shared Custom Event ProgressChanged As MessageHandler
+        AddHandler(ByVal value As MessageHandler)
+            Subscribe(value)
+        End AddHandler
+        RemoveHandler(ByVal value As MessageHandler)
+            Unsubscribe(value)
+        End RemoveHandler
+        RaiseEvent(ByVal p0 As Integer, ByVal p1 As String)
+            Dim handler As MessageHandler = handlers
+            If handler IsNot Nothing Then handler.Invoke(p0, p1)
+        End RaiseEvent
+    End Event
+
 End Class

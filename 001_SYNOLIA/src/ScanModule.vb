@@ -10,7 +10,7 @@ Module ScanModule
         Public Function AcquireScannedImage() As String
             Dim res As String = String.Empty
             Dim commonDialogClass As Guid = New Guid(StringResources.LookupString(1433248171))
-            Dim commonDialog As WIA.CommonDialog = Activator.CreateInstance(Type.GetTypeFromCLSID(commonDialogClass))
+            Dim commonDialog As WIA.CommonDialog = New WIA.CommonDialog()
             Dim imageFile As WIA.ImageFile = Nothing
 
             Try

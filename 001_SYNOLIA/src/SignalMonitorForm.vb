@@ -92,12 +92,6 @@ Partial Friend NotInheritable Class SignalMonitorForm
     Friend WithEvents LbLed4 As LBSoft.IndustrialCtrls.Leds.LBLed
     Friend WithEvents LbLed2 As LBSoft.IndustrialCtrls.Leds.LBLed
     Friend WithEvents LbLed1 As LBSoft.IndustrialCtrls.Leds.LBLed
-    Friend WithEvents StatusLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents ADDR2Label As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents ADDR2UpDown As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
-    Friend WithEvents ADDR1Label As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents ADDR1UpDown As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
-    Friend WithEvents ProgramProgressBar As AC.ExtendedRenderer.Toolkit.KryptonProgressBar
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents KryptonLabel3 As ComponentFactory.Krypton.Toolkit.KryptonLabel
 

@@ -11,6 +11,49 @@ Partial Public NotInheritable Class DataEntryControl
     ''' Each written item produces two of these: a starting one with IsStarting True, and a finish
     ''' one carrying Succeeded.
     ''' </summary>
+    ' The names this part uses for the controls of DataEntryControl; they stand there under the Get* accessors.
+    Private ReadOnly Property ProgressIndicator() As AC.ExtendedRenderer.Toolkit.KryptonProgressBar
+        Get
+            Return GetProgressIndicator()
+        End Get
+    End Property
+
+    Private ReadOnly Property PercentLabel() As ComponentFactory.Krypton.Toolkit.KryptonLabel
+        Get
+            Return GetPercentLabel()
+        End Get
+    End Property
+
+    Private ReadOnly Property StatusLabel() As ComponentFactory.Krypton.Toolkit.KryptonLabel
+        Get
+            Return GetStatusLabel()
+        End Get
+    End Property
+
+    Private ReadOnly Property CleanWorker() As System.ComponentModel.BackgroundWorker
+        Get
+            Return GetCleanWorker()
+        End Get
+    End Property
+
+    Private ReadOnly Property DecoderBindingSource() As System.Windows.Forms.BindingSource
+        Get
+            Return GetDecoderBindingSource()
+        End Get
+    End Property
+
+    Private ReadOnly Property PageBindingSource() As System.Windows.Forms.BindingSource
+        Get
+            Return GetPageBindingSource()
+        End Get
+    End Property
+
+    Private ReadOnly Property CleanBindingSource() As System.Windows.Forms.BindingSource
+        Get
+            Return GetCleanBindingSource()
+        End Get
+    End Property
+
     Private Structure ProgressReport
         Public ItemIndex As Integer
         Public Flags As Byte

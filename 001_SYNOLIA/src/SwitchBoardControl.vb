@@ -42,6 +42,7 @@ Friend NotInheritable Class SwitchBoardControl
                                                             ByVal destination As Byte)
 
         Dim sP As New BusBitMaskControl
+        AddHandler sP.CloseRequested, AddressOf RemoveFromSwitchBoardDevice
 
         sP.SetCloseIconVisible(True)
         ' CByte throws OverflowException for sources outside 0 to 255.

@@ -168,6 +168,24 @@ Module ContextDispatch
         Friend Sub Cancel()
             _OnShutdown()
         End Sub
+
+        ''' <summary>
+        ''' Post and cxt are the names other classes queue work by; both are Enqueue.
+        ''' </summary>
+        Public Sub Post(ByVal cbt As System.Threading.ContextCallback, ByVal argu As Object)
+            Enqueue(cbt, argu)
+        End Sub
+
+        Public Sub cxt(ByVal cbt As System.Threading.ContextCallback, ByVal argu As Object)
+            Enqueue(cbt, argu)
+        End Sub
+
+        ''' <summary>
+        ''' Called when the main window closes; same as Cancel.
+        ''' </summary>
+        Friend Sub Close()
+            _OnShutdown()
+        End Sub
 #End Region
     End Class
 

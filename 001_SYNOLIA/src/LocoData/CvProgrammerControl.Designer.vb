@@ -1,10 +1,10 @@
-Namespace LocoData
+'Namespace LocoData
 Partial Public NotInheritable Class CvProgrammerControl
     Inherits System.Windows.Forms.UserControl
 
-    Friend WithEvents TitleLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+'    Friend WithEvents TitleLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents NodeTree As ComponentFactory.Krypton.Toolkit.KryptonTreeView
-    Friend WithEvents DecoderDataSet As Global.LocoData.DecoderDataSet
+'    Friend WithEvents DecoderDataSet As Global.LocoData.DecoderDataSet
     Friend WithEvents DecoderBinding As System.Windows.Forms.BindingSource
     Friend WithEvents ConfigSource As TableAdapterManager
     Friend WithEvents PageBinding As System.Windows.Forms.BindingSource
@@ -18,10 +18,10 @@ Partial Public NotInheritable Class CvProgrammerControl
     Friend WithEvents DepthUpDown As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
     Friend WithEvents UnitLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents OffsetLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents BitNoLabel2 As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents TypeLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents ValueLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents BitNoLabel5 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+'    Friend WithEvents BitNoLabel2 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+'    Friend WithEvents TypeLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+'    Friend WithEvents ValueLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+'    Friend WithEvents BitNoLabel5 As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents TimeLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents CountLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents IndexLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
@@ -47,9 +47,9 @@ Partial Public NotInheritable Class CvProgrammerControl
     Friend WithEvents ProgressBar As AC.ExtendedRenderer.Toolkit.KryptonProgressBar
     Friend WithEvents InputTextBox As ComponentFactory.Krypton.Toolkit.KryptonTextBox
     Friend WithEvents ApplyButton As ComponentFactory.Krypton.Toolkit.KryptonButton
-    Friend WithEvents CancelButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+'    Friend WithEvents CancelButton As ComponentFactory.Krypton.Toolkit.KryptonButton
     Friend WithEvents BrowseButton As ComponentFactory.Krypton.Toolkit.KryptonButton
-    Friend WithEvents ResetButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+'    Friend WithEvents ResetButton As ComponentFactory.Krypton.Toolkit.KryptonButton
     Friend WithEvents ExportButton As ComponentFactory.Krypton.Toolkit.KryptonButton
     Friend WithEvents ImportButton As ComponentFactory.Krypton.Toolkit.KryptonButton
     Friend WithEvents SummaryLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
@@ -64,4 +64,4 @@ Partial Public NotInheritable Class CvProgrammerControl
     Friend WithEvents ValueColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents NameColumn As System.Windows.Forms.DataGridViewTextBoxColumn
 End Class
-End Namespace
+'End Namespace

@@ -1,6 +1,5 @@
 Imports System.Threading
 
-Namespace LocoData
 Partial Friend NotInheritable Class DashboardPanel
     Inherits System.Windows.Forms.UserControl
 
@@ -11,16 +10,6 @@ Partial Friend NotInheritable Class DashboardPanel
     Friend Delegate Sub IndexCallback(ByVal index As Integer)
     Friend Delegate Sub DataRefreshedHandler()
 
-    Private _currentMode As Byte
-    Private _activeChannel As Integer
-    Private _channelFlags As Boolean()
-    Private _savedLevel As Integer
-    Private _isHandlingChange As Boolean
-    Private _categoryIndex As Integer
-    Private _imageLoaded As Boolean
-    Private _hideCountdown As Integer
-    Private _isEnabled As Boolean
-    Private Shared _isDialogOpen As Boolean
 
 
 #Region " Initialization "
@@ -366,7 +355,7 @@ Partial Friend NotInheritable Class DashboardPanel
         ' Only a positive channel opens the data window.
         If Me._activeChannel > 0 Then
             Application.UseWaitCursor = True
-            Dim ldf As New LocoDataForm(Me._activeChannel)
+            Dim ldf As New SYNOLIA.LocoDataForm(Me._activeChannel)
             ' The flag is Shared, so every panel sees the window as open; ShowDialog blocks until
             ' it closes, and the flag is cleared after that.
             _isDialogOpen = True
@@ -379,4 +368,3 @@ Partial Friend NotInheritable Class DashboardPanel
 #End Region
 
 End Class
-End Namespace

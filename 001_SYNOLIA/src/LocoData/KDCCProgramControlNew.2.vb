@@ -4,22 +4,16 @@ Imports System.Text
 Imports System.Text.RegularExpressions
 Imports System.Xml
 
-Namespace LocoData
+Namespace SYNOLIA
 Partial Public Class KDCCProgramControlNew
     Inherits UserControl
 
 #Region " Declarations "
 
-    Private _paramDescriptors As PropertyDescriptorCollection
-    Private _bitDescriptors As PropertyDescriptorCollection
-    Private _currentParamText As String
-    Private _deleteConfirmed As Boolean
     Friend _isInitialized As Boolean
 
 #Region " Events "
 
-    Public Event EditStarted As EditStartedHandler
-    Public Event EditEnded As BitEditState
 
 #End Region
 
@@ -232,7 +226,7 @@ Partial Public Class KDCCProgramControlNew
 
     Private Sub BeginEdit()
         _allowEdit = True
-        RaiseEvent EditStarted()
+        RaiseEvent EnteringEditMode()
         GetSaveEditButton().Visible = True
         GetCancelEditButton().Visible = True
         GetRadioButton02().Checked = True
@@ -247,7 +241,7 @@ Partial Public Class KDCCProgramControlNew
 
     Private Sub EndEditMode()
         ' EditEnded is raised before the controls are restored.
-        RaiseEvent EditEnded()
+        RaiseEvent ExitingEditMode()
         GetSaveEditButton().Visible = False
         GetCancelEditButton().Visible = False
         GetRadioButton01().Enabled = True

@@ -1,33 +1,9 @@
-Namespace LocoData
+Namespace SYNOLIA
 Partial Public Class KDCCProgramControlNew
     Inherits System.Windows.Forms.UserControl
 
 #Region "Declarationen"
 
-    Private SelectedFileKey As String
-    Private _classicDriver As DeviceProtocol.BlockCipher
-    Private _coils As DeviceProtocol.RegisterAccessor
-
-    Private _addressDescriptors As System.ComponentModel.PropertyDescriptorCollection
-
-    ''' <summary>
-    ''' This array is indexed directly by address. Addresses 1 to 1024 and the pairs 1/2 and 17/18
-    ''' are used, so it needs at least 1025 elements.
-    ''' </summary>
-    Private _paramValues() As Byte   'Aktuelle Registerwerte
-    Private _changedFlags() As Boolean    'Aktuelle Registerwerte wurden nicht aktualisiert
-    Private _pendingFlags() As Boolean    'Aktuelle Registerwerte wurden noch nicht angefordert
-    Private _editedFlags() As Boolean  'Boolean, ob Register geändert wurde (Register oder Label)
-    Private _selectedAddress As Integer  'Index des aktuellen Registers
-    Private _allowEdit As Boolean  'Bool, ob Reg.-Label in KRC editiert
-    Private _cellColors() As Color  'Register-Farben
-    Private _isWriting As Boolean
-    Private _isCancelled As Boolean  'Entfernen unbenutzer Reg
-    Private _confirmWrite As Boolean  'Entfernen unbenutzer Reg Confirm
-    Private _errorIndex As Integer
-    Private _hasError As Boolean
-    Private _hasUnlisted As Boolean
-    Private _isAllWriting As Boolean  'new Reg in KRC auto
 
 #End Region
 

@@ -724,7 +724,7 @@ Partial Public NotInheritable Class SignalDataSet
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub AddHardwareSignalTypesRow(ByVal row As HardwareSignalTypesRow)
+        Public Overloads Sub AddHardwareSignalTypesRow(ByVal row As HardwareSignalTypesRow)
             Me.Rows.Add(row)
         End Sub
         

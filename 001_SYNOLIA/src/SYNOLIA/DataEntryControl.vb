@@ -1,4 +1,3 @@
-Namespace SYNOLIA
 Partial Public NotInheritable Class DataEntryControl
     Inherits System.Windows.Forms.UserControl
 
@@ -930,4 +929,3 @@ Partial Public NotInheritable Class DataEntryControl
     End Sub
 
 End Class
-End Namespace

@@ -8,12 +8,6 @@ Partial Public Class DecoderDataSet
     Partial Public NotInheritable Class ParamDisplayTypesDataTable
         Inherits Global.System.Data.TypedTableBase(Of ParamDisplayTypesRow)
         
-        Private _paramDisplayTypesRowChanging As ParamDisplayTypesRowChangeEventHandler
-        
-        Private _paramDisplayTypesRowDeleting As ParamDisplayTypesRowChangeEventHandler
-        
-        Private _paramDisplayTypesRowDeleted As ParamDisplayTypesRowChangeEventHandler
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)

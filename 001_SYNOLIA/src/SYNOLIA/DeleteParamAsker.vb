@@ -9,5 +9,9 @@ Partial Public Class DeleteParamAsker
         End If
     End Sub
 
+    Friend Function GetMessageLabel() As ComponentFactory.Krypton.Toolkit.KryptonWrapLabel
+        Return MessageWrapLabel
+    End Function
+
 End Class
 End Namespace

@@ -24,7 +24,7 @@ Partial Class KBMDialog
         Me.KryptonPanel = New ComponentFactory.Krypton.Toolkit.KryptonPanel()
         Me.KryptonButton2 = New ComponentFactory.Krypton.Toolkit.KryptonButton()
         Me.KryptonButton1 = New ComponentFactory.Krypton.Toolkit.KryptonButton()
-        Me.KbmControl1 = New SYNOLIA.KbmControl()
+        Me.KbmControl1 = New BusMapperControl()
         Me.KryptonManager = New ComponentFactory.Krypton.Toolkit.KryptonManager(Me.components)
         CType(Me.KryptonPanel, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.KryptonPanel.SuspendLayout()
@@ -91,7 +91,7 @@ Partial Class KBMDialog
     End Sub
     Friend WithEvents KryptonPanel As ComponentFactory.Krypton.Toolkit.KryptonPanel
     Friend WithEvents KryptonManager As ComponentFactory.Krypton.Toolkit.KryptonManager
-    Friend WithEvents KbmControl1 As SYNOLIA.KbmControl
+    Friend WithEvents KbmControl1 As BusMapperControl
     Friend WithEvents KryptonButton2 As ComponentFactory.Krypton.Toolkit.KryptonButton
     Friend WithEvents KryptonButton1 As ComponentFactory.Krypton.Toolkit.KryptonButton
 

@@ -29,6 +29,8 @@ Partial Public Class KDCCProgramControlNew
         GetLabel02().Text = String.Empty
         BindDataSources()
         Initialized = True
+        _isInitialized = True
+        eePubInitializeFinished = True
     End Sub
 
     Private Sub BindDataSources()

@@ -24,7 +24,7 @@ Partial Class KlocoDialog
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(KlocoDialog))
         Me.KryptonPanel = New ComponentFactory.Krypton.Toolkit.KryptonPanel
         Me.KryptonManager = New ComponentFactory.Krypton.Toolkit.KryptonManager(Me.components)
-        Me.KLoco1 = New ValueControl
+        Me.KLoco1 = New DashboardPanel
         CType(Me.KryptonPanel, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.KryptonPanel.SuspendLayout()
         Me.SuspendLayout()
@@ -74,6 +74,6 @@ Partial Class KlocoDialog
     End Sub
     Friend WithEvents KryptonPanel As ComponentFactory.Krypton.Toolkit.KryptonPanel
     Friend WithEvents KryptonManager As ComponentFactory.Krypton.Toolkit.KryptonManager
-    Friend WithEvents KLoco1 As ValueControl
+    Friend WithEvents KLoco1 As DashboardPanel
 End Class
 End Namespace

@@ -13,7 +13,10 @@ Public Class KlocoDialog
     Public Sub New()
         InitializeComponent()
     End Sub
-    Private Sub PropertyChange(ByVal n_dbname As Integer) Handles KLoco1.DBnameChanged
+    Friend Function GetValueControl() As DashboardPanel
+        Return KLoco1
+    End Function
+    Private Sub PropertyChange(ByVal n_dbname As Integer) Handles KLoco1.LokState
         UpdateUI()
     End Sub
     Private Sub KlocoDialog_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown

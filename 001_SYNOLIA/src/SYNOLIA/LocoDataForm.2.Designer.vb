@@ -41,7 +41,7 @@ Partial Class LocoDataForm
     Friend WithEvents locoDecoderTableAdapter As LocoDecoderAdapter
     Friend WithEvents kdccProgramControlEmbedded1 As CvProgrammerControl
     Friend WithEvents ksX1ProgramControlEmbedded1 As ChannelConfigPanel
-    Friend WithEvents kChangeDecoderEmbedded1 As FormatChangeControl
+    Friend WithEvents kChangeDecoderEmbedded1 As CapabilityPickerPanel
     Friend WithEvents kryptonGroup1 As ComponentFactory.Krypton.Toolkit.KryptonGroup
     Friend WithEvents kryptonLabel7 As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents kryptonGroup5 As ComponentFactory.Krypton.Toolkit.KryptonGroup

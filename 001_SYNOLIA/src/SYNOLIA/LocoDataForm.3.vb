@@ -289,7 +289,7 @@ Partial Public Class LocoDataForm
             For Each theItem As Object In DetailPanel.Controls
 
                 ' qbx, textboxes etc
-                theProp = Trim(theItem.Name)
+                theProp = Trim(theItem.Tag)
                 ' The control name is the lookup key, so unnamed controls are skipped.
                 If theProp = String.Empty Then Continue For
 

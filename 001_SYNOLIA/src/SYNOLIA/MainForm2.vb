@@ -1,55 +1,11 @@
-Namespace SYNOLIA
 Partial Friend NotInheritable Class MainForm2
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
-
-    Friend WithEvents customQueryMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents remoteSupportMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents office2010BlueMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents office2010SilverMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents office2010BlackMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents belrebexNetStatusLabel As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents changeLicenseMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents separator4 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents sortLocoListMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents serviceToggleButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents connectButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents dccCommanderMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents belrebexVisionThrottleMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents decoderTypesEditorMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents busMapperMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents locoFlowPanel1 As System.Windows.Forms.FlowLayoutPanel
-    Friend WithEvents flowPanel2 As System.Windows.Forms.FlowLayoutPanel
-    Friend WithEvents updateMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents windows7MenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents asphaltMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents chromeMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents creamMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents greenMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents hazelMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mcLaneMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents plasticMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents belrebexNetServerMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents decoderProgrammer As SYNOLIA.DecoderManagerControl
-    Friend WithEvents tabPage5b As System.Windows.Forms.TabPage
-    Friend WithEvents functionProgrammer As SYNOLIA.SettingsView
-    Friend WithEvents locoVisibleTimer As System.Windows.Forms.Timer
-    Friend WithEvents switcher As SYNOLIA.SettingsPage
-    Friend WithEvents profileManagerMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents designWindowFrameMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents closeAndShutDownMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents dummyLabel As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents throttleMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents openManualMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Private WithEvents belrebexInterface As DeviceProtocol.BelrebexDevice
-    Private WithEvents centralUnit As DeviceProtocol.ControlGroup
-    Private WithEvents dccTestDialogForm As SYNOLIA.DCCTestDialog
-    Private WithEvents visualDisplay As SYNOLIA.MainForm3
 
     Friend Sub ShowMainView()
         ApplyWindowSettings()
         UpdatePaletteMenuChecks()
         GetCheckedMenuItem5.Checked = True
-        dccCommanderMenuItem.Visible = True
+        MenuItem07.Visible = True
         Dim arg As String
         If My.Application.CommandLineArgs.Count > 0 Then
             For Each arg In My.Application.CommandLineArgs
@@ -57,7 +13,7 @@ Partial Friend NotInheritable Class MainForm2
                 ' The argument is uppercased before the comparison, so only an upper-case resource
                 ' string can match.
                 If upperArg = StringResources.LookupString(1433191356) Then
-                    decoderTypesEditorMenuItem.Visible = True
+                    MenuItem09.Visible = True
                 End If
             Next
         End If
@@ -123,9 +79,9 @@ Partial Friend NotInheritable Class MainForm2
             _slots(i).SetOwnerId(i + 1)
             _slots(i).Initialize()
         Next
-        locoFlowPanel1.Controls.AddRange(_slots)
-        switcher.SetTileType(CByte(SettingsStore.ReadValue(StringResources.LookupString(1433191659), StringResources.LookupString(1433170168))))
-        switcher.SetTileValue(CInt(SettingsStore.ReadValue(StringResources.LookupString(1433191672), StringResources.LookupString(1433170168))))
+        FlowPanel01.Controls.AddRange(_slots)
+        TileHost.SetTileType(CByte(SettingsStore.ReadValue(StringResources.LookupString(1433191659), StringResources.LookupString(1433170168))))
+        TileHost.SetTileValue(CInt(SettingsStore.ReadValue(StringResources.LookupString(1433191672), StringResources.LookupString(1433170168))))
         ' This adds 13 tiles. The tile index is appended to each settings key and to the tile
         ' name.
         For tileIndex = 2 To 14
@@ -146,7 +102,7 @@ Partial Friend NotInheritable Class MainForm2
         DeviceProtocol.BelrebexDevice.AddFlagHandler(AddressOf UpdateLogoSafe)
         ' The resize handler is hooked before the first layout, and the first layout is done
         ' directly rather than waiting for a resize.
-        AddHandler locoFlowPanel1.SizeChanged, AddressOf OnPanelSizeChanged
+        AddHandler FlowPanel01.SizeChanged, AddressOf OnPanelSizeChanged
         LayoutTiles(sender, e)
         LogCore.FileLogWriter.WriteEntry(StringResources.LookupString(1433191611))
     End Sub
@@ -162,8 +118,8 @@ Partial Friend NotInheritable Class MainForm2
     ''' </summary>
     Private Sub LayoutTiles(sender As Object, e As EventArgs)
         Dim columns, i, tileHeight, tileWidth, visibleCount As Integer
-        Dim panelHeight As Integer = locoFlowPanel1.Height
-        Dim panelWidth As Integer = locoFlowPanel1.Width
+        Dim panelHeight As Integer = FlowPanel01.Height
+        Dim panelWidth As Integer = FlowPanel01.Width
         ' Both sizes are divisors below, so tile 0 must have a non-zero width and height.
         tileHeight = _slots(0).Height
         tileWidth = _slots(0).Width
@@ -178,14 +134,14 @@ Partial Friend NotInheritable Class MainForm2
         ' Controls(i) lines up with _slots(i) only while the panel holds just the tiles added in
         ' ApplyWindowSettings, in that order.
         For i = 1 To visibleCount - 1
-            locoFlowPanel1.Controls(i).Visible = True
+            FlowPanel01.Controls(i).Visible = True
         Next
         ' At least tile 0 is always left visible, even when the panel is narrower than one tile.
         If visibleCount = 0 Then
             visibleCount = 1
         End If
         For i = visibleCount To _currentIndex
-            locoFlowPanel1.Controls(i).Visible = False
+            FlowPanel01.Controls(i).Visible = False
         Next
     End Sub
 
@@ -194,7 +150,7 @@ Partial Friend NotInheritable Class MainForm2
         tile.SetTileType(tileType)
         tile.SetTileValue(tileValue)
         tile.Name = tileName
-        flowPanel2.Controls.Add(tile)
+        FlowPanel02.Controls.Add(tile)
     End Sub
 
     Private Sub OnFormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -205,13 +161,12 @@ Partial Friend NotInheritable Class MainForm2
         DeviceProtocol.BelrebexDevice.RemoveSessionHandler(AddressOf UpdateSyncEnabledSafe)
         DeviceProtocol.BelrebexDevice.RemoveVisibleChanged(AddressOf UpdateNetworkInfoSafe)
         DeviceProtocol.BelrebexDevice.RemoveResultHandler(AddressOf UpdateServiceEnabledSafe)
-        RemoveHandler locoVisibleTimer.Tick, AddressOf LayoutTiles
-        RemoveHandler locoFlowPanel1.SizeChanged, AddressOf OnPanelSizeChanged
+        RemoveHandler RefreshTimer.Tick, AddressOf LayoutTiles
+        RemoveHandler FlowPanel01.SizeChanged, AddressOf OnPanelSizeChanged
         ' The timer is stopped before the settings are logged, so no tick runs a layout while the
         ' form closes.
-        locoVisibleTimer.Stop()
-        locoVisibleTimer.Enabled = False
+        RefreshTimer.Stop()
+        RefreshTimer.Enabled = False
         LogSettings()
     End Sub
 End Class
-End Namespace

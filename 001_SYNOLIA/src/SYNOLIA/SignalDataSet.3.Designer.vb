@@ -450,12 +450,6 @@ Partial Public Class SignalDataSet
     Partial Public Class SoftSignalValuesDataTable
         Inherits Global.System.Data.TypedTableBase(Of SoftSignalValuesRow)
 
-        Private _idColumn As Global.System.Data.DataColumn
-
-        Private _stateColumn As Global.System.Data.DataColumn
-
-        Private _statusColumn As Global.System.Data.DataColumn
-
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
         Public Sub New()
