@@ -10,7 +10,8 @@ passed=0
 failed=0
 for tests in */tests/bin/Debug/*.Tests.dll; do
     log=$(mktemp)
-    (cd "$(dirname "$tests")" && timeout 1200 xvfb-run -a -s "-screen 0 1280x1024x24" \
+    home=$(mktemp -d)  # a fresh home folder: the program keeps its registry, profiles and documents there
+    (cd "$(dirname "$tests")" && HOME="$home" timeout 1200 xvfb-run -a -s "-screen 0 1280x1024x24" \
         mono "$runner" "$(basename "$tests")" -parallel none -noappdomain) 2>&1 | tee "$log"
     summary=$(grep -oE "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" "$log" | tail -1)
     if [ -z "$summary" ]; then
@@ -20,7 +21,7 @@ for tests in */tests/bin/Debug/*.Tests.dll; do
         passed=$((passed + total - fails - skipped))
         failed=$((failed + fails + errors))
     fi
-    rm -f "$log"
+    rm -rf "$log" "$home"
 done
 echo "$passed passed, $failed failed"
 [ "$failed" -eq 0 ]

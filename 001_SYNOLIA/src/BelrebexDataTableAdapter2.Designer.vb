@@ -125,6 +125,7 @@ Public NotInheritable Class BelrebexDataTableAdapter2
         Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
         Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@p1", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "AutoID", Global.System.Data.DataRowVersion.Current, Nothing))
         Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@p2", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "snID", Global.System.Data.DataRowVersion.Current, Nothing))
+        Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@TimeStamp", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "TimeStamp", Global.System.Data.DataRowVersion.Current, Nothing))
         Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@p3", Global.System.Data.SqlDbType.SmallInt, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "ControlUnit", Global.System.Data.DataRowVersion.Current, Nothing))
         Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@p4", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "Channel", Global.System.Data.DataRowVersion.Current, Nothing))
         Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@p5", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "Label", Global.System.Data.DataRowVersion.Current, Nothing))
@@ -135,6 +136,7 @@ Public NotInheritable Class BelrebexDataTableAdapter2
         Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
         Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@p1", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "AutoID", Global.System.Data.DataRowVersion.Current, Nothing))
         Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@p2", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "snID", Global.System.Data.DataRowVersion.Current, Nothing))
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@TimeStamp", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "TimeStamp", Global.System.Data.DataRowVersion.Current, Nothing))
         Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@p3", Global.System.Data.SqlDbType.SmallInt, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "ControlUnit", Global.System.Data.DataRowVersion.Current, Nothing))
         Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@p4", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "Channel", Global.System.Data.DataRowVersion.Current, Nothing))
         Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@p5", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "Label", Global.System.Data.DataRowVersion.Current, Nothing))
@@ -270,12 +272,12 @@ Public NotInheritable Class BelrebexDataTableAdapter2
     Public Function InsertRecord(ByVal AutoID As Integer, ByVal snID As Integer, ByVal ControlUnit As Short, ByVal Channel As Integer, ByVal Label As String) As Integer
         Me.GetAdapter.InsertCommand.Parameters(0).Value = CType(AutoID,Integer)
         Me.GetAdapter.InsertCommand.Parameters(1).Value = CType(snID,Integer)
-        Me.GetAdapter.InsertCommand.Parameters(2).Value = CType(ControlUnit,Short)
-        Me.GetAdapter.InsertCommand.Parameters(3).Value = CType(Channel,Integer)
+        Me.GetAdapter.InsertCommand.Parameters(3).Value = CType(ControlUnit,Short)
+        Me.GetAdapter.InsertCommand.Parameters(4).Value = CType(Channel,Integer)
         If (Label Is Nothing) Then
             Throw New Global.System.ArgumentNullException("Label")
         Else
-            Me.GetAdapter.InsertCommand.Parameters(4).Value = CType(Label,String)
+            Me.GetAdapter.InsertCommand.Parameters(5).Value = CType(Label,String)
         End If
         Dim previousConnectionState As Global.System.Data.ConnectionState = Me.GetAdapter.InsertCommand.Connection.State
         If ((Me.GetAdapter.InsertCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
@@ -299,14 +301,14 @@ Public NotInheritable Class BelrebexDataTableAdapter2
     Public Function UpdateRecord(ByVal AutoID As Integer, ByVal snID As Integer, ByVal ControlUnit As Short, ByVal Channel As Integer, ByVal Label As String, ByVal Original_AutoID As Integer) As Integer
         Me.GetAdapter.UpdateCommand.Parameters(0).Value = CType(AutoID,Integer)
         Me.GetAdapter.UpdateCommand.Parameters(1).Value = CType(snID,Integer)
-        Me.GetAdapter.UpdateCommand.Parameters(2).Value = CType(ControlUnit,Short)
-        Me.GetAdapter.UpdateCommand.Parameters(3).Value = CType(Channel,Integer)
+        Me.GetAdapter.UpdateCommand.Parameters(3).Value = CType(ControlUnit,Short)
+        Me.GetAdapter.UpdateCommand.Parameters(4).Value = CType(Channel,Integer)
         If (Label Is Nothing) Then
             Throw New Global.System.ArgumentNullException("Label")
         Else
-            Me.GetAdapter.UpdateCommand.Parameters(4).Value = CType(Label,String)
+            Me.GetAdapter.UpdateCommand.Parameters(5).Value = CType(Label,String)
         End If
-        Me.GetAdapter.UpdateCommand.Parameters(5).Value = CType(Original_AutoID,Integer)
+        Me.GetAdapter.UpdateCommand.Parameters(6).Value = CType(Original_AutoID,Integer)
         Dim previousConnectionState As Global.System.Data.ConnectionState = Me.GetAdapter.UpdateCommand.Connection.State
         If ((Me.GetAdapter.UpdateCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
                     <> Global.System.Data.ConnectionState.Open) Then
@@ -328,5 +330,19 @@ Public NotInheritable Class BelrebexDataTableAdapter2
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
     Public Function UpdateRecordSimple(ByVal snID As Integer, ByVal ControlUnit As Short, ByVal Channel As Integer, ByVal Label As String, ByVal Original_AutoID As Integer) As Integer
         Return Me.UpdateRecord(Original_AutoID, snID, ControlUnit, Channel, Label, Original_AutoID)
+    End Function
+    
+    Public ReadOnly Property Connection() As Global.System.Data.SqlServerCe.SqlCeConnection
+        Get
+            Return Me.GetConnection
+        End Get
+    End Property
+    
+    Public Function Fill(ByVal dataTable As Global.System.Data.DataTable) As Integer
+        Me.GetAdapter.SelectCommand = Me.GetCommands(0)
+        If (Me.GetClearBeforeFill = true) Then
+            dataTable.Clear
+        End If
+        Return Me.GetAdapter.Fill(dataTable)
     End Function
 End Class

@@ -6,7 +6,6 @@ Partial Public NotInheritable Class BitFlagEditor
         BELREBEX = BelrebexDevice
 
         AddHandler PageTree.AfterSelect, AddressOf OnTreeAfterSelect
-        AddHandler FirstRadio.CheckedChanged, AddressOf OnResetClick
         AddHandler SecondRadio.CheckedChanged, AddressOf OnResetClick
         AddHandler ShowManualButton.Click, AddressOf OpenLinkClick
 

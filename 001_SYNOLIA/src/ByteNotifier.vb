@@ -28,4 +28,15 @@ Public NotInheritable Class ByteNotifier
     Public Sub RaiseChanged(ByVal voiceIndex As Byte)
         RaiseEvent ChangeVoiceTo(voiceIndex)
     End Sub
+
+    ''' <summary>
+    ''' The signal monitor's names for RaiseReceived and RaiseSent.
+    ''' </summary>
+    Public Sub SetFirstReading(ByVal pressedKey As Byte)
+        RaiseReceived(pressedKey)
+    End Sub
+
+    Public Sub SetSecondReading(ByVal pressedKey As Byte)
+        RaiseSent(pressedKey)
+    End Sub
 End Class

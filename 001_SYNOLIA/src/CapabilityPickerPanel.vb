@@ -84,6 +84,7 @@ Partial Public NotInheritable Class CapabilityPickerPanel
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        WireHandlers()
     End Sub
 
     'UserControl overrides dispose to clean up the component list.

@@ -67,5 +67,5 @@ Partial Public NotInheritable Class ChannelConfigPanel
     Friend WithEvents _belrebexDataDataSet As SYNOLIA.BELREBEXDataDataSet
     Friend WithEvents _locoDecoderBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents _locoDecoderAdapter As LocoDecoderAdapter
-    Friend WithEvents _belrebexDataAdapterManager As TableAdapterManager3
+'    Friend WithEvents _belrebexDataAdapterManager As TableAdapterManager3
 End Class

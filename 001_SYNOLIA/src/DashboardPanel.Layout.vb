@@ -446,8 +446,7 @@ Partial Friend NotInheritable Class DashboardPanel
         'data: the loco's user rows (labels, pictures) read by RefreshChannel
         '
         Me.BELREBEXDataDataSet.DataSetName = "BELREBEXDataDataSet"
-        Me.LocoUserDataBindingSource.DataMember = "LocoUserData"
-        Me.LocoUserDataBindingSource.DataSource = Me.BELREBEXDataDataSet
+        Me.LocoUserDataBindingSource.DataSource = Me.BELREBEXDataDataSet.GetSettingsTable()
         Me.Timer1.Interval = 300
         Me.SpeedUpTimer.Interval = 500
         Me.SpeedDownTimer.Interval = 500

@@ -2465,6 +2465,22 @@ Module DecoderDataSetModule
             DecoderTableBindingSource.Sort = StringResources.LookupString(1433147358)
         End Sub
 
+        Public Function IsAvailable() As Boolean
+            Return EnsureDatabaseFiles()
+        End Function
+
+        Public Sub Initialize()
+            LoadDecoderDataSet()
+        End Sub
+
+        Public Sub Save()
+            RaiseDataChanged()
+        End Sub
+
+        Public Sub SaveChanges()
+            RaiseDataChanged()
+        End Sub
+
         Public Shared Sub AddDataChanged(ByVal handler As DataChangedHandler)
             AddHandler DataChanged, handler
         End Sub

@@ -5,7 +5,7 @@ Imports System.IO
 
 Partial Friend Module DeviceProtocol
 
-    Partial Friend NotInheritable Class ChannelController
+    Partial Friend NotInheritable Class ClientSession
 
         Friend Structure ChannelState
             Public [Type] As Byte

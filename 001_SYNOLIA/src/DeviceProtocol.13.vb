@@ -146,7 +146,17 @@ Partial Module DeviceProtocol
         Private _frameHandlers As ChangeCallback
         Private _statusHandlers As StatusHandler
         Public MustOverride Function GetBaudRates() As Object()
-        Public MustOverride Sub WriteValue(ByVal index As Byte, ByVal value As Byte, Optional ByVal channel As Byte = CByte(0))
+        Public Overridable Sub WriteValue(ByVal index As Byte, ByVal value As Byte, Optional ByVal channel As Byte = CByte(0))
+            __n773633e284780ee19adee8cc(index, value, channel)
+        End Sub
+
+        ''' <summary>
+        ''' WriteValue under its hidden name; some drivers override this one instead. A driver
+        ''' overrides one of the two.
+        ''' </summary>
+        Public Overridable Sub __n773633e284780ee19adee8cc(ByVal index As Byte, ByVal value As Byte, Optional ByVal channel As Byte = CByte(0))
+            WriteValue(index, value, channel)
+        End Sub
 
         Public Delegate Sub StatusHandler(ByVal state As Byte)
         Public Delegate Sub ChangeCallback(ByVal index As Byte, ByVal value As Byte, ByVal channel As Byte)

@@ -42,7 +42,7 @@ Partial Friend Module DeviceProtocol
                     ComPort.RtsEnable = True
                     ComPort.DtrEnable = True
                     ComPort.DiscardNull = False
-                    ComPort.ReceivedBytesThreshold = 1
+                    ' ReceivedBytesThreshold stays at its default, 1: Mono's SerialPort does not implement the setter.
                     _channelCount = CInt(_settings.GetSettingValue(StringResources.LookupString(1433204354), StringResources.LookupString(1433146302)))
                     ' Base gap in ms from the baud rate: at 9600 baud, 9600 / 8 = 1200 and 40000 /
                     ' 1200 = 33.3, rounded up to 34. Multi-channel mode adds the configured extra;

@@ -29,7 +29,7 @@ Partial Module DeviceProtocol
                     GetComPort().RtsEnable = True
                     GetComPort().DtrEnable = True
                     GetComPort().DiscardNull = False
-                    GetComPort().ReceivedBytesThreshold = 1
+                    ' ReceivedBytesThreshold stays at its default, 1: Mono's SerialPort does not implement the setter.
                     ' Slots 0 to 9999 match the range ComputeAddress returns, so _pageSlots must
                     ' hold at least 10000 entries.
                     For index = 0 To 9999

@@ -45,8 +45,8 @@ Partial Friend Module DeviceProtocol
                             ' controllers.
                             SyncLock _clients.SyncRoot
                                 If _clients.Count < 10 Then
-                                    index = _clients.Add(New ChannelController(client))
-                                    CType(_clients(index), ChannelController).fdf()
+                                    index = _clients.Add(New ClientSession(client))
+                                    CType(_clients(index), ClientSession).InitializeTables()
                                 Else
                                     LogCore.FileLogWriter.WriteEntry(StringResources.LookupString(1433253552) & CType(client.Client.RemoteEndPoint, IPEndPoint).Address.ToString() & StringResources.LookupString(1433185224) & CType(client.Client.RemoteEndPoint, IPEndPoint).Port.ToString() & StringResources.LookupString(1433253521))
                                     ' Over the limit, the connection is logged and closed without
@@ -65,7 +65,7 @@ Partial Friend Module DeviceProtocol
                 _accepting = False
                 _acceptThread.Join()
                 For Each item As Object In _clients
-                    CType(item, ChannelController).fdh()
+                    CType(item, ClientSession).Stop5()
                 Next
             Catch ex As Exception
                 ' Any failure while starting or listening is logged, clears the running flag and
@@ -88,7 +88,7 @@ Partial Friend Module DeviceProtocol
                     ' removed.
                     For index = _clients.Count - 1 To 0 Step -1
                         client = _clients(index)
-                        If Not CType(client, ChannelController).fdi() Then
+                        If Not CType(client, ClientSession).IsWorkerAlive() Then
                             _clients.Remove(client)
                         End If
                     Next
@@ -380,7 +380,7 @@ Partial Friend Module DeviceProtocol
             _frameLog.LogReceivedText(StringResources.LookupString(1433241331))
         End Sub
 
-        Public Overrides Sub __n773633e284780ee19adee8cc(ByVal address As Byte, ByVal value As Byte, ByVal channel As Byte)
+        Public Overrides Sub __n773633e284780ee19adee8cc(ByVal address As Byte, ByVal value As Byte, Optional ByVal channel As Byte = 0)
             Dim packet As CommandPacket
             ' Only changed values are queued. The address becomes the command byte, so addresses
             ' 112 to 114 are sent without the 128 offset.

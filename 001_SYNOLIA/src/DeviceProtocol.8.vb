@@ -1,8 +1,6 @@
 Partial Friend Module DeviceProtocol
 #Region " Mth2PrsBfrPrfSpdSts "
 	Partial Friend NotInheritable Class DelayedCounter
-		Private WithEvents DelayTimer As System.Timers.Timer
-		Private WithEvents RepeatTimer As System.Timers.Timer
 		''' <summary>
 		''' The timers are disposed here, so nothing that starts a timer can be used afterwards.
 		''' </summary>

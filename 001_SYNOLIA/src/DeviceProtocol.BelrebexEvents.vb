@@ -9,6 +9,37 @@ Partial Friend Module DeviceProtocol
     ''' </summary>
     Partial Friend NotInheritable Class BelrebexDevice
 
+        ''' <summary>
+        ''' Level, Title and Group are Status, Message and Value under the names of
+        ''' GetLevel / GetTitle / GetGroup (FillSnapshot fills them that way).
+        ''' </summary>
+        Partial Public Structure ChannelUpdate
+            Public Property Level As Integer
+                Get
+                    Return Status
+                End Get
+                Set(ByVal value As Integer)
+                    Status = value
+                End Set
+            End Property
+            Public Property Title As String
+                Get
+                    Return Message
+                End Get
+                Set(ByVal value As String)
+                    Message = value
+                End Set
+            End Property
+            Public Property Group As Integer
+                Get
+                    Return Value
+                End Get
+                Set(ByVal value As Integer)
+                    Me.Value = value
+                End Set
+            End Property
+        End Structure
+
         Public Shared Custom Event Refreshed As ChannelState
             AddHandler(ByVal value As ChannelState)
                 AddRefreshed(value)

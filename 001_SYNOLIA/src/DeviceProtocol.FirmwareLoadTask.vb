@@ -98,7 +98,6 @@ Partial Module DeviceProtocol
                 _comPort.Parity = IO.Ports.Parity.None
                 _comPort.DataBits = 8
                 _comPort.StopBits = IO.Ports.StopBits.One
-                _comPort.ReceivedBytesThreshold = 1
                 Label = _comPort.PortName & " (" & CStr(_comPort.BaudRate) & ")"
                 _logger.LogFrameText(Label)
                 _comPort.Open()

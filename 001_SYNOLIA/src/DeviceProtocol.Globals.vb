@@ -397,6 +397,14 @@ Partial Friend Module DeviceProtocol
             Return True
         End Function
 
+        ''' <summary>
+        ''' Writes back what ecz read that can be written: the name into SX2 parameters 120 to
+        ''' 139.
+        ''' </summary>
+        Public Function WriteRegisters(ByRef entry As ProbeResult, ByVal retries As Integer) As Boolean
+            Return Logger.OnNameReport(ProgCap.SX2_PARAM, 120, 139, If(entry.Message, String.Empty))
+        End Function
+
     End Class
 
     ''' <summary>

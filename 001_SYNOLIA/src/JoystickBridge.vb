@@ -474,7 +474,7 @@ Friend Module JoystickBridge
 
             Exit Sub
         End Sub
-        Private Sub OnEventJe() Handles BELREBEX.EventHandlerJe
+        Private Sub OnEventJe() Handles BELREBEX.RefreshDone
             RefreshSlots()
 
             Exit Sub

@@ -19,7 +19,7 @@ Friend Class KsxControl
         Size = New System.Drawing.Size(150, 53)
     End Sub
 
-    Private Sub (ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub Control_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         DeviceProtocol.BelrebexDevice.AddCountHandler(AddressOf OnRunningChanged)
         ShowState()
     End Sub

@@ -56,4 +56,13 @@ Friend NotInheritable Class LatchCheckButton
         End If
     End Sub
 
+    ''' <summary>
+    ''' Mouse down and up settle Checked; the click that follows them must not flip it once more.
+    ''' </summary>
+    Protected Overrides Sub OnClick(ByVal e As System.EventArgs)
+        Dim settled As Boolean = Me.Checked
+        MyBase.OnClick(e)
+        Me.Checked = settled
+    End Sub
+
 End Class

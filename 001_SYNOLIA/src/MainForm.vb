@@ -644,7 +644,7 @@ Partial Friend NotInheritable Class MainForm
         RegKEY = Registry.CurrentUser.CreateSubKey(StringResources.LookupString(1433204867))
         ' The option is stored as the string form of Checked in the per-user key. InitCompleted
         ' reads the same value back.
-        RegKEY.SetValue(StringResources.LookupString(1433255726), CStr(MinimiertStartenToolStripMenuItem.Checked))
+        RegKEY.SetValue(StringResources.LookupString(1433255726), If(MinimiertStartenToolStripMenuItem.Checked, "1", "0"))
         RegKEY.Close()
 
     End Sub
@@ -673,7 +673,7 @@ Partial Friend NotInheritable Class MainForm
 
     Private Sub AusblendenWennMinimiertToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AusblendenWennMinimiertToolStripMenuItem.Click
         RegKEY = Registry.CurrentUser.CreateSubKey(StringResources.LookupString(1433204867))
-        RegKEY.SetValue(StringResources.LookupString(1433255753), CStr(AusblendenWennMinimiertToolStripMenuItem.Checked))
+        RegKEY.SetValue(StringResources.LookupString(1433255753), If(AusblendenWennMinimiertToolStripMenuItem.Checked, "1", "0"))
         RegKEY.Close()
         If AusblendenWennMinimiertToolStripMenuItem.Checked Then
             If MainWindow.WindowState = FormWindowState.Minimized Then

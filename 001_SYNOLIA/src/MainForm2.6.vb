@@ -69,6 +69,8 @@ Partial Friend NotInheritable Class MainForm2
         AddHandler MenuItem05.Click, AddressOf OnExitClick
         ' Navigator: the pages F1-F5 and the collapse button of the left panel
         AddHandler OutlookBar.SelectionChanged, AddressOf OnOutlookBarSelectionChanged
+        ' Both halves of the collapse are joined here, before ShowMainView may click the button.
+        AddHandler ButtonSpecAny.Click, AddressOf HandleToggleSystemPanel
         AddHandler ButtonSpecAny.Click, AddressOf OnNavigatorToggled
         AddHandler RefreshTimer.Tick, AddressOf LayoutTiles
     End Sub
@@ -265,6 +267,10 @@ Partial Friend NotInheritable Class MainForm2
     Friend Function GetViewHost() As DecoderManagerControl
         Return ViewHost
     End Function
+    ''' <summary>The window's own settings store, read by ApplyWindowSettings.</summary>
+    Private Function SettingsStore() As DecoderDataSetModule.SettingsStore
+        Return _controlLink
+    End Function
     Friend Function StatusIndicator() As DeviceTestPanel
         Return ManagerComponent
     End Function
@@ -293,12 +299,6 @@ Friend Module MainForm2DeviceNames
     End Function
     <System.Runtime.CompilerServices.Extension()> Friend Sub ReloadList(ByVal device As DeviceProtocol.BelrebexDevice)
         device.Refresh()
-    End Sub
-    <System.Runtime.CompilerServices.Extension()> Friend Function IsEnabled(ByVal unit As DeviceProtocol.ControlGroup) As Boolean
-        Return unit.GetStoredFlag()
-    End Function
-    <System.Runtime.CompilerServices.Extension()> Friend Sub SetEnabled(ByVal unit As DeviceProtocol.ControlGroup, ByVal value As Boolean)
-        unit.SetStoredFlag(value)
     End Sub
     <System.Runtime.CompilerServices.Extension()> Friend Sub Activate(ByVal unit As DeviceProtocol.ControlGroup, ByVal delay As Integer)
         unit.StartPollAfterDelay(delay)

@@ -176,8 +176,8 @@ Partial Public NotInheritable Class ProgramControl2
         'SimpleTypeComboBox
         '
         Me.SimpleTypeComboBox.DataSource = Me.SimpleProgTypesBindingSource
-        Me.SimpleTypeComboBox.DisplayMember = "Name"
-        Me.SimpleTypeComboBox.ValueMember = "ID"
+        Me.SimpleTypeComboBox.DisplayMember = Me.SignalDataSet.GetSimpleProgTypesTable().GetNameColumn().ColumnName
+        Me.SimpleTypeComboBox.ValueMember = Me.SignalDataSet.GetSimpleProgTypesTable().GetIdColumn().ColumnName
         Me.SimpleTypeComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.SimpleTypeComboBox.Location = New System.Drawing.Point(90, 62)
         Me.SimpleTypeComboBox.Name = "SimpleTypeComboBox"

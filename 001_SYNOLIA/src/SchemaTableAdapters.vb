@@ -17,6 +17,7 @@ Public MustInherit Class SchemaTableAdapter
     Private ReadOnly _sourceColumns As String()
     Private ReadOnly _keyCount As Integer
     Private ReadOnly _belrebexData As Boolean
+    Private _lastTable As DataTable
 
     ''' <param name="sourceTable">table of the schema script</param>
     ''' <param name="keyCount">the first keyCount columns form the key that UPDATE and DELETE use</param>
@@ -76,13 +77,13 @@ Public MustInherit Class SchemaTableAdapter
     Protected MustOverride Function TableOf(ByVal dataSet As DataSet) As DataTable
 
     ''' <summary>The names of the typed table's columns, by position, for the script's columns.</summary>
-    Private Function TargetColumns(ByVal dataTable As DataTable) As String()
-        Dim names(_sourceColumns.Length - 1) As String
-        For i As Integer = 0 To _sourceColumns.Length - 1
+    Private Shared Function TargetColumns(ByVal dataTable As DataTable, ByVal source As String()) As String()
+        Dim names(source.Length - 1) As String
+        For i As Integer = 0 To source.Length - 1
             If i < dataTable.Columns.Count Then
                 names(i) = dataTable.Columns(i).ColumnName
             Else
-                names(i) = _sourceColumns(i)
+                names(i) = source(i)
             End If
         Next
         Return names
@@ -105,34 +106,65 @@ Public MustInherit Class SchemaTableAdapter
         Return p
     End Function
 
-    ''' <summary>SELECT, INSERT, UPDATE and DELETE on the script's table, for one typed table.</summary>
+    ''' <summary>
+    ''' SELECT, INSERT, UPDATE and DELETE on the script's table, for one typed table. An adapter made
+    ''' without a table or columns works on the table of the filled data table's name, with its
+    ''' columns (all of them when it has none yet) and its primary key (else its first column) as
+    ''' the key.
+    ''' </summary>
     Protected Function BuildAdapter(ByVal dataTable As DataTable) As SqlCeDataAdapter
-        Dim target As String() = TargetColumns(dataTable)
+        Dim sourceTable As String = _sourceTable
+        If sourceTable Is Nothing Then
+            sourceTable = dataTable.TableName
+        End If
+        Dim source As String() = _sourceColumns
+        Dim keys As New List(Of Integer)
+        For i As Integer = 0 To Math.Min(_keyCount, source.Length) - 1
+            keys.Add(i)
+        Next
+        If source.Length = 0 Then
+            Dim names As New List(Of String)
+            For Each column As DataColumn In dataTable.Columns
+                names.Add(column.ColumnName)
+            Next
+            source = names.ToArray()
+            For Each column As DataColumn In dataTable.PrimaryKey
+                keys.Add(column.Ordinal)
+            Next
+            If keys.Count = 0 AndAlso source.Length > 0 Then
+                keys.Add(0)
+            End If
+        End If
+        Dim target As String() = TargetColumns(dataTable, source)
         Dim adapter As New SqlCeDataAdapter()
         Dim selectList As New List(Of String)
         Dim insertList As New List(Of String)
         Dim valueList As New List(Of String)
         Dim setList As New List(Of String)
         Dim whereList As New List(Of String)
-        For i As Integer = 0 To _sourceColumns.Length - 1
-            selectList.Add("[" & _sourceColumns(i) & "] AS [" & target(i) & "]")
-            insertList.Add("[" & _sourceColumns(i) & "]")
+        For i As Integer = 0 To source.Length - 1
+            selectList.Add("[" & source(i) & "] AS [" & target(i) & "]")
+            insertList.Add("[" & source(i) & "]")
             valueList.Add("@p" & i)
-            setList.Add("[" & _sourceColumns(i) & "] = @p" & i)
-            If i < _keyCount Then
-                whereList.Add("[" & _sourceColumns(i) & "] = @k" & i)
-            End If
+            setList.Add("[" & source(i) & "] = @p" & i)
         Next
+        For Each i As Integer In keys
+            whereList.Add("[" & source(i) & "] = @k" & i)
+        Next
+        If source.Length = 0 Then
+            adapter.SelectCommand = NewCommand("SELECT * FROM [" & sourceTable & "]")
+            Return adapter
+        End If
         Dim where As String = String.Join(" AND ", whereList.ToArray())
-        adapter.SelectCommand = NewCommand("SELECT " & String.Join(", ", selectList.ToArray()) & " FROM [" & _sourceTable & "]")
-        adapter.InsertCommand = NewCommand("INSERT INTO [" & _sourceTable & "] (" & String.Join(", ", insertList.ToArray()) & ") VALUES (" & String.Join(", ", valueList.ToArray()) & ")")
-        adapter.UpdateCommand = NewCommand("UPDATE [" & _sourceTable & "] SET " & String.Join(", ", setList.ToArray()) & " WHERE " & where)
-        adapter.DeleteCommand = NewCommand("DELETE FROM [" & _sourceTable & "] WHERE " & where)
-        For i As Integer = 0 To _sourceColumns.Length - 1
+        adapter.SelectCommand = NewCommand("SELECT " & String.Join(", ", selectList.ToArray()) & " FROM [" & sourceTable & "]")
+        adapter.InsertCommand = NewCommand("INSERT INTO [" & sourceTable & "] (" & String.Join(", ", insertList.ToArray()) & ") VALUES (" & String.Join(", ", valueList.ToArray()) & ")")
+        adapter.UpdateCommand = NewCommand("UPDATE [" & sourceTable & "] SET " & String.Join(", ", setList.ToArray()) & " WHERE " & where)
+        adapter.DeleteCommand = NewCommand("DELETE FROM [" & sourceTable & "] WHERE " & where)
+        For i As Integer = 0 To source.Length - 1
             adapter.InsertCommand.Parameters.Add(NewParameter("@p" & i, target(i), DataRowVersion.Current))
             adapter.UpdateCommand.Parameters.Add(NewParameter("@p" & i, target(i), DataRowVersion.Current))
         Next
-        For i As Integer = 0 To _keyCount - 1
+        For Each i As Integer In keys
             adapter.UpdateCommand.Parameters.Add(NewParameter("@k" & i, target(i), DataRowVersion.Original))
             adapter.DeleteCommand.Parameters.Add(NewParameter("@k" & i, target(i), DataRowVersion.Original))
         Next
@@ -140,6 +172,7 @@ Public MustInherit Class SchemaTableAdapter
     End Function
 
     Public Overridable Function Fill(ByVal dataTable As DataTable) As Integer
+        _lastTable = dataTable
         If _clearBeforeFill Then
             dataTable.Clear()
         End If
@@ -152,6 +185,28 @@ Public MustInherit Class SchemaTableAdapter
 
     Public Function Update(ByVal dataSet As DataSet) As Integer
         Return Me.Update(TableOf(dataSet))
+    End Function
+
+    ''' <summary>Reads the table that this adapter filled last again, over the given connection.</summary>
+    Public Function RefillOver(ByVal connection As SqlCeConnection) As Integer
+        If connection IsNot Nothing Then
+            Me.Connection = connection
+        End If
+        If _lastTable Is Nothing Then
+            Return 0
+        End If
+        Return Me.Fill(_lastTable)
+    End Function
+
+    ''' <summary>Writes the table that this adapter filled last, over the given connection.</summary>
+    Public Function UpdateOver(ByVal connection As SqlCeConnection) As Integer
+        If connection IsNot Nothing Then
+            Me.Connection = connection
+        End If
+        If _lastTable Is Nothing Then
+            Return 0
+        End If
+        Return Me.Update(_lastTable)
     End Function
 
     Public Function Update(ByVal dataRows() As DataRow) As Integer
@@ -420,4 +475,491 @@ Public Class TableAdapterManager
         End If
         Return 0
     End Function
+End Class
+
+''' <summary>
+''' An adapter of BELREBEXData.sdf for the tables of BELREBEXDataDataSet whose columns the files do
+''' not show: it works on the table of the filled data table's name (SELECT *), and saves through
+''' that table's columns with the first one as the key.
+''' </summary>
+Public Class BelrebexNamedTableAdapter
+    Inherits SchemaTableAdapter
+
+    Private ReadOnly _dataSetTable As String
+
+    Public Sub New(ByVal dataSetTable As String)
+        MyBase.New(Nothing, 1, True)
+        _dataSetTable = dataSetTable
+    End Sub
+
+    ''' <summary>An adapter on the script's table of that name, with these columns and key.</summary>
+    Public Sub New(ByVal dataSetTable As String, ByVal keyCount As Integer, ByVal ParamArray sourceColumns As String())
+        MyBase.New(dataSetTable, keyCount, True, sourceColumns)
+        _dataSetTable = dataSetTable
+    End Sub
+
+    Protected Overrides Function TableOf(ByVal dataSet As DataSet) As DataTable
+        Return dataSet.Tables(_dataSetTable)
+    End Function
+
+    Public Function GetData() As SYNOLIA.BELREBEXDataDataSet.BelrebexTable
+        Dim table As New SYNOLIA.BELREBEXDataDataSet.BelrebexTable()
+        table.TableName = _dataSetTable
+        Me.Fill(table)
+        Return table
+    End Function
+
+    Public Function Save(ByVal dataTable As DataTable) As Integer
+        Return Me.Update(dataTable)
+    End Function
+
+    Public Function UpdateTable(ByVal dataTable As DataTable) As Integer
+        Return Me.Update(dataTable)
+    End Function
+End Class
+
+Public Class SwitchBoardTableAdapter
+    Inherits BelrebexNamedTableAdapter
+
+    Public Sub New()
+        MyBase.New("SwitchBoard", 2, "Source", "Destination")
+    End Sub
+End Class
+
+Public Class BusMapperAdapter
+    Inherits BelrebexNamedTableAdapter
+
+    Public Sub New()
+        MyBase.New("BusMapper")
+    End Sub
+End Class
+
+Public Class LocoDecoderAdapter
+    Inherits BelrebexNamedTableAdapter
+
+    Public Sub New()
+        MyBase.New("LocoDecoder")
+    End Sub
+
+    Friend Function bao() As SqlCeConnection
+        Return Me.Connection
+    End Function
+
+    Public Function DBSelect(ByVal dataTable As DataTable) As Integer
+        Return Me.Fill(dataTable)
+    End Function
+
+    Public Function DBUpdate(ByVal dataTable As DataTable) As Integer
+        Return Me.Update(dataTable)
+    End Function
+
+    Public Function DBSelect(ByVal connection As SqlCeConnection) As Integer
+        Return Me.RefillOver(connection)
+    End Function
+
+    Public Function DBUpdate(ByVal connection As SqlCeConnection) As Integer
+        Return Me.UpdateOver(connection)
+    End Function
+
+    Public Function __ne248176b7034a9362d75b6cf(ByVal dataTable As DataTable) As Integer
+        Return Me.Fill(dataTable)
+    End Function
+
+    Public Function __n46f2cf38e9919ec42bbf672f(ByVal dataTable As DataTable) As Integer
+        Return Me.Update(dataTable)
+    End Function
+
+    ''' <summary>Fills the table with the rows whose first column holds the loco id.</summary>
+    Public Function FillByLocoId(ByVal dataTable As DataTable, ByVal locoId As Integer) As Integer
+        Me.Fill(dataTable)
+        If dataTable.Columns.Count > 0 Then
+            For Each row As DataRow In dataTable.Select()
+                If Not (Convert.ToString(row(0)) = CStr(locoId)) Then
+                    dataTable.Rows.Remove(row)
+                End If
+            Next
+        End If
+        Return dataTable.Rows.Count
+    End Function
+End Class
+
+Public Class LocoValueAdapter
+    Inherits BelrebexNamedTableAdapter
+
+    Public Sub New()
+        MyBase.New("LocoValue")
+    End Sub
+
+    Friend Function cbg() As SqlCeConnection
+        Return Me.Connection
+    End Function
+
+    Public Function DBSelect(ByVal dataTable As DataTable) As Integer
+        Return Me.Fill(dataTable)
+    End Function
+
+    Public Function DBUpdate(ByVal dataTable As DataTable) As Integer
+        Return Me.Update(dataTable)
+    End Function
+
+    Public Function DBSelect(ByVal connection As SqlCeConnection) As Integer
+        Return Me.RefillOver(connection)
+    End Function
+
+    Public Function DBUpdate(ByVal connection As SqlCeConnection) As Integer
+        Return Me.UpdateOver(connection)
+    End Function
+
+    Public Function __nf1d8fb25f9af4d1ca9af8999(ByVal dataTable As DataTable) As Integer
+        Return Me.Fill(dataTable)
+    End Function
+End Class
+
+''' <summary>The adapter of the OPMODENames table (and of any other table it is given).</summary>
+Public Class DataAdapterHost
+    Inherits BelrebexNamedTableAdapter
+
+    Public Sub New()
+        MyBase.New("OPMODENames")
+    End Sub
+
+    Friend Function gdz() As SqlCeConnection
+        Return Me.Connection
+    End Function
+
+    Public Function __n6ac6c716f2e4ddd12384afe6(ByVal dataTable As DataTable) As Integer
+        Return Me.Fill(dataTable)
+    End Function
+End Class
+
+Public Class LocoUserDataTableAdapter
+    Inherits SchemaTableAdapter
+
+    Public Sub New()
+        MyBase.New("LocoUserData", 2, True, "ID_LOCO", "OBJ_NAME", "VALUE")
+    End Sub
+
+    Protected Overrides Function TableOf(ByVal dataSet As DataSet) As DataTable
+        Return dataSet.Tables("LocoUserData")
+    End Function
+
+    Public Function S_Select(ByVal dataTable As DataTable) As Integer
+        Return Me.Fill(dataTable)
+    End Function
+
+    Public Function S_Update(ByVal dataTable As DataTable) As Integer
+        Return Me.Update(dataTable)
+    End Function
+
+    Public Function S_Select(ByVal connection As SqlCeConnection) As Integer
+        Return Me.RefillOver(connection)
+    End Function
+
+    Public Function S_Update(ByVal connection As SqlCeConnection) As Integer
+        Return Me.UpdateOver(connection)
+    End Function
+
+    Public Function __nd4a9b18a60aca9e5bfc7ff10(ByVal dataTable As DataTable) As Integer
+        Return Me.Update(dataTable)
+    End Function
+
+    ''' <summary>The rows of LocoUserData, read afresh.</summary>
+    Public Function GetLocoUserDataRowList() As List(Of DataRow)
+        Dim table As New SYNOLIA.BELREBEXDataDataSet.BelrebexTable("LocoUserData", "ID_LOCO", GetType(Integer), "OBJ_NAME", GetType(String), "VALUE", GetType(String))
+        Me.Fill(table)
+        Dim rows As New List(Of DataRow)
+        For Each row As DataRow In table.Rows
+            rows.Add(row)
+        Next
+        Return rows
+    End Function
+End Class
+
+''' <summary>Saves the tables of a BELREBEXDataDataSet through the adapters it is given.</summary>
+Public Class TableAdapterManager3
+    Inherits Global.System.ComponentModel.Component
+
+    Public Enum AdapterUpdateOrder
+        InsertUpdateDelete = 0
+        UpdateInsertDelete = 1
+    End Enum
+
+    Public Property UpdateOrder As AdapterUpdateOrder
+    Public Property BackupDataSetBeforeUpdate As Boolean
+    Public Property BusMapperTableAdapter As BusMapperAdapter
+    Public Property SwitchBoardTableAdapter As SwitchBoardTableAdapter
+    Public Property LocoDecoderTableAdapter As LocoDecoderAdapter
+    Public Property LocoValueTableAdapter As LocoValueAdapter
+    Public Property LocoUserDataTableAdapter As LocoUserDataTableAdapter
+    Public Property OPMODENamesTableAdapter As DataAdapterHost
+    Public Property UserTableAdapter As Object
+    Public Property CalibrationTableAdapter As Object
+    Public Property ChannelTableAdapter As Object
+    Public Property ConfigTableAdapter As Object
+    Public Property DeviceTableAdapter As Object
+    Public Property HotKeyTableAdapter As Object
+    Public Property LimitTableAdapter As Object
+    Public Property MovementTableAdapter As Object
+    Public Property RecipeTableAdapter As Object
+    Public Property SettingsTableAdapter As Object
+    Public Property SignalTableAdapter As Object
+    Public Property LocationTableAdapter As Object
+    Public Property SourceTableAdapter As Object
+
+    Public Sub SetBackupDataSetBeforeUpdate(ByVal value As Boolean)
+        BackupDataSetBeforeUpdate = value
+    End Sub
+
+    ''' <summary>The connection of the loco decoder adapter (Nothing while none is set).</summary>
+    Public Function MainConnection() As SqlCeConnection
+        If LocoDecoderTableAdapter Is Nothing Then
+            Return Nothing
+        End If
+        Return LocoDecoderTableAdapter.Connection
+    End Function
+
+    ''' <summary>The connection of the loco user data adapter (Nothing while none is set).</summary>
+    Public Function ModelConnection() As SqlCeConnection
+        If LocoUserDataTableAdapter Is Nothing Then
+            Return Nothing
+        End If
+        Return LocoUserDataTableAdapter.Connection
+    End Function
+
+    ''' <summary>The connection of the loco value adapter (Nothing while none is set).</summary>
+    Public Function ColorConnection() As SqlCeConnection
+        If LocoValueTableAdapter Is Nothing Then
+            Return Nothing
+        End If
+        Return LocoValueTableAdapter.Connection
+    End Function
+
+    Public Sub SetUpdateOrder(ByVal value As AdapterUpdateOrder)
+        UpdateOrder = value
+    End Sub
+
+    Public Sub SetLocoDecoderAdapter(ByVal value As LocoDecoderAdapter)
+        LocoDecoderTableAdapter = value
+    End Sub
+    Public Property TableAdapter1 As Object
+    Public Property TableAdapter2 As Object
+    Public Property TableAdapter3 As Object
+    Public Property TableAdapter4 As Object
+    Public Property TableAdapter5 As Object
+    Public Property TableAdapter6 As Object
+    Public Property TableAdapter7 As Object
+    Public Property TableAdapter8 As Object
+    Public Property TableAdapter9 As Object
+    Public Property TableAdapter10 As Object
+    Public Property TableAdapter11 As Object
+    Public Property TableAdapter12 As Object
+    Public Property TableAdapter13 As Object
+
+    Public Sub SetTableAdapter1(ByVal value As Object)
+        TableAdapter1 = value
+    End Sub
+
+    Public Sub SetTableAdapter2(ByVal value As Object)
+        TableAdapter2 = value
+    End Sub
+
+    Public Sub SetTableAdapter3(ByVal value As Object)
+        TableAdapter3 = value
+    End Sub
+
+    Public Sub SetTableAdapter4(ByVal value As Object)
+        TableAdapter4 = value
+    End Sub
+
+    Public Sub SetTableAdapter5(ByVal value As Object)
+        TableAdapter5 = value
+    End Sub
+
+    Public Sub SetTableAdapter6(ByVal value As Object)
+        TableAdapter6 = value
+    End Sub
+
+    Public Sub SetTableAdapter7(ByVal value As Object)
+        TableAdapter7 = value
+    End Sub
+
+    Public Sub SetTableAdapter8(ByVal value As Object)
+        TableAdapter8 = value
+    End Sub
+
+    Public Sub SetTableAdapter9(ByVal value As Object)
+        TableAdapter9 = value
+    End Sub
+
+    Public Sub SetTableAdapter10(ByVal value As Object)
+        TableAdapter10 = value
+    End Sub
+
+    Public Sub SetTableAdapter11(ByVal value As Object)
+        TableAdapter11 = value
+    End Sub
+
+    Public Sub SetTableAdapter12(ByVal value As Object)
+        TableAdapter12 = value
+    End Sub
+
+    Public Sub SetTableAdapter13(ByVal value As Object)
+        TableAdapter13 = value
+    End Sub
+
+    ''' <summary>Writes the changes of every table that has an adapter here; returns the rows written.</summary>
+    Public Function UpdateAll(ByVal dataSet As SYNOLIA.BELREBEXDataDataSet) As Integer
+        If dataSet Is Nothing Then
+            Throw New ArgumentNullException("dataSet")
+        End If
+        If Not dataSet.HasChanges() Then
+            Return 0
+        End If
+        Dim count As Integer = 0
+        For Each adapter As SchemaTableAdapter In New SchemaTableAdapter() {OPMODENamesTableAdapter, LocoDecoderTableAdapter, LocoValueTableAdapter, LocoUserDataTableAdapter, SwitchBoardTableAdapter, BusMapperTableAdapter}
+            If adapter IsNot Nothing Then
+                count += adapter.Update(CType(dataSet, DataSet))
+            End If
+        Next
+        Return count
+    End Function
+
+    Public Function SaveData(ByVal dataSet As SYNOLIA.BELREBEXDataDataSet) As Integer
+        Return UpdateAll(dataSet)
+    End Function
+End Class
+
+''' <summary>The manager of the decoder editing dialogs: TableAdapterManager with its order as UpdateSequence.</summary>
+Public Class DecoderTableAdapterManager
+    Inherits TableAdapterManager
+
+    Public Shadows Enum UpdateOrder
+        InsertUpdateDelete = 0
+        UpdateInsertDelete = 1
+    End Enum
+
+    Public Property AccessoriesTableAdapter As Object
+    Public Property CVListTableAdapter As Object
+    Public Property DecodersTableAdapter As Object
+    Public Property FunctionsTableAdapter As Object
+    Public Property LocosTableAdapter As Object
+    Public Property ProfilesTableAdapter As Object
+    Public Property QuestChartsTableAdapter As Object
+    Public Property SoundsTableAdapter As Object
+    Public Property TurnoutsTableAdapter As Object
+
+    Public Property UpdateSequence() As UpdateOrder
+        Get
+            Return CType(MyBase.UpdateOrder, UpdateOrder)
+        End Get
+        Set(ByVal value As UpdateOrder)
+            MyBase.UpdateOrder = CType(value, ProfileKind)
+        End Set
+    End Property
+End Class
+
+''' <summary>The adapter of the LocoClass table.</summary>
+Public Class LocoCustomTableAdapter
+    Inherits BelrebexNamedTableAdapter
+
+    Public Sub New()
+        MyBase.New("LocoClass")
+    End Sub
+End Class
+
+''' <summary>The adapter of the LocoFuncClass table (and of any other table it is given).</summary>
+Public Class LocoStatusSource
+    Inherits BelrebexNamedTableAdapter
+
+    Public Sub New()
+        MyBase.New("LocoFuncClass")
+    End Sub
+End Class
+
+''' <summary>The adapter of the LocoDataPicture table.</summary>
+Public Class BlockState
+    Inherits BelrebexNamedTableAdapter
+
+    Public Sub New()
+        MyBase.New("LocoDataPicture")
+    End Sub
+End Class
+
+Public Class LocoUserFilesTableAdapter
+    Inherits BelrebexNamedTableAdapter
+
+    Public Sub New()
+        MyBase.New("LocoUserFiles", 2, "Loco_Attachment_fkLoco_SyID", "Attachment_Filename", "Attachment_Original_Path")
+    End Sub
+End Class
+
+Public Class LsoMechanicsTypeTableAdapter
+    Inherits BelrebexNamedTableAdapter
+
+    Public Sub New()
+        MyBase.New("LsoMechanicsType")
+    End Sub
+End Class
+
+Public Class LsoDIAGRAMSTableAdapter
+    Inherits BelrebexNamedTableAdapter
+
+    Public Sub New()
+        MyBase.New("LsoDIAGRAMS")
+    End Sub
+End Class
+
+Public Class ProgSettingsTableAdapter
+    Inherits BelrebexNamedTableAdapter
+
+    Public Sub New()
+        MyBase.New("ProgSettings")
+    End Sub
+End Class
+
+''' <summary>Saves the loco record's tables of a BELREBEXDataDataSet (every table that has changes).</summary>
+Public Class BindingHelper
+    Inherits TableAdapterManager3
+
+    Public Overloads Function Update(ByVal dataSet As SYNOLIA.BELREBEXDataDataSet) As Integer
+        If dataSet Is Nothing Then
+            Throw New ArgumentNullException("dataSet")
+        End If
+        Dim count As Integer = 0
+        For Each table As DataTable In dataSet.Tables
+            If table.GetChanges() IsNot Nothing Then
+                count += New BelrebexNamedTableAdapter(table.TableName).Update(table)
+            End If
+        Next
+        Return count
+    End Function
+End Class
+
+''' <summary>The data set of the program settings table that ProgSettingsTableAdapter fills.</summary>
+Public Class ProgConfigDataSet
+    Inherits DataSet
+
+    Private ReadOnly _progSettings As New SYNOLIA.BELREBEXDataDataSet.BelrebexTable("ProgSettings")
+
+    Public Sub New()
+        MyBase.New()
+        Me.DataSetName = "ProgConfigDataSet"
+        Me.Tables.Add(_progSettings)
+    End Sub
+
+    Public ReadOnly Property ProgSettings() As SYNOLIA.BELREBEXDataDataSet.BelrebexTable
+        Get
+            Return _progSettings
+        End Get
+    End Property
+End Class
+
+''' <summary>The data set of FSymbols.sdf (My.Settings.FSymbolsConnectionString); its tables come from the database.</summary>
+Public Class FSymbolsDataSet
+    Inherits DataSet
+
+    Public Sub New()
+        MyBase.New()
+        Me.DataSetName = "FSymbolsDataSet"
+    End Sub
 End Class

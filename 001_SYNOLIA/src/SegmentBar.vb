@@ -14,6 +14,16 @@ Public Class SegmentBar
         End Set
     End Property
 
+    ''' <summary>The level shown, from 0 to Maximum.</summary>
+    Public Property Value As Integer
+        Get
+            Return GetValue()
+        End Get
+        Set(ByVal value As Integer)
+            SetValue(value)
+        End Set
+    End Property
+
     ''' <summary>The fill colour at the low end of the bar.</summary>
     Public Property BatteryLevel As Color
         Get

@@ -43,6 +43,7 @@ Partial Friend Module DeviceProtocol
 
                 _acceptThread.Start()
                 _cleanupThread.Start()
+                Return True
             Else
 
                 Return False

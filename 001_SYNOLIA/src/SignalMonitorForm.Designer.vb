@@ -200,8 +200,8 @@ Partial Friend NotInheritable Class SignalMonitorForm
         'RailwayNamesCombobox
         '
         Me.RailwayNamesCombobox.DataSource = Me.RailwaysBindingSource
-        Me.RailwayNamesCombobox.DisplayMember = "Name"
-        Me.RailwayNamesCombobox.ValueMember = "Name"
+        Me.RailwayNamesCombobox.DisplayMember = Me.SignalDataSet.GetRailways().GetNameColumn().ColumnName
+        Me.RailwayNamesCombobox.ValueMember = Me.SignalDataSet.GetRailways().GetNameColumn().ColumnName
         Me.RailwayNamesCombobox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.RailwayNamesCombobox.Location = New System.Drawing.Point(6, 6)
         Me.RailwayNamesCombobox.Name = "RailwayNamesCombobox"
@@ -211,8 +211,8 @@ Partial Friend NotInheritable Class SignalMonitorForm
         'ExtendedSignalTypeComboBox
         '
         Me.ExtendedSignalTypeComboBox.DataSource = Me.SoftSignalTypesBindingSource
-        Me.ExtendedSignalTypeComboBox.DisplayMember = "Name"
-        Me.ExtendedSignalTypeComboBox.ValueMember = "ID"
+        Me.ExtendedSignalTypeComboBox.DisplayMember = Me.SignalDataSet.GetSoftSignalPinsTable().GetFirstDataColumn().ColumnName
+        Me.ExtendedSignalTypeComboBox.ValueMember = Me.SignalDataSet.GetSoftSignalPinsTable().GetKeyColumn().ColumnName
         Me.ExtendedSignalTypeComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ExtendedSignalTypeComboBox.Location = New System.Drawing.Point(6, 34)
         Me.ExtendedSignalTypeComboBox.Name = "ExtendedSignalTypeComboBox"

@@ -114,8 +114,13 @@ Namespace ComponentFactory.Krypton.Toolkit
 
 #Region "Labels, check boxes, radio buttons"
 
-    Public Class KryptonLabel
+    ''' <summary>The base of the simple Krypton controls (KryptonLabel); a Label here.</summary>
+    Public Class VisualSimpleBase
         Inherits Label
+    End Class
+
+    Public Class KryptonLabel
+        Inherits VisualSimpleBase
 
         Private _labelStyle As LabelStyle = LabelStyle.NormalControl
 

@@ -178,11 +178,11 @@ Partial Public Class DecoderEditor
         GetDecoderBindingSource().EndEdit()
 
         ' Deletions are saved before the table is refilled.
-        GetDecoderTableAdapter().Update(GetDecoderData())
+        GetDecoderTableAdapter().UpdateDataSet(GetDecoderData())
 
         GetDecoderBindingSource().Filter = String.Format("Predefined = {0} AND Formatmaster = {1}", 0, True)
 
-        GetDecoderTableAdapter().Fill(GetDecoderData().GetParamTable())
+        GetDecoderTableAdapter().FillTable(GetDecoderData().GetParamTable())
         GetEntriesBindingSource().MoveFirst()
         For i = 1 To GetEntriesBindingSource().Count
             Dim manid As Integer = GetEntriesBindingSource().Current("ManufacturerID")
@@ -224,7 +224,7 @@ Partial Public Class DecoderEditor
                         ' PREDEFINED.
                         If pa = True Then
 
-                            Dim row As DecoderDataSet.DecoderTableRow = GetDecoderData().GetParamTable().NewDecoderTableRow()
+                            Dim row As DecoderDataSet.DecoderTableRow = GetDecoderData().GetParamTable().NewDecoderRow()
 
                             row.GUID = .Current("GUID")
                             row.Name = .Current("Name")
@@ -268,7 +268,7 @@ Partial Public Class DecoderEditor
 
         GetDecoderBindingSource().EndEdit()
         ' Saves the added rows, then the data store.
-        GetDecoderTableAdapter().Update(GetDecoderData())
+        GetDecoderTableAdapter().UpdateDataSet(GetDecoderData())
         Startup.GetDataStore().Save()
 
     End Sub

@@ -74,7 +74,7 @@ Partial Public Class DecoderEditor
         'GUID anlegen und übergeben
         Me._editedGuid = Guid.NewGuid
         'Decoderdatensätze übergeben
-        dr = GetDecoderData().GetParamTable().NewDecoderTableRow
+        dr = GetDecoderData().GetParamTable().NewDecoderRow
         With GetPagesBindingSource()
             ' Every child row copied below points to this GUID through ParentGUID.
             dr.GUID = Me._editedGuid
@@ -135,7 +135,7 @@ Partial Public Class DecoderEditor
                 ' current rows are copied every time.
                 .MoveFirst()
                 For i = 1 To .Count
-                    bitpr = GetDecoderData().GetScriptParamTable().NewParamBitTableRow
+                    bitpr = GetDecoderData().GetScriptParamTable().NewParamBitRow
                     bitpr.ParentGUID = Me._editedGuid
                     bitpr.ParamID = .Current(StringResources.LookupString(1433156492))
                     bitpr.ParamType = .Current(StringResources.LookupString(1433156510))

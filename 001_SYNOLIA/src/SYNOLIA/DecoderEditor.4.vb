@@ -21,7 +21,7 @@ Partial Public Class DecoderEditor
                 Me.GetEntriesBindingSource().Position = Me.GetEntriesBindingSource().Find(Me._manufacturerPropertyDescriptors(StringResources.LookupString(1433156550)), Me._decoderSortIndex)
                 With Me.GetPagesBindingSource()
                     .Position = .Find(Me._decoderProperties(StringResources.LookupString(1433147032)), Me._decoderGuid)
-                    Dim newDecoder As DecoderDataSet.DecoderTableRow = Me.GetDecoderData().GetParamTable().NewDecoderTableRow()
+                    Dim newDecoder As DecoderDataSet.DecoderTableRow = Me.GetDecoderData().GetParamTable().NewDecoderRow()
                     newDecoder.GUID = .Current(StringResources.LookupString(1433147032))
                     newDecoder.Name = .Current(StringResources.LookupString(1433155292))
                     newDecoder.ManufacturerID = Me._manufacturerId
@@ -81,7 +81,7 @@ Partial Public Class DecoderEditor
                         With Me.GetBitsBindingSource()
                             .MoveFirst()
                             For y As Integer = 1 To .Count
-                                Dim bitRow As DecoderDataSet.ParamBitTableRow = Me.GetDecoderData().GetScriptParamTable().NewParamBitTableRow()
+                                Dim bitRow As DecoderDataSet.ParamBitTableRow = Me.GetDecoderData().GetScriptParamTable().NewParamBitRow()
                                 bitRow.ParentGUID = Me._editedGuid
                                 bitRow.ParamID = .Current(StringResources.LookupString(1433156492))
                                 bitRow.ParamType = .Current(StringResources.LookupString(1433156510))

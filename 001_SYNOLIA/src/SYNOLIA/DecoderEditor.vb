@@ -75,20 +75,20 @@ Partial Public Class DecoderEditor
 
         ' Every adapter is pointed at the same database before any Fill runs.
         Me.GetEntryStoreSource.Connection.ConnectionString = Startup.QuotedRootPath
-        Me.GetDecoderAdapter.Connection.ConnectionString = Startup.QuotedRootPath
+        Me.GetDecoderAdapter.GetConnection.ConnectionString = Startup.QuotedRootPath
         Me.GetNoteAdapter.Connection.ConnectionString = Startup.QuotedRootPath
         Me.GetLinkAdapter.Connection.ConnectionString = Startup.QuotedRootPath
-        Me.GetParagraphAdapter.Connection.ConnectionString = Startup.QuotedRootPath
+        Me.GetParagraphAdapter.EnsureConnection.ConnectionString = Startup.QuotedRootPath
         Me.GetListAdapter.Connection.ConnectionString = Startup.QuotedRootPath
         Me.GetCategoryAdapter.Connection.ConnectionString = Startup.QuotedRootPath
         Me.Connections.Connection.ConnectionString = Startup.QuotedRootPath
         Me.GetNoteAdapter.Fill(Me.GetDecoderData.Notes)
         Me.GetLinkAdapter.Fill(Me.GetDecoderData.Links)
-        Me.GetParagraphAdapter.Fill(Me.GetDecoderData.Paragraphs)
+        Me.GetParagraphAdapter.Fill2(Me.GetDecoderData.Paragraphs)
         Me.GetListAdapter.Fill(Me.GetDecoderData.Lists)
         Me.GetCategoryAdapter.Fill(Me.GetDecoderData.Categories)
         Me.GetEntryStoreSource.Fill(Me.GetDecoderData.EntryStore)
-        Me.GetDecoderAdapter.Fill(Me.GetDecoderData.Decoders)
+        Me.GetDecoderAdapter.FillTable(Me.GetDecoderData.Decoders)
         Me.Connections.Fill(Me.GetDecoderData.UpdateFiles)
 
 

@@ -305,6 +305,19 @@ Partial Public Class KDCCProgramControlNew
         End Get
     End Property
 
+    ''' <summary>
+    ''' The key last pressed on the page (set by the main window); kept in _pressedKeys.
+    ''' </summary>
+    Friend Property LastKeyCode() As Keys
+        Get
+            Return _pressedKeys
+        End Get
+        Set(ByVal value As Keys)
+            _pressedKeys = value
+            _isKeyDown = True
+        End Set
+    End Property
+
     Private Sub WireHandlers()
         AddHandler ReadButton.Click, AddressOf OnReadClick
         AddHandler WriteButton.Click, AddressOf OnWriteClick
@@ -325,7 +338,6 @@ Partial Public Class KDCCProgramControlNew
         AddHandler LongAddressRadioButton.CheckedChanged, AddressOf OnAdvancedToggled
         AddHandler ParamRadioButton.CheckedChanged, AddressOf OnAdvancedToggled
         AddHandler CategoryRadioButton.CheckedChanged, AddressOf OnSelectionRefresh
-        AddHandler AscendentRadioButton.CheckedChanged, AddressOf OnSelectionRefresh
         AddHandler BitCheckBox0.CheckedChanged, AddressOf OnBit0Changed
         AddHandler BitCheckBox1.CheckedChanged, AddressOf OnBit1Changed
         AddHandler BitCheckBox2.CheckedChanged, AddressOf OnBit2Changed

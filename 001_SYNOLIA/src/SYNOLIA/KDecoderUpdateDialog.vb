@@ -35,5 +35,10 @@ Public Class KDecoderUpdateDialog
     Private Sub HHandleClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
 
     End Sub
+
+    ''' <summary>The updater panel the dialog hosts.</summary>
+    Friend Function GetUpdater() As Global.KDecoderUpdater
+        Return KDecoderUpdater1
+    End Function
 End Class
 End Namespace

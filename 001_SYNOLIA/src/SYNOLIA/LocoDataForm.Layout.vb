@@ -245,8 +245,8 @@ Partial Public Class LocoDataForm
     Private Function GetPicturesTableAdapter() As BindingHelper
         Return TableAdapterManager1
     End Function
-    Private Function GetDataManager() As TableAdapterManager3
-        Return tableAdapterManager
+    Private Function GetDataManager() As BindingHelper
+        Return filesTableAdapterManager
     End Function
     Private Function GetDataSet() As SYNOLIA.BELREBEXDataDataSet
         Return belrebexDataDataSet
@@ -388,6 +388,40 @@ Partial Public Class LocoDataForm
     End Function
 #End Region
 
+    ''' <summary>
+    ''' Makes this printer the user's default, as the spooler call of the Windows build did (there is
+    ''' no Winspool here): CUPS' lpoptions -d. False when the name is empty or the call fails.
+    ''' </summary>
+    Private Function SetDefaultPrinter(ByVal p0 As String) As Boolean
+        If String.IsNullOrEmpty(p0) Then Return False
+        Try
+            Dim start As New ProcessStartInfo("lpoptions", "-d """ & p0 & """")
+            start.UseShellExecute = False
+            start.CreateNoWindow = True
+            Using lp As Process = Process.Start(start)
+                lp.WaitForExit(10000)
+                Return lp.HasExited AndAlso lp.ExitCode = 0
+            End Using
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' The loco's attachments and scanned pictures, read when the form is first shown (before
+    ''' LoadFormData, which draws the preview of the current attachment).
+    ''' </summary>
+    Private Sub LoadAttachmentTables(ByVal sender As Object, ByVal e As EventArgs)
+        RemoveHandler Me.Shown, AddressOf LoadAttachmentTables
+        LocoUserFilesTableAdapter.Connection.ConnectionString = Startup.QuotedInstallPath
+        LocoUserFilesTableAdapter.Fill(belrebexDataDataSet.Tables("LocoUserFiles"))
+        LocoUserFilesBindingSource.Filter = "Loco_Attachment_fkLoco_SyID = " & CStr(RecordId)
+        Dim pictures As New BelrebexNamedTableAdapter("LocoPictures")
+        pictures.Connection.ConnectionString = Startup.QuotedInstallPath
+        pictures.Fill(belrebexDataDataSet.Tables("LocoPictures"))
+        PicturesBindingSource.Filter = "locomotive_id = " & CStr(RecordId)
+    End Sub
+
     Private Sub InitializeComponent()
         Me._components = New System.ComponentModel.Container()
         Me.kryptonManager = New KryptonManager(Me._components)
@@ -441,7 +475,7 @@ Partial Public Class LocoDataForm
         Me.FilesBindingSource.DataSource = Me.belrebexDataDataSet
         Me.FilesBindingSource.DataMember = "LocoDataPicture"
         Me.LocoUserFilesBindingSource.DataSource = Me.belrebexDataDataSet
-        Me.LocoUserFilesBindingSource.DataMember = "LocoAttachments"
+        Me.LocoUserFilesBindingSource.DataMember = "LocoUserFiles"
         Me.PicturesBindingSource.DataSource = Me.belrebexDataDataSet
         Me.PicturesBindingSource.DataMember = "LocoPictures"
         Me.PrintDialog1.UseEXDialog = True
@@ -944,6 +978,7 @@ Partial Public Class LocoDataForm
         Me.tabPageDocuments.Controls.Add(Me.kryptonPanel6)
 
         ' handlers
+        AddHandler Me.Shown, AddressOf LoadAttachmentTables
         AddHandler Me.locoDataSaveButton.Click, AddressOf OnConfirmClicked
         AddHandler Me.locoDataCancelButton.Click, AddressOf OnCancelClicked
         AddHandler Me.SaveButton.Click, AddressOf OnRefreshClick

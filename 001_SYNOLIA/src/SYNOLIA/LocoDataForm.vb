@@ -142,7 +142,7 @@ Partial Public Class LocoDataForm
     Private _pictureFileName As String
 
     'Windows API Declaration for changing print driver (spooler)
-    Private Declare Function SetDefaultPrinter Lib "Winspool.drv" (ByVal p0 As String) As Boolean
+'    Private Declare Function SetDefaultPrinter Lib "Winspool.drv" (ByVal p0 As String) As Boolean
 
 End Class
 End Namespace

@@ -90,7 +90,6 @@ Partial Friend NotInheritable Class MainForm2
     End Sub
 
     Private Sub OnFormLoad(sender As Object, e As EventArgs) Handles MyBase.Load
-        AddHandler GetButtonSpecAny.Click, AddressOf HandleToggleSystemPanel
         ' Every handler added to BelrebexDevice here is removed in OnFormClosing. Keep both lists in
         ' step, or the device keeps calling into a closed form.
         DeviceProtocol.BelrebexDevice.AddCountHandler(AddressOf UpdateStatusSafe)

@@ -418,6 +418,26 @@ Partial Public Class SignalDataSet
 
     End Class
 
+    Public Function GetSimpleProgTypesTable() As SimpleProgTypesDataTable
+        Return Me.GetSimpleProgTypes()
+    End Function
+
+    Public Function GetPinsTable() As SoftSignalPinsDataTable
+        Return Me.GetSoftSignalPins()
+    End Function
+
+    Public Function GetSignalPinsTable() As SoftSignalPinsDataTable
+        Return Me.GetSoftSignalPins()
+    End Function
+
+    Public Function GetSoftSignalValuesTable() As SoftSignalValuesDataTable
+        Return Me.GetSoftSignalValues()
+    End Function
+
+    Public Function GetSignalValuesTable() As SoftSignalValuesDataTable
+        Return Me.GetSoftSignalValues()
+    End Function
+
     Partial Public NotInheritable Class HardwareSignalTypesDataTable
 
         Public Custom Event HardwareSignalTypesRowChanging As HardwareSignalTypesRowChangeEventHandler

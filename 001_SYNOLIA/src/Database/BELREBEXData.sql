@@ -1,0 +1,68 @@
+-- Schema of BELREBEXData.sdf (My.Settings.BELREBEXDataConnectionString), shipped with App.
+-- The first run of App creates the database file from this script where the file is missing
+-- (DatabaseFiles.vb). It holds the tables whose columns the files show in plain text: the SQL of
+-- BelrebexDataTableAdapter (qc), BelrebexDataTableAdapter2 (VinList) and BelrebexDataTableAdapter3
+-- (QRInfo), and the columns that the screens bind to (BusMapper, SwitchBoard, LocoUserData, LocoUserFiles, LocoPictures). The
+-- other tables of BELREBEXDataDataSet show no columns in the files and are not created here.
+-- One statement per ';' at the end of a line; lines starting with '--' are comments.
+
+CREATE TABLE [qc] (
+    [ID] SMALLINT NOT NULL PRIMARY KEY,
+    [Name] INT
+);
+
+CREATE TABLE [VinList] (
+    [AutoID] INT NOT NULL PRIMARY KEY,
+    [snID] INT,
+    [TimeStamp] DATETIME,
+    [ControlUnit] SMALLINT,
+    [Channel] INT,
+    [Label] NVARCHAR(100)
+);
+
+CREATE TABLE [QRInfo] (
+    [ID] NUMERIC(18, 0) NOT NULL PRIMARY KEY,
+    [Name] NVARCHAR(100),
+    [InvalidPrefix] BIT,
+    [InvalidSuffix] NVARCHAR(100),
+    [InvalidZero] BIT
+);
+
+CREATE TABLE [BusMapper] (
+    [Bus] INT NOT NULL PRIMARY KEY,
+    [WP] BIT,
+    [VDD] BIT,
+    [VDDQ] BIT,
+    [VPP] BIT,
+    [WSS] BIT,
+    [WPWR] BIT,
+    [Relay] BIT,
+    [Temperature] BIT
+);
+
+CREATE TABLE [SwitchBoard] (
+    [Source] INT NOT NULL,
+    [Destination] TINYINT NOT NULL,
+    PRIMARY KEY ([Source], [Destination])
+);
+
+CREATE TABLE [LocoUserData] (
+    [ID_LOCO] INT NOT NULL,
+    [OBJ_NAME] NVARCHAR(100) NOT NULL,
+    [VALUE] NVARCHAR(1024),
+    PRIMARY KEY ([ID_LOCO], [OBJ_NAME])
+);
+
+CREATE TABLE [LocoUserFiles] (
+    [Loco_Attachment_fkLoco_SyID] INT NOT NULL,
+    [Attachment_Filename] NVARCHAR(260) NOT NULL,
+    [Attachment_Original_Path] NVARCHAR(1024),
+    PRIMARY KEY ([Loco_Attachment_fkLoco_SyID], [Attachment_Filename])
+);
+
+CREATE TABLE [LocoPictures] (
+    [locomotive_id] INT NOT NULL,
+    [picture_notes] NVARCHAR(1024),
+    [picture_file_name] NVARCHAR(260) NOT NULL,
+    PRIMARY KEY ([locomotive_id], [picture_file_name])
+);
