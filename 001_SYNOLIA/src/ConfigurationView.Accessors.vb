@@ -21,6 +21,11 @@ Partial Public NotInheritable Class ConfigurationView
         End Get
     End Property
 
+    ''' <summary>The session of this screen: its own joystick device.</summary>
+    Private Function GetSession() As JoystickBridge.JoystickDevice
+        Return JS
+    End Function
+
     Private Function GetSwitchDataGridView() As KryptonDataGridView
         Return SwitchDataGridView
     End Function

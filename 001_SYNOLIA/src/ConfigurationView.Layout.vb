@@ -6,7 +6,7 @@ Partial Public NotInheritable Class ConfigurationView
     ''' The layout of the declared controls: the device row (list, led, rescan, apply, edit, delete,
     ''' save, cancel, active), the general values, the drive keys with F0-F8, the extended keys F9-F16
     ''' and the switch grid. The handlers of ConfigurationView.3/.4 and the joystick's events are
-    ''' wired at its end.
+    ''' wired at its end. KryptonButton30/31/32 are declared but nothing uses them: they stay hidden.
     ''' </summary>
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
@@ -363,7 +363,7 @@ Partial Public NotInheritable Class ConfigurationView
         'DirectionButton
         '
         Me.DirectionButton.Name = "DirectionButton"
-        Me.DirectionButton.Location = New System.Drawing.Point(8, 29)
+        Me.DirectionButton.Location = New System.Drawing.Point(8, 28)
         Me.DirectionButton.Size = New System.Drawing.Size(90, 22)
         Me.DirectionButton.Text = "Direction"
         Me.DirectionButton.TabIndex = 19
@@ -372,7 +372,7 @@ Partial Public NotInheritable Class ConfigurationView
         'DirectionTextBox
         '
         Me.DirectionTextBox.Name = "DirectionTextBox"
-        Me.DirectionTextBox.Location = New System.Drawing.Point(104, 30)
+        Me.DirectionTextBox.Location = New System.Drawing.Point(104, 29)
         Me.DirectionTextBox.Size = New System.Drawing.Size(60, 20)
         Me.DirectionTextBox.Text = ""
         Me.DirectionTextBox.TabIndex = 20
@@ -381,7 +381,7 @@ Partial Public NotInheritable Class ConfigurationView
         'OFFButton
         '
         Me.OFFButton.Name = "OFFButton"
-        Me.OFFButton.Location = New System.Drawing.Point(8, 54)
+        Me.OFFButton.Location = New System.Drawing.Point(8, 52)
         Me.OFFButton.Size = New System.Drawing.Size(90, 22)
         Me.OFFButton.Text = "Off"
         Me.OFFButton.TabIndex = 21
@@ -390,7 +390,7 @@ Partial Public NotInheritable Class ConfigurationView
         'OFFTextBox
         '
         Me.OFFTextBox.Name = "OFFTextBox"
-        Me.OFFTextBox.Location = New System.Drawing.Point(104, 55)
+        Me.OFFTextBox.Location = New System.Drawing.Point(104, 53)
         Me.OFFTextBox.Size = New System.Drawing.Size(60, 20)
         Me.OFFTextBox.Text = ""
         Me.OFFTextBox.TabIndex = 22
@@ -399,7 +399,7 @@ Partial Public NotInheritable Class ConfigurationView
         'HoldButton
         '
         Me.HoldButton.Name = "HoldButton"
-        Me.HoldButton.Location = New System.Drawing.Point(8, 79)
+        Me.HoldButton.Location = New System.Drawing.Point(8, 76)
         Me.HoldButton.Size = New System.Drawing.Size(90, 22)
         Me.HoldButton.Text = "Hold"
         Me.HoldButton.TabIndex = 23
@@ -408,7 +408,7 @@ Partial Public NotInheritable Class ConfigurationView
         'HoldTextBox
         '
         Me.HoldTextBox.Name = "HoldTextBox"
-        Me.HoldTextBox.Location = New System.Drawing.Point(104, 80)
+        Me.HoldTextBox.Location = New System.Drawing.Point(104, 77)
         Me.HoldTextBox.Size = New System.Drawing.Size(60, 20)
         Me.HoldTextBox.Text = ""
         Me.HoldTextBox.TabIndex = 24
@@ -417,7 +417,7 @@ Partial Public NotInheritable Class ConfigurationView
         'LocoUpButton
         '
         Me.LocoUpButton.Name = "LocoUpButton"
-        Me.LocoUpButton.Location = New System.Drawing.Point(8, 104)
+        Me.LocoUpButton.Location = New System.Drawing.Point(8, 100)
         Me.LocoUpButton.Size = New System.Drawing.Size(90, 22)
         Me.LocoUpButton.Text = "Loco +"
         Me.LocoUpButton.TabIndex = 25
@@ -426,7 +426,7 @@ Partial Public NotInheritable Class ConfigurationView
         'LocoUpTextBox
         '
         Me.LocoUpTextBox.Name = "LocoUpTextBox"
-        Me.LocoUpTextBox.Location = New System.Drawing.Point(104, 105)
+        Me.LocoUpTextBox.Location = New System.Drawing.Point(104, 101)
         Me.LocoUpTextBox.Size = New System.Drawing.Size(60, 20)
         Me.LocoUpTextBox.Text = ""
         Me.LocoUpTextBox.TabIndex = 26
@@ -435,7 +435,7 @@ Partial Public NotInheritable Class ConfigurationView
         'LocoDownButton
         '
         Me.LocoDownButton.Name = "LocoDownButton"
-        Me.LocoDownButton.Location = New System.Drawing.Point(8, 129)
+        Me.LocoDownButton.Location = New System.Drawing.Point(8, 124)
         Me.LocoDownButton.Size = New System.Drawing.Size(90, 22)
         Me.LocoDownButton.Text = "Loco -"
         Me.LocoDownButton.TabIndex = 27
@@ -444,7 +444,7 @@ Partial Public NotInheritable Class ConfigurationView
         'LocoDownTextBox
         '
         Me.LocoDownTextBox.Name = "LocoDownTextBox"
-        Me.LocoDownTextBox.Location = New System.Drawing.Point(104, 130)
+        Me.LocoDownTextBox.Location = New System.Drawing.Point(104, 125)
         Me.LocoDownTextBox.Size = New System.Drawing.Size(60, 20)
         Me.LocoDownTextBox.Text = ""
         Me.LocoDownTextBox.TabIndex = 28
@@ -453,7 +453,7 @@ Partial Public NotInheritable Class ConfigurationView
         'AxisButton
         '
         Me.AxisButton.Name = "AxisButton"
-        Me.AxisButton.Location = New System.Drawing.Point(8, 154)
+        Me.AxisButton.Location = New System.Drawing.Point(8, 148)
         Me.AxisButton.Size = New System.Drawing.Size(90, 22)
         Me.AxisButton.Text = "Axis"
         Me.AxisButton.TabIndex = 29
@@ -462,7 +462,7 @@ Partial Public NotInheritable Class ConfigurationView
         'AxisTextBox
         '
         Me.AxisTextBox.Name = "AxisTextBox"
-        Me.AxisTextBox.Location = New System.Drawing.Point(104, 155)
+        Me.AxisTextBox.Location = New System.Drawing.Point(104, 149)
         Me.AxisTextBox.Size = New System.Drawing.Size(60, 20)
         Me.AxisTextBox.Text = ""
         Me.AxisTextBox.TabIndex = 30
@@ -471,7 +471,7 @@ Partial Public NotInheritable Class ConfigurationView
         'POVButton
         '
         Me.POVButton.Name = "POVButton"
-        Me.POVButton.Location = New System.Drawing.Point(8, 179)
+        Me.POVButton.Location = New System.Drawing.Point(8, 172)
         Me.POVButton.Size = New System.Drawing.Size(90, 22)
         Me.POVButton.Text = "POV"
         Me.POVButton.TabIndex = 31
@@ -480,7 +480,7 @@ Partial Public NotInheritable Class ConfigurationView
         'POVTextBox
         '
         Me.POVTextBox.Name = "POVTextBox"
-        Me.POVTextBox.Location = New System.Drawing.Point(104, 180)
+        Me.POVTextBox.Location = New System.Drawing.Point(104, 173)
         Me.POVTextBox.Size = New System.Drawing.Size(60, 20)
         Me.POVTextBox.Text = ""
         Me.POVTextBox.TabIndex = 32
@@ -498,15 +498,15 @@ Partial Public NotInheritable Class ConfigurationView
         'KryptonPanel2
         '
         Me.KryptonPanel2.Name = "KryptonPanel2"
-        Me.KryptonPanel2.Location = New System.Drawing.Point(4, 208)
-        Me.KryptonPanel2.Size = New System.Drawing.Size(244, 200)
+        Me.KryptonPanel2.Location = New System.Drawing.Point(4, 200)
+        Me.KryptonPanel2.Size = New System.Drawing.Size(244, 210)
         Me.DriveGroupBox.Panel.Controls.Add(Me.KryptonPanel2)
         '
         'F0Button
         '
         Me.F0Button.Name = "F0Button"
         Me.F0Button.Location = New System.Drawing.Point(4, 2)
-        Me.F0Button.Size = New System.Drawing.Size(90, 20)
+        Me.F0Button.Size = New System.Drawing.Size(90, 22)
         Me.F0Button.Text = "F0"
         Me.F0Button.TabIndex = 34
         Me.KryptonPanel2.Controls.Add(Me.F0Button)
@@ -515,7 +515,7 @@ Partial Public NotInheritable Class ConfigurationView
         '
         Me.F0TextBox.Name = "F0TextBox"
         Me.F0TextBox.Location = New System.Drawing.Point(100, 2)
-        Me.F0TextBox.Size = New System.Drawing.Size(60, 20)
+        Me.F0TextBox.Size = New System.Drawing.Size(60, 22)
         Me.F0TextBox.Text = ""
         Me.F0TextBox.TabIndex = 35
         Me.KryptonPanel2.Controls.Add(Me.F0TextBox)
@@ -523,8 +523,8 @@ Partial Public NotInheritable Class ConfigurationView
         'F1Button
         '
         Me.F1Button.Name = "F1Button"
-        Me.F1Button.Location = New System.Drawing.Point(4, 23)
-        Me.F1Button.Size = New System.Drawing.Size(90, 20)
+        Me.F1Button.Location = New System.Drawing.Point(4, 25)
+        Me.F1Button.Size = New System.Drawing.Size(90, 22)
         Me.F1Button.Text = "F1"
         Me.F1Button.TabIndex = 36
         Me.KryptonPanel2.Controls.Add(Me.F1Button)
@@ -532,8 +532,8 @@ Partial Public NotInheritable Class ConfigurationView
         'F1TextBox
         '
         Me.F1TextBox.Name = "F1TextBox"
-        Me.F1TextBox.Location = New System.Drawing.Point(100, 23)
-        Me.F1TextBox.Size = New System.Drawing.Size(60, 20)
+        Me.F1TextBox.Location = New System.Drawing.Point(100, 25)
+        Me.F1TextBox.Size = New System.Drawing.Size(60, 22)
         Me.F1TextBox.Text = ""
         Me.F1TextBox.TabIndex = 37
         Me.KryptonPanel2.Controls.Add(Me.F1TextBox)
@@ -541,15 +541,15 @@ Partial Public NotInheritable Class ConfigurationView
         'KryptonBorderEdge1
         '
         Me.KryptonBorderEdge1.Name = "KryptonBorderEdge1"
-        Me.KryptonBorderEdge1.Location = New System.Drawing.Point(4, 43)
+        Me.KryptonBorderEdge1.Location = New System.Drawing.Point(4, 47)
         Me.KryptonBorderEdge1.Size = New System.Drawing.Size(156, 1)
         Me.KryptonPanel2.Controls.Add(Me.KryptonBorderEdge1)
         '
         'F2Button
         '
         Me.F2Button.Name = "F2Button"
-        Me.F2Button.Location = New System.Drawing.Point(4, 44)
-        Me.F2Button.Size = New System.Drawing.Size(90, 20)
+        Me.F2Button.Location = New System.Drawing.Point(4, 48)
+        Me.F2Button.Size = New System.Drawing.Size(90, 22)
         Me.F2Button.Text = "F2"
         Me.F2Button.TabIndex = 38
         Me.KryptonPanel2.Controls.Add(Me.F2Button)
@@ -557,8 +557,8 @@ Partial Public NotInheritable Class ConfigurationView
         'F2TextBox
         '
         Me.F2TextBox.Name = "F2TextBox"
-        Me.F2TextBox.Location = New System.Drawing.Point(100, 44)
-        Me.F2TextBox.Size = New System.Drawing.Size(60, 20)
+        Me.F2TextBox.Location = New System.Drawing.Point(100, 48)
+        Me.F2TextBox.Size = New System.Drawing.Size(60, 22)
         Me.F2TextBox.Text = ""
         Me.F2TextBox.TabIndex = 39
         Me.KryptonPanel2.Controls.Add(Me.F2TextBox)
@@ -566,15 +566,15 @@ Partial Public NotInheritable Class ConfigurationView
         'KryptonBorderEdge2
         '
         Me.KryptonBorderEdge2.Name = "KryptonBorderEdge2"
-        Me.KryptonBorderEdge2.Location = New System.Drawing.Point(4, 64)
+        Me.KryptonBorderEdge2.Location = New System.Drawing.Point(4, 70)
         Me.KryptonBorderEdge2.Size = New System.Drawing.Size(156, 1)
         Me.KryptonPanel2.Controls.Add(Me.KryptonBorderEdge2)
         '
         'F3Button
         '
         Me.F3Button.Name = "F3Button"
-        Me.F3Button.Location = New System.Drawing.Point(4, 65)
-        Me.F3Button.Size = New System.Drawing.Size(90, 20)
+        Me.F3Button.Location = New System.Drawing.Point(4, 71)
+        Me.F3Button.Size = New System.Drawing.Size(90, 22)
         Me.F3Button.Text = "F3"
         Me.F3Button.TabIndex = 40
         Me.KryptonPanel2.Controls.Add(Me.F3Button)
@@ -582,8 +582,8 @@ Partial Public NotInheritable Class ConfigurationView
         'F3TextBox
         '
         Me.F3TextBox.Name = "F3TextBox"
-        Me.F3TextBox.Location = New System.Drawing.Point(100, 65)
-        Me.F3TextBox.Size = New System.Drawing.Size(60, 20)
+        Me.F3TextBox.Location = New System.Drawing.Point(100, 71)
+        Me.F3TextBox.Size = New System.Drawing.Size(60, 22)
         Me.F3TextBox.Text = ""
         Me.F3TextBox.TabIndex = 41
         Me.KryptonPanel2.Controls.Add(Me.F3TextBox)
@@ -591,15 +591,15 @@ Partial Public NotInheritable Class ConfigurationView
         'KryptonBorderEdge3
         '
         Me.KryptonBorderEdge3.Name = "KryptonBorderEdge3"
-        Me.KryptonBorderEdge3.Location = New System.Drawing.Point(4, 85)
+        Me.KryptonBorderEdge3.Location = New System.Drawing.Point(4, 93)
         Me.KryptonBorderEdge3.Size = New System.Drawing.Size(156, 1)
         Me.KryptonPanel2.Controls.Add(Me.KryptonBorderEdge3)
         '
         'F4Button
         '
         Me.F4Button.Name = "F4Button"
-        Me.F4Button.Location = New System.Drawing.Point(4, 86)
-        Me.F4Button.Size = New System.Drawing.Size(90, 20)
+        Me.F4Button.Location = New System.Drawing.Point(4, 94)
+        Me.F4Button.Size = New System.Drawing.Size(90, 22)
         Me.F4Button.Text = "F4"
         Me.F4Button.TabIndex = 42
         Me.KryptonPanel2.Controls.Add(Me.F4Button)
@@ -607,8 +607,8 @@ Partial Public NotInheritable Class ConfigurationView
         'F4TextBox
         '
         Me.F4TextBox.Name = "F4TextBox"
-        Me.F4TextBox.Location = New System.Drawing.Point(100, 86)
-        Me.F4TextBox.Size = New System.Drawing.Size(60, 20)
+        Me.F4TextBox.Location = New System.Drawing.Point(100, 94)
+        Me.F4TextBox.Size = New System.Drawing.Size(60, 22)
         Me.F4TextBox.Text = ""
         Me.F4TextBox.TabIndex = 43
         Me.KryptonPanel2.Controls.Add(Me.F4TextBox)
@@ -616,15 +616,15 @@ Partial Public NotInheritable Class ConfigurationView
         'KryptonBorderEdge4
         '
         Me.KryptonBorderEdge4.Name = "KryptonBorderEdge4"
-        Me.KryptonBorderEdge4.Location = New System.Drawing.Point(4, 106)
+        Me.KryptonBorderEdge4.Location = New System.Drawing.Point(4, 116)
         Me.KryptonBorderEdge4.Size = New System.Drawing.Size(156, 1)
         Me.KryptonPanel2.Controls.Add(Me.KryptonBorderEdge4)
         '
         'F5Button
         '
         Me.F5Button.Name = "F5Button"
-        Me.F5Button.Location = New System.Drawing.Point(4, 107)
-        Me.F5Button.Size = New System.Drawing.Size(90, 20)
+        Me.F5Button.Location = New System.Drawing.Point(4, 117)
+        Me.F5Button.Size = New System.Drawing.Size(90, 22)
         Me.F5Button.Text = "F5"
         Me.F5Button.TabIndex = 44
         Me.KryptonPanel2.Controls.Add(Me.F5Button)
@@ -632,8 +632,8 @@ Partial Public NotInheritable Class ConfigurationView
         'F5TextBox
         '
         Me.F5TextBox.Name = "F5TextBox"
-        Me.F5TextBox.Location = New System.Drawing.Point(100, 107)
-        Me.F5TextBox.Size = New System.Drawing.Size(60, 20)
+        Me.F5TextBox.Location = New System.Drawing.Point(100, 117)
+        Me.F5TextBox.Size = New System.Drawing.Size(60, 22)
         Me.F5TextBox.Text = ""
         Me.F5TextBox.TabIndex = 45
         Me.KryptonPanel2.Controls.Add(Me.F5TextBox)
@@ -641,15 +641,15 @@ Partial Public NotInheritable Class ConfigurationView
         'KryptonBorderEdge5
         '
         Me.KryptonBorderEdge5.Name = "KryptonBorderEdge5"
-        Me.KryptonBorderEdge5.Location = New System.Drawing.Point(4, 127)
+        Me.KryptonBorderEdge5.Location = New System.Drawing.Point(4, 139)
         Me.KryptonBorderEdge5.Size = New System.Drawing.Size(156, 1)
         Me.KryptonPanel2.Controls.Add(Me.KryptonBorderEdge5)
         '
         'F6Button
         '
         Me.F6Button.Name = "F6Button"
-        Me.F6Button.Location = New System.Drawing.Point(4, 128)
-        Me.F6Button.Size = New System.Drawing.Size(90, 20)
+        Me.F6Button.Location = New System.Drawing.Point(4, 140)
+        Me.F6Button.Size = New System.Drawing.Size(90, 22)
         Me.F6Button.Text = "F6"
         Me.F6Button.TabIndex = 46
         Me.KryptonPanel2.Controls.Add(Me.F6Button)
@@ -657,8 +657,8 @@ Partial Public NotInheritable Class ConfigurationView
         'F6TextBox
         '
         Me.F6TextBox.Name = "F6TextBox"
-        Me.F6TextBox.Location = New System.Drawing.Point(100, 128)
-        Me.F6TextBox.Size = New System.Drawing.Size(60, 20)
+        Me.F6TextBox.Location = New System.Drawing.Point(100, 140)
+        Me.F6TextBox.Size = New System.Drawing.Size(60, 22)
         Me.F6TextBox.Text = ""
         Me.F6TextBox.TabIndex = 47
         Me.KryptonPanel2.Controls.Add(Me.F6TextBox)
@@ -666,15 +666,15 @@ Partial Public NotInheritable Class ConfigurationView
         'KryptonBorderEdge6
         '
         Me.KryptonBorderEdge6.Name = "KryptonBorderEdge6"
-        Me.KryptonBorderEdge6.Location = New System.Drawing.Point(4, 148)
+        Me.KryptonBorderEdge6.Location = New System.Drawing.Point(4, 162)
         Me.KryptonBorderEdge6.Size = New System.Drawing.Size(156, 1)
         Me.KryptonPanel2.Controls.Add(Me.KryptonBorderEdge6)
         '
         'F7Button
         '
         Me.F7Button.Name = "F7Button"
-        Me.F7Button.Location = New System.Drawing.Point(4, 149)
-        Me.F7Button.Size = New System.Drawing.Size(90, 20)
+        Me.F7Button.Location = New System.Drawing.Point(4, 163)
+        Me.F7Button.Size = New System.Drawing.Size(90, 22)
         Me.F7Button.Text = "F7"
         Me.F7Button.TabIndex = 48
         Me.KryptonPanel2.Controls.Add(Me.F7Button)
@@ -682,8 +682,8 @@ Partial Public NotInheritable Class ConfigurationView
         'F7TextBox
         '
         Me.F7TextBox.Name = "F7TextBox"
-        Me.F7TextBox.Location = New System.Drawing.Point(100, 149)
-        Me.F7TextBox.Size = New System.Drawing.Size(60, 20)
+        Me.F7TextBox.Location = New System.Drawing.Point(100, 163)
+        Me.F7TextBox.Size = New System.Drawing.Size(60, 22)
         Me.F7TextBox.Text = ""
         Me.F7TextBox.TabIndex = 49
         Me.KryptonPanel2.Controls.Add(Me.F7TextBox)
@@ -691,15 +691,15 @@ Partial Public NotInheritable Class ConfigurationView
         'KryptonBorderEdge7
         '
         Me.KryptonBorderEdge7.Name = "KryptonBorderEdge7"
-        Me.KryptonBorderEdge7.Location = New System.Drawing.Point(4, 169)
+        Me.KryptonBorderEdge7.Location = New System.Drawing.Point(4, 185)
         Me.KryptonBorderEdge7.Size = New System.Drawing.Size(156, 1)
         Me.KryptonPanel2.Controls.Add(Me.KryptonBorderEdge7)
         '
         'F8Button
         '
         Me.F8Button.Name = "F8Button"
-        Me.F8Button.Location = New System.Drawing.Point(4, 170)
-        Me.F8Button.Size = New System.Drawing.Size(90, 20)
+        Me.F8Button.Location = New System.Drawing.Point(4, 186)
+        Me.F8Button.Size = New System.Drawing.Size(90, 22)
         Me.F8Button.Text = "F8"
         Me.F8Button.TabIndex = 50
         Me.KryptonPanel2.Controls.Add(Me.F8Button)
@@ -707,8 +707,8 @@ Partial Public NotInheritable Class ConfigurationView
         'F8TextBox
         '
         Me.F8TextBox.Name = "F8TextBox"
-        Me.F8TextBox.Location = New System.Drawing.Point(100, 170)
-        Me.F8TextBox.Size = New System.Drawing.Size(60, 20)
+        Me.F8TextBox.Location = New System.Drawing.Point(100, 186)
+        Me.F8TextBox.Size = New System.Drawing.Size(60, 22)
         Me.F8TextBox.Text = ""
         Me.F8TextBox.TabIndex = 51
         Me.KryptonPanel2.Controls.Add(Me.F8TextBox)
@@ -717,7 +717,7 @@ Partial Public NotInheritable Class ConfigurationView
         '
         Me.ExtendedGroupBox.Name = "ExtendedGroupBox"
         Me.ExtendedGroupBox.Location = New System.Drawing.Point(266, 188)
-        Me.ExtendedGroupBox.Size = New System.Drawing.Size(257, 200)
+        Me.ExtendedGroupBox.Size = New System.Drawing.Size(257, 212)
         Me.ExtendedGroupBox.Text = "Extended"
         Me.ExtendedGroupBox.TabIndex = 52
         Me.KryptonPanel1.Controls.Add(Me.ExtendedGroupBox)
@@ -728,14 +728,14 @@ Partial Public NotInheritable Class ConfigurationView
         '
         Me.KryptonPanel3.Name = "KryptonPanel3"
         Me.KryptonPanel3.Location = New System.Drawing.Point(4, 2)
-        Me.KryptonPanel3.Size = New System.Drawing.Size(244, 176)
+        Me.KryptonPanel3.Size = New System.Drawing.Size(244, 186)
         Me.ExtendedGroupBox.Panel.Controls.Add(Me.KryptonPanel3)
         '
         'F9
         '
         Me.F9.Name = "F9"
         Me.F9.Location = New System.Drawing.Point(4, 2)
-        Me.F9.Size = New System.Drawing.Size(90, 20)
+        Me.F9.Size = New System.Drawing.Size(90, 22)
         Me.F9.Text = "F9"
         Me.F9.TabIndex = 53
         Me.KryptonPanel3.Controls.Add(Me.F9)
@@ -744,7 +744,7 @@ Partial Public NotInheritable Class ConfigurationView
         '
         Me.F9TextBox.Name = "F9TextBox"
         Me.F9TextBox.Location = New System.Drawing.Point(100, 2)
-        Me.F9TextBox.Size = New System.Drawing.Size(60, 20)
+        Me.F9TextBox.Size = New System.Drawing.Size(60, 22)
         Me.F9TextBox.Text = ""
         Me.F9TextBox.TabIndex = 54
         Me.KryptonPanel3.Controls.Add(Me.F9TextBox)
@@ -752,8 +752,8 @@ Partial Public NotInheritable Class ConfigurationView
         'F10Button
         '
         Me.F10Button.Name = "F10Button"
-        Me.F10Button.Location = New System.Drawing.Point(4, 23)
-        Me.F10Button.Size = New System.Drawing.Size(90, 20)
+        Me.F10Button.Location = New System.Drawing.Point(4, 25)
+        Me.F10Button.Size = New System.Drawing.Size(90, 22)
         Me.F10Button.Text = "F10"
         Me.F10Button.TabIndex = 55
         Me.KryptonPanel3.Controls.Add(Me.F10Button)
@@ -761,8 +761,8 @@ Partial Public NotInheritable Class ConfigurationView
         'F10TextBox
         '
         Me.F10TextBox.Name = "F10TextBox"
-        Me.F10TextBox.Location = New System.Drawing.Point(100, 23)
-        Me.F10TextBox.Size = New System.Drawing.Size(60, 20)
+        Me.F10TextBox.Location = New System.Drawing.Point(100, 25)
+        Me.F10TextBox.Size = New System.Drawing.Size(60, 22)
         Me.F10TextBox.Text = ""
         Me.F10TextBox.TabIndex = 56
         Me.KryptonPanel3.Controls.Add(Me.F10TextBox)
@@ -770,15 +770,15 @@ Partial Public NotInheritable Class ConfigurationView
         'KryptonBorderEdge8
         '
         Me.KryptonBorderEdge8.Name = "KryptonBorderEdge8"
-        Me.KryptonBorderEdge8.Location = New System.Drawing.Point(4, 43)
+        Me.KryptonBorderEdge8.Location = New System.Drawing.Point(4, 47)
         Me.KryptonBorderEdge8.Size = New System.Drawing.Size(156, 1)
         Me.KryptonPanel3.Controls.Add(Me.KryptonBorderEdge8)
         '
         'F11Button
         '
         Me.F11Button.Name = "F11Button"
-        Me.F11Button.Location = New System.Drawing.Point(4, 44)
-        Me.F11Button.Size = New System.Drawing.Size(90, 20)
+        Me.F11Button.Location = New System.Drawing.Point(4, 48)
+        Me.F11Button.Size = New System.Drawing.Size(90, 22)
         Me.F11Button.Text = "F11"
         Me.F11Button.TabIndex = 57
         Me.KryptonPanel3.Controls.Add(Me.F11Button)
@@ -786,8 +786,8 @@ Partial Public NotInheritable Class ConfigurationView
         'F11TextBox
         '
         Me.F11TextBox.Name = "F11TextBox"
-        Me.F11TextBox.Location = New System.Drawing.Point(100, 44)
-        Me.F11TextBox.Size = New System.Drawing.Size(60, 20)
+        Me.F11TextBox.Location = New System.Drawing.Point(100, 48)
+        Me.F11TextBox.Size = New System.Drawing.Size(60, 22)
         Me.F11TextBox.Text = ""
         Me.F11TextBox.TabIndex = 58
         Me.KryptonPanel3.Controls.Add(Me.F11TextBox)
@@ -795,15 +795,15 @@ Partial Public NotInheritable Class ConfigurationView
         'KryptonBorderEdge9
         '
         Me.KryptonBorderEdge9.Name = "KryptonBorderEdge9"
-        Me.KryptonBorderEdge9.Location = New System.Drawing.Point(4, 64)
+        Me.KryptonBorderEdge9.Location = New System.Drawing.Point(4, 70)
         Me.KryptonBorderEdge9.Size = New System.Drawing.Size(156, 1)
         Me.KryptonPanel3.Controls.Add(Me.KryptonBorderEdge9)
         '
         'F12Button
         '
         Me.F12Button.Name = "F12Button"
-        Me.F12Button.Location = New System.Drawing.Point(4, 65)
-        Me.F12Button.Size = New System.Drawing.Size(90, 20)
+        Me.F12Button.Location = New System.Drawing.Point(4, 71)
+        Me.F12Button.Size = New System.Drawing.Size(90, 22)
         Me.F12Button.Text = "F12"
         Me.F12Button.TabIndex = 59
         Me.KryptonPanel3.Controls.Add(Me.F12Button)
@@ -811,8 +811,8 @@ Partial Public NotInheritable Class ConfigurationView
         'F12TextBox
         '
         Me.F12TextBox.Name = "F12TextBox"
-        Me.F12TextBox.Location = New System.Drawing.Point(100, 65)
-        Me.F12TextBox.Size = New System.Drawing.Size(60, 20)
+        Me.F12TextBox.Location = New System.Drawing.Point(100, 71)
+        Me.F12TextBox.Size = New System.Drawing.Size(60, 22)
         Me.F12TextBox.Text = ""
         Me.F12TextBox.TabIndex = 60
         Me.KryptonPanel3.Controls.Add(Me.F12TextBox)
@@ -820,15 +820,15 @@ Partial Public NotInheritable Class ConfigurationView
         'KryptonBorderEdge10
         '
         Me.KryptonBorderEdge10.Name = "KryptonBorderEdge10"
-        Me.KryptonBorderEdge10.Location = New System.Drawing.Point(4, 85)
+        Me.KryptonBorderEdge10.Location = New System.Drawing.Point(4, 93)
         Me.KryptonBorderEdge10.Size = New System.Drawing.Size(156, 1)
         Me.KryptonPanel3.Controls.Add(Me.KryptonBorderEdge10)
         '
         'F13Button
         '
         Me.F13Button.Name = "F13Button"
-        Me.F13Button.Location = New System.Drawing.Point(4, 86)
-        Me.F13Button.Size = New System.Drawing.Size(90, 20)
+        Me.F13Button.Location = New System.Drawing.Point(4, 94)
+        Me.F13Button.Size = New System.Drawing.Size(90, 22)
         Me.F13Button.Text = "F13"
         Me.F13Button.TabIndex = 61
         Me.KryptonPanel3.Controls.Add(Me.F13Button)
@@ -836,8 +836,8 @@ Partial Public NotInheritable Class ConfigurationView
         'F13TextBox
         '
         Me.F13TextBox.Name = "F13TextBox"
-        Me.F13TextBox.Location = New System.Drawing.Point(100, 86)
-        Me.F13TextBox.Size = New System.Drawing.Size(60, 20)
+        Me.F13TextBox.Location = New System.Drawing.Point(100, 94)
+        Me.F13TextBox.Size = New System.Drawing.Size(60, 22)
         Me.F13TextBox.Text = ""
         Me.F13TextBox.TabIndex = 62
         Me.KryptonPanel3.Controls.Add(Me.F13TextBox)
@@ -845,15 +845,15 @@ Partial Public NotInheritable Class ConfigurationView
         'KryptonBorderEdge11
         '
         Me.KryptonBorderEdge11.Name = "KryptonBorderEdge11"
-        Me.KryptonBorderEdge11.Location = New System.Drawing.Point(4, 106)
+        Me.KryptonBorderEdge11.Location = New System.Drawing.Point(4, 116)
         Me.KryptonBorderEdge11.Size = New System.Drawing.Size(156, 1)
         Me.KryptonPanel3.Controls.Add(Me.KryptonBorderEdge11)
         '
         'F14Button
         '
         Me.F14Button.Name = "F14Button"
-        Me.F14Button.Location = New System.Drawing.Point(4, 107)
-        Me.F14Button.Size = New System.Drawing.Size(90, 20)
+        Me.F14Button.Location = New System.Drawing.Point(4, 117)
+        Me.F14Button.Size = New System.Drawing.Size(90, 22)
         Me.F14Button.Text = "F14"
         Me.F14Button.TabIndex = 63
         Me.KryptonPanel3.Controls.Add(Me.F14Button)
@@ -861,8 +861,8 @@ Partial Public NotInheritable Class ConfigurationView
         'F14TextBox
         '
         Me.F14TextBox.Name = "F14TextBox"
-        Me.F14TextBox.Location = New System.Drawing.Point(100, 107)
-        Me.F14TextBox.Size = New System.Drawing.Size(60, 20)
+        Me.F14TextBox.Location = New System.Drawing.Point(100, 117)
+        Me.F14TextBox.Size = New System.Drawing.Size(60, 22)
         Me.F14TextBox.Text = ""
         Me.F14TextBox.TabIndex = 64
         Me.KryptonPanel3.Controls.Add(Me.F14TextBox)
@@ -870,15 +870,15 @@ Partial Public NotInheritable Class ConfigurationView
         'KryptonBorderEdge12
         '
         Me.KryptonBorderEdge12.Name = "KryptonBorderEdge12"
-        Me.KryptonBorderEdge12.Location = New System.Drawing.Point(4, 127)
+        Me.KryptonBorderEdge12.Location = New System.Drawing.Point(4, 139)
         Me.KryptonBorderEdge12.Size = New System.Drawing.Size(156, 1)
         Me.KryptonPanel3.Controls.Add(Me.KryptonBorderEdge12)
         '
         'F15Button
         '
         Me.F15Button.Name = "F15Button"
-        Me.F15Button.Location = New System.Drawing.Point(4, 128)
-        Me.F15Button.Size = New System.Drawing.Size(90, 20)
+        Me.F15Button.Location = New System.Drawing.Point(4, 140)
+        Me.F15Button.Size = New System.Drawing.Size(90, 22)
         Me.F15Button.Text = "F15"
         Me.F15Button.TabIndex = 65
         Me.KryptonPanel3.Controls.Add(Me.F15Button)
@@ -886,8 +886,8 @@ Partial Public NotInheritable Class ConfigurationView
         'F15TextBox
         '
         Me.F15TextBox.Name = "F15TextBox"
-        Me.F15TextBox.Location = New System.Drawing.Point(100, 128)
-        Me.F15TextBox.Size = New System.Drawing.Size(60, 20)
+        Me.F15TextBox.Location = New System.Drawing.Point(100, 140)
+        Me.F15TextBox.Size = New System.Drawing.Size(60, 22)
         Me.F15TextBox.Text = ""
         Me.F15TextBox.TabIndex = 66
         Me.KryptonPanel3.Controls.Add(Me.F15TextBox)
@@ -895,15 +895,15 @@ Partial Public NotInheritable Class ConfigurationView
         'KryptonBorderEdge13
         '
         Me.KryptonBorderEdge13.Name = "KryptonBorderEdge13"
-        Me.KryptonBorderEdge13.Location = New System.Drawing.Point(4, 148)
+        Me.KryptonBorderEdge13.Location = New System.Drawing.Point(4, 162)
         Me.KryptonBorderEdge13.Size = New System.Drawing.Size(156, 1)
         Me.KryptonPanel3.Controls.Add(Me.KryptonBorderEdge13)
         '
         'F16Button
         '
         Me.F16Button.Name = "F16Button"
-        Me.F16Button.Location = New System.Drawing.Point(4, 149)
-        Me.F16Button.Size = New System.Drawing.Size(90, 20)
+        Me.F16Button.Location = New System.Drawing.Point(4, 163)
+        Me.F16Button.Size = New System.Drawing.Size(90, 22)
         Me.F16Button.Text = "F16"
         Me.F16Button.TabIndex = 67
         Me.KryptonPanel3.Controls.Add(Me.F16Button)
@@ -911,8 +911,8 @@ Partial Public NotInheritable Class ConfigurationView
         'F16TextBox
         '
         Me.F16TextBox.Name = "F16TextBox"
-        Me.F16TextBox.Location = New System.Drawing.Point(100, 149)
-        Me.F16TextBox.Size = New System.Drawing.Size(60, 20)
+        Me.F16TextBox.Location = New System.Drawing.Point(100, 163)
+        Me.F16TextBox.Size = New System.Drawing.Size(60, 22)
         Me.F16TextBox.Text = ""
         Me.F16TextBox.TabIndex = 68
         Me.KryptonPanel3.Controls.Add(Me.F16TextBox)
@@ -920,15 +920,15 @@ Partial Public NotInheritable Class ConfigurationView
         'KryptonBorderEdge14
         '
         Me.KryptonBorderEdge14.Name = "KryptonBorderEdge14"
-        Me.KryptonBorderEdge14.Location = New System.Drawing.Point(4, 169)
+        Me.KryptonBorderEdge14.Location = New System.Drawing.Point(4, 185)
         Me.KryptonBorderEdge14.Size = New System.Drawing.Size(156, 1)
         Me.KryptonPanel3.Controls.Add(Me.KryptonBorderEdge14)
         '
         'SwitchGroupBox
         '
         Me.SwitchGroupBox.Name = "SwitchGroupBox"
-        Me.SwitchGroupBox.Location = New System.Drawing.Point(266, 390)
-        Me.SwitchGroupBox.Size = New System.Drawing.Size(257, 226)
+        Me.SwitchGroupBox.Location = New System.Drawing.Point(266, 402)
+        Me.SwitchGroupBox.Size = New System.Drawing.Size(257, 214)
         Me.SwitchGroupBox.Text = "Switches"
         Me.SwitchGroupBox.TabIndex = 69
         Me.KryptonPanel1.Controls.Add(Me.SwitchGroupBox)
@@ -957,7 +957,7 @@ Partial Public NotInheritable Class ConfigurationView
         '
         Me.SwitchDataGridView.Name = "SwitchDataGridView"
         Me.SwitchDataGridView.Location = New System.Drawing.Point(4, 2)
-        Me.SwitchDataGridView.Size = New System.Drawing.Size(244, 170)
+        Me.SwitchDataGridView.Size = New System.Drawing.Size(244, 186)
         Me.SwitchDataGridView.TabIndex = 70
         Me.SwitchDataGridView.AllowUserToAddRows = False
         Me.SwitchDataGridView.AllowUserToDeleteRows = False
@@ -968,28 +968,31 @@ Partial Public NotInheritable Class ConfigurationView
         'KryptonButton30
         '
         Me.KryptonButton30.Name = "KryptonButton30"
-        Me.KryptonButton30.Location = New System.Drawing.Point(4, 176)
+        Me.KryptonButton30.Location = New System.Drawing.Point(4, 164)
         Me.KryptonButton30.Size = New System.Drawing.Size(78, 24)
-        Me.KryptonButton30.Text = "<<"
+        Me.KryptonButton30.Text = ""
         Me.KryptonButton30.TabIndex = 71
+        Me.KryptonButton30.Visible = False
         Me.SwitchGroupBox.Panel.Controls.Add(Me.KryptonButton30)
         '
         'KryptonButton31
         '
         Me.KryptonButton31.Name = "KryptonButton31"
-        Me.KryptonButton31.Location = New System.Drawing.Point(86, 176)
+        Me.KryptonButton31.Location = New System.Drawing.Point(86, 164)
         Me.KryptonButton31.Size = New System.Drawing.Size(78, 24)
-        Me.KryptonButton31.Text = "||"
+        Me.KryptonButton31.Text = ""
         Me.KryptonButton31.TabIndex = 72
+        Me.KryptonButton31.Visible = False
         Me.SwitchGroupBox.Panel.Controls.Add(Me.KryptonButton31)
         '
         'KryptonButton32
         '
         Me.KryptonButton32.Name = "KryptonButton32"
-        Me.KryptonButton32.Location = New System.Drawing.Point(168, 176)
+        Me.KryptonButton32.Location = New System.Drawing.Point(168, 164)
         Me.KryptonButton32.Size = New System.Drawing.Size(78, 24)
-        Me.KryptonButton32.Text = ">>"
+        Me.KryptonButton32.Text = ""
         Me.KryptonButton32.TabIndex = 73
+        Me.KryptonButton32.Visible = False
         Me.SwitchGroupBox.Panel.Controls.Add(Me.KryptonButton32)
         '
         'ConfigurationView
@@ -1011,6 +1014,7 @@ Partial Public NotInheritable Class ConfigurationView
         AddHandler Me.CancelButton.Click, AddressOf Cancel_Click
         AddHandler Me.KryptonButton23.Click, AddressOf OpenSession_Click
         AddHandler Me.ActiveCheckBox.CheckedChanged, AddressOf UpdateAttachedLed
+        AddHandler Me.CalibrateButton.Click, AddressOf JS.ShowControlPanel
         AddHandler Me.POVButton.Click, AddressOf NameSelect_Click
         AddHandler Me.AxisButton.Click, AddressOf ColorSelect_Click
         AddHandler Me.HoldButton.Click, AddressOf ValueSelect_Click

@@ -172,7 +172,16 @@ Partial Friend NotInheritable Class DashboardPanel
         OnSpeedReceived(id, CByte(speed), category)
     End Sub
 
-    Private Sub OnPanelHandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    ''' <summary>
+    ''' Under Mono, Load is raised as soon as the panel's handle is made, which InitializeControls does itself
+    ''' (OnHideTimerTick, PointToClient) while Initialize runs; the load step therefore runs once the current
+    ''' message is done, when Initialize has finished and DashboardPanel_Load finds the panel loaded.
+    ''' </summary>
+    Private Sub OnPanelLoad(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.BeginInvoke(New System.EventHandler(AddressOf DashboardPanel_Load), sender, e)
+    End Sub
+
+    Private Sub OnPanelDisposed(ByVal sender As Object, ByVal e As System.EventArgs)
         RemoveHandler DeviceProtocol.DelayedCounter.ChannelChanged, AddressOf OnChannelChanged
         DeviceProtocol.BelrebexDevice.RemoveValueChanged(AddressOf HandleValueChanged)
     End Sub
@@ -503,8 +512,8 @@ Partial Friend NotInheritable Class DashboardPanel
         Me._btn_lower_14 = Me.F13Button : Me._btn_lower_15 = Me.F14Button : Me._btn_lower_16 = Me.F15Button : Me._btn_lower_17 = Me.F16Button
 
         ' The handlers the pieces hold. The speed bar and both lists are hooked by InitializeControls.
-        AddHandler Me.Load, AddressOf DashboardPanel_Load
-        AddHandler Me.HandleDestroyed, AddressOf OnPanelHandleDestroyed
+        AddHandler Me.Load, AddressOf OnPanelLoad
+        AddHandler Me.Disposed, AddressOf OnPanelDisposed
         AddHandler Me.KryptonButton6.Click, AddressOf OnLocoDataClick
         AddHandler Me.LightButton.Click, AddressOf OnMainButtonToggled
         Me.F1Button.AddCheckedChanged(AddressOf SetFunction1)

@@ -14,7 +14,7 @@ Friend Module DatabaseFiles
 
     ''' <summary>Creates both database files where they are missing.</summary>
     Friend Sub EnsureDatabaseFiles(ByVal settings As Global.My.MySettings)
-        Dim folder As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, ScriptFolder)
+        Dim folder As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(DatabaseFiles).Assembly.Location), ScriptFolder)
         EnsureDatabase(settings.DecoderDataConnectionString, IO.Path.Combine(folder, DecoderDataScript))
         EnsureDatabase(settings.BELREBEXDataConnectionString, IO.Path.Combine(folder, BelrebexDataScript))
     End Sub

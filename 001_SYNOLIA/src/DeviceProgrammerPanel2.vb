@@ -292,10 +292,10 @@ Public NotInheritable Class DeviceProgrammerPanel2
 
 
         ReportTime = Now.AddMilliseconds(10000)
-        While SX.PeekCell(UnitControlAddress1, 1) <> 0
+        While SX.PeekCell(UnitControlAddress2, 1) <> 0
             If Now > ReportTime Then
                 worker.ReportProgress(100, "Time out overmaken van parameters!")
-                SX.WriteCellReversed(UnitControlAddress1, 0, 1)
+                SX.WriteCellReversed(UnitControlAddress2, 0, 1)
                 Return Nothing
             End If
             System.Threading.Thread.Sleep(1)

@@ -997,7 +997,7 @@ Friend Module JoystickBridge
             ' Only the call that switches the flag from False to True waits for the poll thread to
             ' reach Stopped. Later calls go straight to Unacquire.
             If Threading.Interlocked.Exchange(mStopped, True) = False Then
-                If ((mThread Is Nothing = False) AndAlso (mThread.ThreadState = Threading.ThreadState.Running)) Then
+                If ((mThread Is Nothing = False) AndAlso (mThread IsNot Threading.Thread.CurrentThread) AndAlso (mThread.ThreadState = Threading.ThreadState.Running)) Then
                     Do
                     Loop Until (mThread.ThreadState = Threading.ThreadState.Stopped)
 

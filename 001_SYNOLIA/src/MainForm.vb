@@ -189,6 +189,7 @@ Partial Friend NotInheritable Class MainForm
                 'Wenn der Code nicht stimmt .....
                 LogCore.FileLogWriter.Stop()
                 Application.Exit()
+                Exit Sub
             End If
 
             ' This repeats the validation right after the dialog, so kind-specific follow-up
@@ -227,6 +228,7 @@ Partial Friend NotInheritable Class MainForm
                                 Threading.Thread.Sleep(3000)
                                 Loader.Notify(100, "Neu starten...")
                                 Application.Exit()
+                                Exit Sub
                             End If
                         End If
                     Case Else
@@ -256,6 +258,7 @@ Partial Friend NotInheritable Class MainForm
                             Threading.Thread.Sleep(3000)
                             Loader.Notify(100, "Neu starten...")
                             Application.Exit()
+                            Exit Sub
                         End If
                 End Select
             End If
@@ -294,6 +297,7 @@ Partial Friend NotInheritable Class MainForm
                     Threading.Thread.Sleep(3000)
                     Loader.Notify(100, "Neu starten...")
                     Application.Exit()
+                    Exit Sub
                 End If
             End If
 

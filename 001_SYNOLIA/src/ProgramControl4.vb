@@ -294,10 +294,10 @@ Public NotInheritable Class ProgramControl4
             Threading.Thread.Sleep(1)
         End While
         warten = Now.AddMilliseconds(10000)
-        While SX.PeekCell(Save1Adress, 1) <> 0
+        While SX.PeekCell(Save2Adress, 1) <> 0
             If (Now() > warten) Then
                 e.ReportProgress(100, "Ausrichtung wurde nicht erkannt")
-                SX.WriteCellReversed(Save1Adress, 0, 1)
+                SX.WriteCellReversed(Save2Adress, 0, 1)
                 Return False
             End If
             Threading.Thread.Sleep(1)

@@ -33,7 +33,7 @@ Module SerialPortLookup
                 If Startup.FolderNames IsNot Nothing Then
 
                     For i = 0 To UBound(Startup.FolderNames)
-                        Startup.FolderNames(i) = Replace(UCase(Startup.FolderNames(i)), "COM", String.Empty)
+                        If UCase(Startup.FolderNames(i)).StartsWith("COM") Then Startup.FolderNames(i) = Replace(UCase(Startup.FolderNames(i)), "COM", String.Empty)
                     Next
 
                     i = 0

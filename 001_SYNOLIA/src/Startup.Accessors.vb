@@ -1,9 +1,10 @@
 Partial Module Startup
 
     ''' <summary>
-    ''' The device session that InitialiseStorage created.
+    ''' The device session that InitialiseStorage creates; one is made here if it has not run yet.
     ''' </summary>
     Friend Function GetSession() As DeviceProtocol.BelrebexDevice
+        If wBELREBEX Is Nothing Then wBELREBEX = New DeviceProtocol.BelrebexDevice
         Return wBELREBEX
     End Function
 

@@ -290,7 +290,7 @@ Partial Public Class LocoDataForm
 
                 ' qbx, textboxes etc
                 theProp = Trim(theItem.Tag)
-                ' The control name is the lookup key, so unnamed controls are skipped.
+                ' The control's Tag is the lookup key (SaveRecord stores each field under its Tag), so untagged controls are skipped.
                 If theProp = String.Empty Then Continue For
 
                 If TypeOf theItem Is ComponentFactory.Krypton.Toolkit.KryptonComboBox Then
