@@ -2,8 +2,27 @@
 ' own buttons on a decoder database that the program makes from its shipped script. Column, table and filter names
 ' of the decoder data set are hidden strings: the tests name them by their ids as the program does.
 Public Class DecoderTests
+    Implements IDisposable
 
     Private Const Maker As Integer = 97
+    Private Shared ReadOnly NoKindDriver As New DeviceProtocol.LegacyPortSource()
+    Private ReadOnly oldLogger As DeviceProtocol.ProgrammerBase = DeviceProtocol.Logger
+    Private ReadOnly oldEncoder As DeviceProtocol.DeviceBase = DeviceProtocol.PacketEncoder
+    Private ReadOnly oldDecoderData As SYNOLIA.DecoderDataSet = DecoderDataSetModule.MainDecoderDataSet
+    Private ReadOnly oldDataDirectory As Object = AppDomain.CurrentDomain.GetData("DataDirectory")
+    Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "dec" & Guid.NewGuid().ToString("N"))
+
+    Shared Sub New()
+        Text.Encoding.RegisterProvider(New GermanSevenBitCodePage())
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        DeviceProtocol.Logger = oldLogger
+        DeviceProtocol.PacketEncoder = oldEncoder
+        DecoderDataSetModule.MainDecoderDataSet = oldDecoderData
+        AppDomain.CurrentDomain.SetData("DataDirectory", oldDataDirectory)
+        If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True)
+    End Sub
 
     Private Shared Function L(ByVal id As Integer) As String
         Return StringResources.LookupString(id)
@@ -12,11 +31,9 @@ Public Class DecoderTests
     ''' <summary>
     ''' Makes DecoderData.sdf from the shipped script (DatabaseFiles) in a fresh data folder, writes a manufacturer
     ''' through the program's adapter and reads it back into a new decoder data set, adds one decoder type of it,
-    ''' and makes that set the program's decoder data. Starts the device layer as the program does after the
-    ''' licence check (ProcessGuard.Initialize: the driver of the licence kind, here none).
+    ''' and makes that set the program's decoder data; then the device layer as behind the licence check.
     ''' </summary>
-    Private Shared Function MakeDecoderData() As Guid
-        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "dec" & Guid.NewGuid().ToString("N"))
+    Private Function MakeDecoderData() As Guid
         IO.Directory.CreateDirectory(folder)
         AppDomain.CurrentDomain.SetData("DataDirectory", folder)
         Dim script As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(DecoderTests).Assembly.Location), "Database", DatabaseFiles.DecoderDataScript)
@@ -53,14 +70,11 @@ Public Class DecoderTests
         data.AcceptChanges()
         DecoderDataSetModule.MainDecoderDataSet = data
 
-        Text.Encoding.RegisterProvider(New GermanSevenBitCodePage())
         If Startup.wBELREBEX Is Nothing Then Startup.wBELREBEX = New DeviceProtocol.BelrebexDevice()
-        ' Initialize picks the driver and the programmer first; it then stops at the settings store, whose
-        ' connection string is a hidden string (or another test's profile database).
-        Try
-            Call New DeviceProtocol.ProcessGuard().Initialize()
-        Catch ex As Exception When DeviceProtocol.Logger IsNot Nothing
-        End Try
+        ' The driver and the programmer facade that ProcessGuard.Initialize picks behind the licence check for a key
+        ' of no command-station kind (its later steps need the settings store, whose connection string is hidden).
+        DeviceProtocol.PacketEncoder = NoKindDriver
+        DeviceProtocol.Logger = New DeviceProtocol.Heartbeat()
         Return id
     End Function
 

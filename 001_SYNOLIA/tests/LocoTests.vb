@@ -1,0 +1,268 @@
+' Issue 9: decoder detection (DataEntryControl in KDetectDecoderDialog) and the loco cab (DashboardPanel), driven
+' through their own buttons on the profile's databases (made from the shipped scripts) and against the
+' command-station stand-in (CommandStationFixture of DeviceTests.vb).
+Public Class LocoTests
+    Implements IClassFixture(Of CommandStationFixture), IDisposable
+
+    Private ReadOnly cs As CommandStationFixture
+    Private ReadOnly oldInstallPath As String = Startup.QuotedInstallPath
+    Private ReadOnly oldDecoderData As SYNOLIA.DecoderDataSet = DecoderDataSetModule.MainDecoderDataSet
+    Private ReadOnly oldDataDirectory As Object = AppDomain.CurrentDomain.GetData("DataDirectory")
+
+    Private Shared Function L(ByVal id As Integer) As String
+        Return StringResources.LookupString(id)
+    End Function
+
+    ''' <summary>
+    ''' A new profile: its database files made from the shipped scripts, the settings store on BELREBEXData.sdf (the
+    ''' path Startup builds from hidden strings), one manufacturer and one decoder type (all formats) in the
+    ''' decoder database as the program's decoder data, and the link to the stand-in open.
+    ''' </summary>
+    Public Sub New(ByVal fixture As CommandStationFixture)
+        cs = fixture
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "loco" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        AppDomain.CurrentDomain.SetData("DataDirectory", folder)
+        DatabaseFiles.EnsureDatabaseFiles(Global.My.MySettings.Default)
+        Startup.QuotedInstallPath = "Data Source=" & Path.Combine(folder, "BELREBEXData.sdf")
+
+        Dim data As New SYNOLIA.DecoderDataSet()
+        Dim makers As DataTable = data.Tables(L(1433156602))
+        Dim row As DataRow = makers.NewRow()
+        For Each column As DataColumn In makers.Columns
+            If column.DataType Is GetType(Boolean) Then row(column) = False
+        Next
+        row(L(1433156550)) = 97
+        row(L(1433155292)) = "Hersteller"
+        makers.Rows.Add(row)
+        Call New ManufacturersTableAdapter().Update(makers)
+        Dim decoders As DataTable = data.Tables(L(1433147087))
+        row = decoders.NewRow()
+        For Each column As DataColumn In decoders.Columns
+            If column.DataType Is GetType(Boolean) Then row(column) = True
+            If column.DataType Is GetType(Integer) Then row(column) = 0
+            If column.DataType Is GetType(String) Then row(column) = String.Empty
+        Next
+        row(L(1433147032)) = Guid.NewGuid()
+        row(L(1433155292)) = "Typ A"
+        row(L(1433143339)) = 97
+        decoders.Rows.Add(row)
+        data.AcceptChanges()
+        DecoderDataSetModule.MainDecoderDataSet = data
+        Text.Encoding.RegisterProvider(New GermanSevenBitCodePage())
+        cs.Connect()
+        ' Init_Main_Window loads the session's loco list (MainForm.vb:396); its table name is hidden, so the load
+        ' meets "no such table" after it has made the (empty) lists.
+        Try
+            Startup.GetSession().LoadRows()
+        Catch ex As System.Data.SqlServerCe.SqlCeException
+        End Try
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Startup.QuotedInstallPath = oldInstallPath
+        DecoderDataSetModule.MainDecoderDataSet = oldDecoderData
+        AppDomain.CurrentDomain.SetData("DataDirectory", oldDataDirectory)
+    End Sub
+
+    Private Shared Sub WaitWhile(ByVal busy As Func(Of Boolean), ByVal timeout As Integer)
+        Dim until As Date = Date.Now.AddMilliseconds(timeout)
+        While busy() AndAlso Date.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+        Application.DoEvents()
+        Assert.False(busy())
+    End Sub
+
+    ''' <summary>
+    ''' The dialog as DecoderStatusControl's assist button opens it (shown here without blocking). Its Shown handler
+    ''' binds the detection control to the decoder data; it stops at the SUSI makers' filter, a hidden string
+    ''' (DataEntryControl.2.vb:37), after which the buttons work on what is bound so far.
+    ''' </summary>
+    Private Shared Function OpenDetection() As SYNOLIA.KDetectDecoderDialog
+        Dim dialog As New SYNOLIA.KDetectDecoderDialog()
+        Try
+            dialog.Show()
+        Catch ex As EvaluateException
+        End Try
+        Return dialog
+    End Function
+
+    ' Power, then detection: the decoder's format CV and its name (SX2 parameters 120-139) are read from the station.
+    ' The read's result goes into the bound decoder lists, which stop at the hidden SUSI filter (see OpenDetection).
+    <Fact>
+    Public Sub PowerAndDetectGoToTheStation()
+        Dim dialog = OpenDetection()
+        Try
+            Dim detect As DataEntryControl = dialog.KDetectDecoder1
+            Dim m As Integer = cs.Mark()
+            detect._powerButton.PerformClick()
+            Assert.True(cs.WaitFor(m, "RX 7D-06-03-00-01-79", 1, 2000), "track power on {3,0,1}")
+            Assert.True(detect.GetCommandUnit().IsActive())
+            detect._powerButton.PerformClick()
+            Assert.True(cs.WaitFor(m, "RX 7D-06-03-00-00-78", 1, 2000), "track power off {3,0,0}")
+            Assert.False(detect.GetCommandUnit().IsActive())
+
+            m = cs.Mark()
+            detect._detectDecoderButton.PerformClick()
+            Assert.True(detect.IsRunning())
+            Assert.False(detect._saveProgLocoButton.Enabled)
+            WaitWhile(Function() detect._detectBackgroundWorker.IsBusy, 20000)
+            Assert.Equal(100, detect._progressBar1.Value)
+            Assert.True(cs.WaitFor(m, "CV read 29 = 6", 1, 0))
+            Assert.True(cs.WaitFor(m, "PAR read 139", 1, 0))
+        Finally
+            dialog.Dispose()
+        End Try
+    End Sub
+
+    ' Program and save: the name goes to the decoder (SX2 parameters 120 on) and reads back from the station; the
+    ' run goes on to the database step (its status text), where the rows are found by the bound columns, which the
+    ' stopped binding left unset. Programming alone ends with its success text.
+    <Fact>
+    Public Sub ProgramWritesTheNameToTheDecoder()
+        Dim dialog = OpenDetection()
+        Try
+            Dim detect As DataEntryControl = dialog.KDetectDecoder1
+            Using answers As New DialogAnswerer(dialog)
+                detect._locoNameTextBox.Text = "Lok 7"
+                detect._addressNumericUpDown.Value = 7
+                Dim m As Integer = cs.Mark()
+                detect._saveProgLocoButton.PerformClick()
+                Assert.True(detect.IsRunning())
+                WaitWhile(Function() detect._saveProgBackgroundWorker.IsBusy, 20000)
+                Assert.True(cs.WaitFor(m, "PAR write 120 = 76", 1, 0))
+                Assert.True(cs.WaitFor(m, "PAR write 124 = 55", 1, 0))
+                Dim value As Byte
+                Assert.True(DeviceProtocol.Logger.OnReadParameter(120, value))
+                Assert.Equal(CByte(AscW("L"c)), value)
+                Assert.Equal(L(1433169304), detect.GetStatusLabel().Text)
+                Assert.False(detect.IsRunning())
+
+                detect._locoNameTextBox.Text = "Lok 8"
+                detect._progLocoButton.PerformClick()
+                WaitWhile(Function() detect._progBackgroundWorker.IsBusy, 20000)
+                Assert.True(DeviceProtocol.Logger.OnReadParameter(124, value))
+                Assert.Equal(CByte(AscW("8"c)), value)
+                Assert.Equal(L(1433187011), detect.GetStatusLabel().Text)
+                Assert.Empty(answers.Messages)
+            End Using
+        Finally
+            dialog.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SaveRefusesAnEmptyNameATakenAddressAndAnAddressOutOfRange()
+        Dim dialog = OpenDetection()
+        Try
+            Dim detect As DataEntryControl = dialog.KDetectDecoder1
+            Using answers As New DialogAnswerer(dialog)
+                detect._locoNameTextBox.Text = String.Empty
+                detect._saveProgLocoButton.PerformClick()
+                detect._saveLocoButton.PerformClick()
+                Assert.Equal({L(1433168918), L(1433168918)}, answers.Messages)
+                Assert.False(detect.IsRunning())
+
+                ' A loco of the session's list holds address 5 (the device keeps its format as the group).
+                detect._locoNameTextBox.Text = "Lok 5"
+                detect._addressNumericUpDown.Value = 5
+                Startup.GetSession().SetGroup(5, 1)
+                answers.Messages.Clear()
+                detect._saveProgLocoButton.PerformClick()
+                detect._saveLocoButton.PerformClick()
+                Assert.Equal({L(1433169090), L(1433169090)}, answers.Messages)
+                Assert.False(detect.IsRunning())
+                Assert.False(detect._saveProgBackgroundWorker.IsBusy OrElse detect._saveBackgroundWorker.IsBusy)
+
+                ' An address above the loco numbers disables both save buttons; a valid one enables them again.
+                detect._addressNumericUpDown.Value = 10000
+                Assert.False(detect._saveProgLocoButton.Enabled)
+                Assert.False(detect._saveLocoButton.Enabled)
+                detect._addressNumericUpDown.Value = 9999
+                Assert.True(detect._saveProgLocoButton.Enabled AndAlso detect._saveLocoButton.Enabled)
+                Assert.Equal(9999D, detect._locoNoNumericUpDown.Value)
+            End Using
+        Finally
+            Startup.GetSession().SetGroup(5, 0)
+            dialog.Close()
+            dialog.Dispose()
+        End Try
+    End Sub
+
+    ' The cab as the main window has it after the licence check (Init_Main_Window runs the session's LoadRows first).
+    ' The loco list's table name is hidden (LoadRows meets "no such table"), so the cab lists only its placeholder:
+    ' no loco is picked, the drive controls stay off, and the record button opens no record.
+    <Fact>
+    Public Sub CabWithoutLocoListOffersNoLoco()
+        Using host As New Form()
+            Dim cab As New DashboardPanel()
+            host.Controls.Add(cab)
+            host.Show()
+            cab.Initialize()
+            Application.DoEvents()
+            Assert.Equal(1, cab.KryptonComboBox1.Items.Count)
+            Assert.Equal({0}, cab.KryptonDomainUpDown1.Items.Cast(Of Object)().ToArray())
+            cab.SetSelectedValue(3)
+            Assert.Equal(0, cab.GetSelectedValue())
+            Assert.False(cab.KryptonTrackBar2.Enabled)
+            Assert.False(cab.KryptonButton3.Enabled)
+            Assert.False(cab.F2Button.Enabled OrElse cab.F16Button.Enabled)
+            Assert.True(cab.KryptonComboBox1.Enabled AndAlso cab.KryptonDomainUpDown1.Enabled AndAlso cab.KryptonButton6.Enabled)
+            Using answers As New DialogAnswerer(host)
+                cab.KryptonButton6.PerformClick()
+                Application.DoEvents()
+                Assert.Empty(answers.Messages)
+            End Using
+            cab.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ExploreLoco1()
+        AddHandler Application.ThreadException, Sub(o, ev) Console.WriteLine("THREADEX: " & ev.Exception.ToString())
+        Using answers As New DialogAnswerer()
+            Dim f As New SYNOLIA.LocoDataForm(3)
+            Try
+                f.Show()
+                Application.DoEvents()
+            Catch ex As Exception
+                Console.WriteLine("LDF SHOW: " & ex.ToString())
+            End Try
+            Console.WriteLine("msgs=" & String.Join("|", answers.Messages))
+            f.Dispose()
+            Using host As New Form()
+                Dim p As New CvProgrammerControl()
+                host.Controls.Add(p)
+                host.Show()
+                Try
+                    p.SelectAddress(3)
+                Catch ex As Exception
+                    Console.WriteLine("CV SELECT: " & ex.GetType().Name & ": " & ex.Message & " @ " & ex.StackTrace.Split(CChar(vbLf)).FirstOrDefault())
+                End Try
+                Application.DoEvents()
+                Console.WriteLine("cv msgs=" & String.Join("|", answers.Messages) & " tree=" & p.NodeTree.Nodes.Count)
+            End Using
+            Using host As New Form()
+                Try
+                    Dim c As New ChannelConfigPanel()
+                    host.Controls.Add(c)
+                    host.Show()
+                    Application.DoEvents()
+                Catch ex As Exception
+                    Console.WriteLine("CCP: " & ex.GetType().Name & ": " & ex.Message & " @ " & ex.StackTrace.Split(CChar(vbLf)).FirstOrDefault())
+                End Try
+                Try
+                    Dim c As New CapabilityPickerPanel()
+                    host.Controls.Add(c)
+                    Application.DoEvents()
+                Catch ex As Exception
+                    Console.WriteLine("CPP: " & ex.GetType().Name & ": " & ex.Message & " @ " & ex.StackTrace.Split(CChar(vbLf)).FirstOrDefault())
+                End Try
+                Console.WriteLine("msgs=" & String.Join("|", answers.Messages))
+            End Using
+        End Using
+    End Sub
+
+End Class
