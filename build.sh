@@ -10,11 +10,11 @@ passed=0
 failed=0
 for tests in */tests/bin/Debug/*.Tests.dll; do
     log=$(mktemp)
-    home=$(mktemp -d)  # a fresh home folder: the program keeps its registry, profiles and documents there
+    home=$(mktemp -d)  # a fresh home folder and machine registry: the program keeps its registry keys, profiles and documents there
     # the runner's folder is the test process's base folder (|DataDirectory|): a fresh copy each run
     cp -r "$(dirname "$runner")" "$home/runner"
     # ptyshim.so (stubs/CommandStation) lets Mono's SerialPort open the command-station stand-in's pseudo-terminal.
-    (cd "$(dirname "$tests")" && LD_PRELOAD="$(ls "$PWD/ptyshim.so" 2>/dev/null)" HOME="$home" timeout 1200 xvfb-run -a -s "-screen 0 1280x1024x24" \
+    (cd "$(dirname "$tests")" && LD_PRELOAD="$(ls "$PWD/ptyshim.so" 2>/dev/null)" HOME="$home" MONO_REGISTRY_PATH="$home/registry" timeout 1200 xvfb-run -a -s "-screen 0 1280x1024x24" \
         mono "$home/runner/xunit.console.exe" "$(basename "$tests")" -parallel none -noappdomain) 2>&1 | tee "$log"
     summary=$(grep -oE "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" "$log" | tail -1)
     if [ -z "$summary" ]; then

@@ -188,6 +188,7 @@ Partial Friend NotInheritable Class MainForm
             Else
                 'Wenn der Code nicht stimmt .....
                 LogCore.FileLogWriter.Stop()
+                Loader.Notify(100, "Neu starten...")
                 Application.Exit()
                 Exit Sub
             End If

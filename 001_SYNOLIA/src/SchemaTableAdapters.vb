@@ -933,6 +933,11 @@ Public Class BindingHelper
         Next
         Return count
     End Function
+
+    ''' <summary>The attachments' save (LocoDataForm.5.vb): every changed table, as Update.</summary>
+    Public Shadows Function SaveData(ByVal dataSet As SYNOLIA.BELREBEXDataDataSet) As Integer
+        Return Update(dataSet)
+    End Function
 End Class
 
 ''' <summary>The data set of the program settings table that ProgSettingsTableAdapter fills.</summary>

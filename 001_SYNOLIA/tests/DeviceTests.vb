@@ -199,8 +199,9 @@ Public Class DeviceTests
         Assert.Equal(42, read)
     End Sub
 
-    ' A frame with a wrong checksum, or stray bytes before a frame, is one error: the poll loop closes the link.
-    ' ReadFrame keeps the start byte it found after the stray bytes, and the next open still finds the station.
+    ' A wrong checksum (here on the answer to the next heartbeat), or stray bytes before a frame, is one error: the poll
+    ' loop closes the link. ReadFrame keeps the start byte it found after the stray bytes, and the next open still finds
+    ' the station.
     <Fact>
     Public Sub BadChecksumOrStrayBytesCloseTheLink()
         For Each fault As String In {"bad", "junk"}
@@ -208,9 +209,8 @@ Public Class DeviceTests
             Assert.True(link.IsBusy(), fault)
             Dim m As Integer = cs.Mark()
             cs.Command(fault)
-            If fault = "bad" Then cs.Command("status")
-            Assert.True(cs.WaitFor(m, If(fault = "bad", "TX-BADSUM", "TX 11-22-33"), 1, 2000), fault)
-            Assert.True(WaitUntil(Function() Not link.GetBelrebexChannel().GetIsRunning(), 4000), fault)
+            Assert.True(cs.WaitFor(m, If(fault = "bad", "TX-BADSUM", "TX 11-22-33"), 1, 4000), fault)
+            Assert.True(WaitUntil(Function() Not link.GetBelrebexChannel().GetIsRunning(), 2000), fault)
             Assert.False(link.IsBusy(), fault)
         Next
         Assert.True(cs.Connect().IsBusy())

@@ -1,11 +1,13 @@
-' Issue 9: decoder detection (DataEntryControl in KDetectDecoderDialog) and the loco cab (DashboardPanel), driven
-' through their own buttons on the profile's databases (made from the shipped scripts) and against the
-' command-station stand-in (CommandStationFixture of DeviceTests.vb).
+' Issue 9: decoder detection (DataEntryControl in KDetectDecoderDialog), the loco cab (DashboardPanel) and the loco
+' record with its CV programmer, SX1 settings panel and decoder page, driven through their own buttons on the
+' profile's databases (made from the shipped scripts) and against the command-station stand-in (CommandStationFixture
+' of DeviceTests.vb). Where a screen stops at a hidden string, the test goes up to there (see the comments).
 Public Class LocoTests
     Implements IClassFixture(Of CommandStationFixture), IDisposable
 
     Private ReadOnly cs As CommandStationFixture
     Private ReadOnly oldInstallPath As String = Startup.QuotedInstallPath
+    Private ReadOnly oldBackupPath As String = Startup.QuotedBackupPath
     Private ReadOnly oldDecoderData As SYNOLIA.DecoderDataSet = DecoderDataSetModule.MainDecoderDataSet
     Private ReadOnly oldDataDirectory As Object = AppDomain.CurrentDomain.GetData("DataDirectory")
 
@@ -61,6 +63,7 @@ Public Class LocoTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Startup.QuotedInstallPath = oldInstallPath
+        Startup.QuotedBackupPath = oldBackupPath
         DecoderDataSetModule.MainDecoderDataSet = oldDecoderData
         AppDomain.CurrentDomain.SetData("DataDirectory", oldDataDirectory)
     End Sub
@@ -219,49 +222,112 @@ Public Class LocoTests
         End Using
     End Sub
 
+    ' The loco record as the cab's record button opens it (LocoData/DashboardPanel.vb:358, here without blocking), on a
+    ' loco with attachments in the profile database. Its load (Shown) reads the record's tables and stops at the
+    ' file dialog's filter, a hidden string (LocoDataForm.3.vb:249), before it shows the record's panel; the
+    ' attachments of this loco are loaded before that.
     <Fact>
-    Public Sub ExploreLoco1()
-        AddHandler Application.ThreadException, Sub(o, ev) Console.WriteLine("THREADEX: " & ev.Exception.ToString())
-        Using answers As New DialogAnswerer()
-            Dim f As New SYNOLIA.LocoDataForm(3)
+    Public Sub LocoRecordLoadsItsAttachments()
+        Dim files As New LocoUserFilesTableAdapter()
+        files.Connection.ConnectionString = Startup.QuotedInstallPath
+        Dim data As New SYNOLIA.BELREBEXDataDataSet()
+        data.LocoUserFiles.Rows.Add(7, "plan.pdf", "plan.pdf")
+        data.LocoUserFiles.Rows.Add(7, "foto.png", "foto.png")
+        data.LocoUserFiles.Rows.Add(8, "other.pdf", "other.pdf")
+        files.Update(data.LocoUserFiles)
+        ' ProgSettings is read over a path built from hidden strings: the profile database here.
+        Startup.QuotedBackupPath = Startup.QuotedInstallPath
+
+        Dim record As New SYNOLIA.LocoDataForm(7)
+        Try
+            Using answers As New DialogAnswerer()
+                Try
+                    record.Show()
+                Catch ex As ArgumentException
+                End Try
+                Assert.Equal(2, record.LocoUserFilesBindingSource.Count)
+                Assert.Equal({"foto.png", "plan.pdf"}, record.LocoUserFilesBindingSource.Cast(Of DataRowView)().Select(Function(r) CStr(r("Attachment_Filename"))).OrderBy(Function(n) n).ToArray())
+                ' The record's panel (with its buttons) stays hidden; the window's close box is not refused without
+                ' unsaved changes (HandleFormClosing).
+                record.Close()
+                Assert.False(record.Visible)
+            End Using
+        Finally
+            record.Dispose()
+        End Try
+    End Sub
+
+    ' The CV programmer of the loco record (HandIDint / SelectAddress): its cab is bound to the loco (BindToValue). The
+    ' loco's decoder table is not in the profile database (its columns are hidden strings), so LoadLocoData logs the
+    ' failed fill (its own error path) and lists no CVs.
+    <Fact>
+    Public Sub CvProgrammerBindsItsCabToTheLoco()
+        Using host As New Form()
+            Dim programmer As New CvProgrammerControl()
+            host.Controls.Add(programmer)
+            host.Show()
+            programmer.HandIDint(7)
+            Application.DoEvents()
+            Assert.Equal(7, programmer.KLoco1.GetSelectedValue())
+            Assert.Equal({7}, programmer.KLoco1.KryptonDomainUpDown1.Items.Cast(Of Object)().ToArray())
+            Assert.Equal(0, programmer.NodeTree.Nodes.Count)
+        End Using
+    End Sub
+
+    ' The SX1 settings panel of the loco record (ArchiveInz): its load stops at the help file named in the loco's decoder
+    ' row (ChannelConfigPanel.3.vb:331), which the profile database lacks (LocoDecoder's columns are hidden strings).
+    ' Read takes bytes 2-5 from the decoder on the station into the panel; save writes bytes 1-8 back.
+    <Fact>
+    Public Sub SettingsPanelReadsAndWritesTheDecoderBytes()
+        Dim value As Byte = 17
+        Assert.True(DeviceProtocol.Logger.OnWriteRegister(3, value, True))
+        Using host As New Form(), answers As New DialogAnswerer(host)
+            Dim panel As New ChannelConfigPanel()
+            host.Controls.Add(panel)
+            host.Show()
             Try
-                f.Show()
-                Application.DoEvents()
-            Catch ex As Exception
-                Console.WriteLine("LDF SHOW: " & ex.ToString())
+                panel.ArchiveInz(7)
+            Catch ex As NullReferenceException
             End Try
-            Console.WriteLine("msgs=" & String.Join("|", answers.Messages))
-            f.Dispose()
-            Using host As New Form()
-                Dim p As New CvProgrammerControl()
-                host.Controls.Add(p)
-                host.Show()
-                Try
-                    p.SelectAddress(3)
-                Catch ex As Exception
-                    Console.WriteLine("CV SELECT: " & ex.GetType().Name & ": " & ex.Message & " @ " & ex.StackTrace.Split(CChar(vbLf)).FirstOrDefault())
-                End Try
-                Application.DoEvents()
-                Console.WriteLine("cv msgs=" & String.Join("|", answers.Messages) & " tree=" & p.NodeTree.Nodes.Count)
-            End Using
-            Using host As New Form()
-                Try
-                    Dim c As New ChannelConfigPanel()
-                    host.Controls.Add(c)
-                    host.Show()
-                    Application.DoEvents()
-                Catch ex As Exception
-                    Console.WriteLine("CCP: " & ex.GetType().Name & ": " & ex.Message & " @ " & ex.StackTrace.Split(CChar(vbLf)).FirstOrDefault())
-                End Try
-                Try
-                    Dim c As New CapabilityPickerPanel()
-                    host.Controls.Add(c)
-                    Application.DoEvents()
-                Catch ex As Exception
-                    Console.WriteLine("CPP: " & ex.GetType().Name & ": " & ex.Message & " @ " & ex.StackTrace.Split(CChar(vbLf)).FirstOrDefault())
-                End Try
-                Console.WriteLine("msgs=" & String.Join("|", answers.Messages))
-            End Using
+            Dim m As Integer = cs.Mark()
+            panel._readAllButton.PerformClick()
+            WaitWhile(Function() panel._readWorker.IsBusy, 20000)
+            Assert.True(cs.WaitFor(m, "PAR read 8 ", 1, 0))
+            Assert.Equal("0 0 17 0 0", panel.legacySxLabel.Text)
+
+            m = cs.Mark()
+            panel._writeAllButton.PerformClick()
+            WaitWhile(Function() panel._writeWorker.IsBusy, 20000)
+            Assert.True(cs.WaitFor(m, "PAR write 3 = 17", 1, 0))
+            Assert.True(cs.WaitFor(m, "PAR write 8 ", 1, 0))
+            Assert.Empty(answers.Messages)
+        End Using
+    End Sub
+
+    ' The decoder page of the loco record (LocoData_Browser_Inz): its load stops at the loco's decoder table, which
+    ' the profile database lacks. Reading the identity takes the decoder on the programming track (its format CV and
+    ' name); the decoder there (address 3) is not this loco's (7), so the panel asks before it takes it over.
+    ' Programming with an empty name is refused before anything is collected.
+    <Fact>
+    Public Sub DecoderPageReadsTheIdentityAndRefusesAnEmptyName()
+        Using host As New Form(), answers As New DialogAnswerer(host)
+            Dim picker As New CapabilityPickerPanel()
+            host.Controls.Add(picker)
+            host.Show()
+            Try
+                picker.LocoData_Browser_Inz(7)
+            Catch ex As System.Data.SqlServerCe.SqlCeException
+            End Try
+            picker.NameBox.Text = String.Empty
+            picker.SecondButton.PerformClick()
+            Assert.Equal({L(1433168918)}, answers.Messages)
+
+            Dim m As Integer = cs.Mark()
+            picker.FirstButton.PerformClick()
+            WaitWhile(Function() picker.Worker.IsBusy, 20000)
+            Assert.True(cs.WaitFor(m, "CV read 29 = 6", 1, 0))
+            Assert.True(cs.WaitFor(m, "PAR read 139", 1, 0))
+            Assert.Equal({L(1433168918), L(1433167516)}, answers.Messages)
         End Using
     End Sub
 

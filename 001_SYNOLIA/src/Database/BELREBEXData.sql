@@ -66,3 +66,31 @@ CREATE TABLE [LocoPictures] (
     [picture_file_name] NVARCHAR(260) NOT NULL,
     PRIMARY KEY ([locomotive_id], [picture_file_name])
 );
+
+-- The loco record's lists (LocoDataForm.3.vb:53-97). Their columns are named in the files only by hidden strings
+-- (binding DataMembers, Find keys), apart from those below; each table gets the key column the code reads by
+-- position (column 0: FuncTemplate is filtered by loco id there, FillByLocoId) and the named ones. No rows.
+CREATE TABLE [LocoClass] (
+    [ID] INT NOT NULL PRIMARY KEY
+);
+
+CREATE TABLE [LocoFuncClass] (
+    [ID] INT NOT NULL PRIMARY KEY
+);
+
+CREATE TABLE [LocoFuncDesc] (
+    [ID] INT NOT NULL PRIMARY KEY
+);
+
+CREATE TABLE [FuncTemplate] (
+    [ID_LOCO] INT NOT NULL
+);
+
+CREATE TABLE [LocoDataPicture] (
+    [Icon] NVARCHAR(260) NOT NULL PRIMARY KEY
+);
+
+-- ProgSettings is read over Startup.QuotedBackupPath (a path built from hidden strings); the table is made here too.
+CREATE TABLE [ProgSettings] (
+    [ID] INT NOT NULL PRIMARY KEY
+);

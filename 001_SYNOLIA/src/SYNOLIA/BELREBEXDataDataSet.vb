@@ -207,21 +207,23 @@ Partial Public Class BELREBEXDataDataSet
         End Get
     End Property
 
+    ' The loco record saves its status, class and owner rows under these three names (LocoDataForm.4.vb:236-238,
+    ' after EndEdit on the LocoUserData, LocoClass and LocoFuncClass sources).
     Public ReadOnly Property LsoMechanicsType() As BelrebexTable
         Get
-            Return _lsoMechanicsType
+            Return _locoUserData
         End Get
     End Property
 
     Public ReadOnly Property LsoDIAGRAMS() As BelrebexTable
         Get
-            Return _lsoDiagrams
+            Return _locoClass
         End Get
     End Property
 
     Public ReadOnly Property LsoPowerSourceType() As BelrebexTable
         Get
-            Return _lsoPowerSourceType
+            Return _locoFuncClass
         End Get
     End Property
 
