@@ -94,13 +94,11 @@ Partial Public Class DecoderEditor
         '
         'FKDecoderParamTableBindingSource
         '
-        Me.FKDecoderParamTableBindingSource.DataSource = Me.FKManufacturersDecoderTableBindingSource
-        Me.FKDecoderParamTableBindingSource.DataMember = StringResources.LookupString(1433156430)
+        BindRelation(Me.FKDecoderParamTableBindingSource, Me.FKManufacturersDecoderTableBindingSource, StringResources.LookupString(1433156430))
         '
         'FKDecoderParamBitTableBindingSource
         '
-        Me.FKDecoderParamBitTableBindingSource.DataSource = Me.FKDecoderParamTableBindingSource
-        Me.FKDecoderParamBitTableBindingSource.DataMember = StringResources.LookupString(1433156807)
+        BindRelation(Me.FKDecoderParamBitTableBindingSource, Me.FKDecoderParamTableBindingSource, StringResources.LookupString(1433156807))
         '
         'DecoderTableBindingSource
         '
@@ -415,6 +413,28 @@ Partial Public Class DecoderEditor
         Me.SearchBox = Me.DescriptionTextBox
         Me.FilterBox = Me.ManufacturersComboBox
         WireHandlers()
+    End Sub
+
+    ' Chains child to parent by the relation name. Mono resolves a relation DataMember against the parent's list at once
+    ' and refuses it while the parent's own relation list is not there yet (the set is empty until ReloadData fills it;
+    ' it may also drop the member when the parent list empties, and it keeps an empty list when the parent gets its first
+    ' row). So the member is set (again) as soon as the parent's list offers the relation, and the list is taken again
+    ' once the parent has a row; .NET takes it at once, as before.
+    Private Sub BindRelation(ByVal child As System.Windows.Forms.BindingSource, ByVal parent As System.Windows.Forms.BindingSource, ByVal relation As String)
+        child.DataSource = parent
+        Dim bind As System.EventHandler = Sub(sender As Object, e As System.EventArgs)
+                                              If child.DataMember <> relation Then
+                                                  If System.Windows.Forms.ListBindingHelper.GetListItemProperties(parent).Find(relation, True) IsNot Nothing Then child.DataMember = relation
+                                              ElseIf parent.Current IsNot Nothing AndAlso Not TypeOf child.List Is System.ComponentModel.ITypedList Then
+                                                  ' Mono keeps the empty list it took while the parent had no row: resolve it again.
+                                                  CType(child, System.ComponentModel.ISupportInitialize).BeginInit()
+                                                  CType(child, System.ComponentModel.ISupportInitialize).EndInit()
+                                              End If
+                                          End Sub
+        AddHandler parent.ListChanged, Sub(sender As Object, e As System.ComponentModel.ListChangedEventArgs) bind(sender, e)
+        AddHandler parent.CurrentChanged, bind
+        AddHandler parent.DataMemberChanged, bind
+        bind(parent, System.EventArgs.Empty)
     End Sub
 
     Private Sub WireHandlers()
