@@ -141,7 +141,7 @@ Partial Public NotInheritable Class CvProgrammerControl
         Me.OPMODENamesBindingSource.DataSource = Me.BELREBEXDataDataSet
         Me.OPMODENamesBindingSource.DataMember = "OPMODENames"
 
-        ' workers: write one CV, read one CV, read all / a range, program the changed CVs
+        ' workers: read one CV (WriteSelectedCv reads), write one CV (ReadSelectedCv writes), read all / a range, program the changed CVs
         Me.SaveWorker = New System.ComponentModel.BackgroundWorker()
         Me.DecodeWorker = New System.ComponentModel.BackgroundWorker()
         Me.ReadAllBackgroundWorker = New System.ComponentModel.BackgroundWorker()
@@ -381,7 +381,10 @@ Partial Public NotInheritable Class CvProgrammerControl
         Me.ExportButton.Name = "ExportButton"
         Me.ExportButton.Text = "Abort"
         Me.ExportButton.Enabled = False
-        Me.ExportButton.SetBounds(492, 376, 100, 26)
+        ' outside ResultPanel, which LockUi disables while a run may be aborted
+        Me.ExportButton.SetBounds(128, 366, 100, 26)
+        Me.ExportButton.Anchor = AnchorStyles.Bottom Or AnchorStyles.Left
+        treePanel.Controls.Add(Me.ExportButton)
 
         Me.ProgressBar = New AC.ExtendedRenderer.Toolkit.KryptonProgressBar()
         Me.InfoLabel = New KryptonLabel()
@@ -393,7 +396,7 @@ Partial Public NotInheritable Class CvProgrammerControl
         Me.InfoLabel.Visible = False
         Me.HintLabel.SetBounds(8, 464, 480, 20)
         Me.HintLabel.Name = "HintLabel"
-        Me.ResultPanel.Controls.AddRange(New Control() {Me.NameLabel, Me.IndexLabel, Me.DescriptionLabel, Me.ValueCaptionLabel, Me.DepthUpDown, Me.ValueLabel, Me.OptionsPanel, Me.LetterPanel, Me.InputTextBox, Me.ParamButtonPanel, Me.ExportButton, Me.ProgressBar, Me.InfoLabel, Me.HintLabel})
+        Me.ResultPanel.Controls.AddRange(New Control() {Me.NameLabel, Me.IndexLabel, Me.DescriptionLabel, Me.ValueCaptionLabel, Me.DepthUpDown, Me.ValueLabel, Me.OptionsPanel, Me.LetterPanel, Me.InputTextBox, Me.ParamButtonPanel, Me.ProgressBar, Me.InfoLabel, Me.HintLabel})
 
         ' handlers
         AddHandler Me.NodeTree.AfterSelect, AddressOf OnTreeViewAfterSelect
@@ -401,8 +404,8 @@ Partial Public NotInheritable Class CvProgrammerControl
         AddHandler Me.ProgTrackRadioButton.CheckedChanged, AddressOf OnOperationsModeChanged
         AddHandler Me.POMRadioButton.CheckedChanged, AddressOf OnOperationsModeChanged
         AddHandler Me.ReloadButton.Click, AddressOf OnCancelEditClick
-        AddHandler Me.BrowseButton.Click, AddressOf OnReadAllClick
-        AddHandler Me.ResetButton.Click, AddressOf OnReadRangeClick
+        AddHandler Me.BrowseButton.Click, AddressOf OnReadRangeClick
+        AddHandler Me.ResetButton.Click, AddressOf OnReadAllClick
         AddHandler Me.CancelButton.Click, AddressOf OnSelectRangeClick
         AddHandler Me.ApplyButton.Click, AddressOf OnStartClick
         AddHandler Me.ImportButton.Click, AddressOf OnApplyAllClick

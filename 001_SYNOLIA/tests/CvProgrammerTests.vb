@@ -1,0 +1,103 @@
+' Issue 9: the CV programmer of the loco record (CvProgrammerControl), driven through its own buttons against the
+' command-station stand-in (CommandStationFixture of DeviceTests.vb). Its load (HandIDint / SelectAddress) stops before
+' it lists any CV (see the comments), so the CV jobs run as far as that leaves them.
+Public Class CvProgrammerTests
+    Implements IClassFixture(Of CommandStationFixture), IDisposable
+
+    Private ReadOnly cs As CommandStationFixture
+    Private ReadOnly oldInstallPath As String = Startup.QuotedInstallPath
+    Private ReadOnly oldDataDirectory As Object = AppDomain.CurrentDomain.GetData("DataDirectory")
+
+    Private Shared Function L(ByVal id As Integer) As String
+        Return StringResources.LookupString(id)
+    End Function
+
+    ' A new profile (its database files made from the shipped scripts) and the link to the stand-in open, power off.
+    Public Sub New(ByVal fixture As CommandStationFixture)
+        cs = fixture
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "cvp" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        AppDomain.CurrentDomain.SetData("DataDirectory", folder)
+        DatabaseFiles.EnsureDatabaseFiles(Global.My.MySettings.Default)
+        Startup.QuotedInstallPath = "Data Source=" & Path.Combine(folder, "BELREBEXData.sdf")
+        Text.Encoding.RegisterProvider(New GermanSevenBitCodePage())
+        cs.Connect()
+        DeviceProtocol.Logger.SetEnabledFlag(False)
+        ' Init_Main_Window loads the session's loco list; its table name is hidden (the load makes the empty lists).
+        Try
+            Startup.GetSession().LoadRows()
+        Catch ex As System.Data.SqlServerCe.SqlCeException
+        End Try
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Startup.QuotedInstallPath = oldInstallPath
+        AppDomain.CurrentDomain.SetData("DataDirectory", oldDataDirectory)
+    End Sub
+
+    Private Shared Sub WaitWhile(ByVal busy As Func(Of Boolean), ByVal timeout As Integer)
+        Dim until As Date = Date.Now.AddMilliseconds(timeout)
+        While busy() AndAlso Date.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+        Application.DoEvents()
+        Assert.False(busy())
+    End Sub
+
+    ' The programmer as the loco record hosts it, loaded for loco 7: the profile database lacks the loco's decoder
+    ' tables, so LoadLocoData logs the failed fill and leaves no decoder (no programming mode) and no CV.
+    Private Shared Function Load(ByVal host As Form) As CvProgrammerControl
+        Dim programmer As New CvProgrammerControl()
+        host.Controls.Add(programmer)
+        host.Show()
+        programmer.HandIDint(7)
+        Application.DoEvents()
+        Return programmer
+    End Function
+
+    ' The power button switches the track power at the station.
+    <Fact>
+    Public Sub PowerButtonSwitchesTrackPower()
+        Using host As New Form()
+            Dim programmer = Load(host)
+            Dim m As Integer = cs.Mark()
+            programmer.PowerButton.PerformClick()
+            Assert.True(cs.WaitFor(m, "RX 7D-06-03-00-01-79", 1, 2000), "track power on {3,0,1}")
+            Assert.True(DeviceProtocol.Logger.IsEnabledFlag())
+            programmer.PowerButton.PerformClick()
+            Assert.True(cs.WaitFor(m, "RX 7D-06-03-00-00-78", 1, 2000), "track power off {3,0,0}")
+            Assert.False(DeviceProtocol.Logger.IsEnabledFlag())
+        End Using
+    End Sub
+
+    ' Programming on the main: reading is offered only on the programming track. A write on the main switches the
+    ' track power on for itself and back off after; with no decoder loaded (no programming mode) no CV goes out and
+    ' the write reports its failure. A read on the programming track does the same.
+    <Fact>
+    Public Sub PomWriteForcesPowerAndWithoutDecoderSendsNoCv()
+        Using host As New Form()
+            Dim programmer = Load(host)
+            programmer.POMRadioButton.Checked = True
+            Assert.False(programmer.ResetButton.Enabled OrElse programmer.CancelButton.Enabled)
+            Dim m As Integer = cs.Mark()
+            programmer.BrowseButton.PerformClick()
+            Assert.True(programmer.ExportButton.Enabled)
+            WaitWhile(Function() programmer.DecodeWorker.IsBusy, 5000)
+            Assert.True(cs.WaitFor(m, "RX 7D-06-03-00-01-79", 1, 0), "power on for the write")
+            Assert.True(cs.WaitFor(m, "RX 7D-06-03-00-00-78", 1, 2000), "power restored")
+            Assert.False(cs.WaitFor(m, "CV write", 1, 0))
+            Assert.Equal(L(1433181470), programmer.HintLabel.Text)
+            Assert.False(programmer.ExportButton.Enabled)
+
+            programmer.ProgTrackRadioButton.Checked = True
+            Assert.True(programmer.ResetButton.Enabled AndAlso programmer.CancelButton.Enabled)
+            m = cs.Mark()
+            programmer.ResetButton.PerformClick()
+            WaitWhile(Function() programmer.SaveWorker.IsBusy, 5000)
+            Assert.Equal(L(1433181525), programmer.HintLabel.Text)
+            Assert.False(cs.WaitFor(m, "CV read", 1, 200))
+        End Using
+    End Sub
+
+End Class
