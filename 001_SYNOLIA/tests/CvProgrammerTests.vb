@@ -100,4 +100,49 @@ Public Class CvProgrammerTests
         End Using
     End Sub
 
+    ' The load with the loco's decoder row in the profile database: the shipped script lacks the loco's decoder, value
+    ' and mode tables (the files name their columns only by hidden ids), so the test makes them under those ids. The
+    ' load finds the row by the loco's address (its version shows), then stops at the decoder filter, a hidden string
+    ' (CvProgrammerControl.2.vb:127): the control disables itself and lists no CV, so no CV job can be started.
+    <Fact>
+    Public Sub LoadFindsTheLocosDecoderAndStopsAtTheHiddenDecoderFilter()
+        Using connection As New System.Data.SqlServerCe.SqlCeConnection() With {.ConnectionString = Startup.QuotedInstallPath}
+            connection.Open()
+            For Each sql As String In {"CREATE TABLE [OPMODENames] ([{6}] INT)", "CREATE TABLE [LocoValue] ([{0}] INT, [{7}] INT)",
+                                       "CREATE TABLE [LocoDecoder] ([{0}] INT, [{1}] UNIQUEIDENTIFIER, [{2}] INT, [{3}] INT, [{4}] INT, [{5}] INT)",
+                                       "INSERT INTO [LocoDecoder] VALUES (7, @p, 97, 16, 1, 2)"}
+                Using command As New System.Data.SqlServerCe.SqlCeCommand() With {.Connection = connection,
+                        .CommandText = String.Format(sql, L(1433146161), L(1433167307), L(1433143339), L(1433143350), L(1433143303), L(1433143316), L(1433148666), L(1433156492))}
+                    command.Parameters.Add(New System.Data.SqlServerCe.SqlCeParameter() With {.ParameterName = "@p", .Value = Guid.NewGuid()})
+                    command.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+        ' The program's decoder data: one decoder type (Mono takes the CV list's relation only from a list with rows).
+        Dim data As New SYNOLIA.DecoderDataSet()
+        Dim decoders As DataTable = data.Tables(L(1433147087))
+        Dim row As DataRow = decoders.NewRow()
+        For Each column As DataColumn In decoders.Columns
+            If column.DataType Is GetType(Boolean) Then row(column) = True
+            If column.DataType Is GetType(Integer) Then row(column) = 0
+            If column.DataType Is GetType(String) Then row(column) = String.Empty
+        Next
+        row(L(1433147032)) = Guid.NewGuid()
+        decoders.Rows.Add(row)
+        Dim oldDecoderData = DecoderDataSetModule.MainDecoderDataSet
+        DecoderDataSetModule.MainDecoderDataSet = data
+        Try
+            Using host As New Form()
+                Dim programmer = Load(host)
+                Assert.Equal("7", programmer.ADDRESSLabel.Text)
+                Assert.Equal("1" & L(1433170903) & "2", programmer.VersionLabel.Text)
+                Assert.False(programmer.Enabled)
+                Assert.Equal(String.Empty, programmer.TitleLabel.Text)
+                Assert.Equal(0, programmer.NodeTree.Nodes.Count)
+            End Using
+        Finally
+            DecoderDataSetModule.MainDecoderDataSet = oldDecoderData
+        End Try
+    End Sub
+
 End Class
