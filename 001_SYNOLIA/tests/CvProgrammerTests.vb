@@ -56,7 +56,7 @@ Public Class CvProgrammerTests
         Return programmer
     End Function
 
-    ' The power button switches the track power at the station.
+    ' The power button switches the track power at the station; its text follows the station's state (level handler).
     <Fact>
     Public Sub PowerButtonSwitchesTrackPower()
         Using host As New Form()
@@ -65,9 +65,11 @@ Public Class CvProgrammerTests
             programmer.PowerButton.PerformClick()
             Assert.True(cs.WaitFor(m, "RX 7D-06-03-00-01-79", 1, 2000), "track power on {3,0,1}")
             Assert.True(DeviceProtocol.Logger.IsEnabledFlag())
+            WaitWhile(Function() programmer.PowerButton.Text <> L(1433171775), 3000)
             programmer.PowerButton.PerformClick()
             Assert.True(cs.WaitFor(m, "RX 7D-06-03-00-00-78", 1, 2000), "track power off {3,0,0}")
             Assert.False(DeviceProtocol.Logger.IsEnabledFlag())
+            WaitWhile(Function() programmer.PowerButton.Text <> L(1433171035), 3000)
         End Using
     End Sub
 
