@@ -24,6 +24,8 @@ Partial Public NotInheritable Class DataEntryControl
         ' Each of these sources is bound to the previous BindingSource. A Filter or Position
         ' change upstream therefore changes what the next one lists.
         GetDecoderBindingSource().DataSource = GetPageBindingSource()
+        ' Mono drops a relation DataMember set before its parent is bound (InitializeLayout): set it once the parent is.
+        GetDecoderBindingSource().DataMember = StringResources.LookupString(1433156242)
         ParamGroupsBindingSource.DataSource = GetDecoderData()
         ParamDisplayTypesBindingSource.DataSource = GetDecoderData()
         ParamCommonNamesBindingSource.DataSource = GetDecoderData()
