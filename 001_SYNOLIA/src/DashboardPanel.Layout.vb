@@ -473,8 +473,9 @@ Partial Friend NotInheritable Class DashboardPanel
         Me.KryptonGroupBox1.ResumeLayout(False)
         Me.ResumeLayout(False)
 
-        ' The other names of the same objects.
-        Me.mainPanel = Me.KryptonPanel1 : Me.SpeedControlPanel = Me.KryptonPanel1 : Me.pnlByName = Me.KryptonPanel1
+        ' The other names of the same objects. pnlByName is the record button: BindToValue hides it and widens the name
+        ' list over its place.
+        Me.mainPanel = Me.KryptonPanel1 : Me.SpeedControlPanel = Me.KryptonPanel1 : Me.pnlByName = Me.KryptonButton6
         Me.groupBox1 = Me.KryptonGroupBox1
         Me.modeComboBox = Me.KryptonComboBox1 : Me.cmbxName = Me.KryptonComboBox1
         Me.domainUpDown1 = Me.KryptonDomainUpDown1 : Me.cmbxScreen = Me.KryptonDomainUpDown1 : Me.ChannelButton = Me.KryptonDomainUpDown1
