@@ -80,8 +80,9 @@ Public Class LocoTests
 
     ''' <summary>
     ''' The dialog as DecoderStatusControl's assist button opens it (shown here without blocking). Its Shown handler
-    ''' binds the detection control to the decoder data; it stops at the SUSI makers' filter, a hidden string
-    ''' (DataEntryControl.2.vb:37), after which the buttons work on what is bound so far.
+    ''' binds the detection control to the decoder data; it stops at the SUSI makers' filter, a hidden string (set by
+    ''' the layout, SYNOLIA/DataEntryControl.vb:553, applied when Shown binds that list, DataEntryControl.2.vb:34), after
+    ''' which the buttons work on what is bound so far (the makers, decoder types and their formats).
     ''' </summary>
     Private Shared Function OpenDetection() As SYNOLIA.KDetectDecoderDialog
         Dim dialog As New SYNOLIA.KDetectDecoderDialog()
@@ -120,35 +121,41 @@ Public Class LocoTests
         End Try
     End Sub
 
-    ' Program and save: the name goes to the decoder (SX2 parameters 120 on) and reads back from the station; the
-    ' run goes on to the database step (its status text), where the rows are found by the bound columns, which the
-    ' stopped binding left unset. Programming alone ends with its success text.
+    ' Program and save in a format of the decoder type picked in the decoder lists (from the decoder database). Program
+    ' only writes the short DCC address (CV29, CV1; the station's decoder keeps its address 3 for the other tests) and
+    ' the name (SX2 parameters 120 on), which reads back from the station. Program and save also stores the loco in the
+    ' station (frame 8: address 3, format 12), then stops at the database step: the loco's row is written with hidden
+    ' SQL (SaveDecoderEntry, DecoderDataSetModule.vb:1104).
     <Fact>
-    Public Sub ProgramWritesTheNameToTheDecoder()
+    Public Sub ProgramWritesAddressFormatAndName()
         Dim dialog = OpenDetection()
         Try
             Dim detect As DataEntryControl = dialog.KDetectDecoder1
             Using answers As New DialogAnswerer(dialog)
+                Assert.Equal("Typ A", detect._decoderComboBox.Text)
+                detect._formatComboBox.SelectedItem = L(1433165922)
+                Assert.Equal(L(1433168984), detect._fsComboBox.SelectedItem)
                 detect._locoNameTextBox.Text = "Lok 7"
-                detect._addressNumericUpDown.Value = 7
+                detect._addressNumericUpDown.Value = 3
                 Dim m As Integer = cs.Mark()
-                detect._saveProgLocoButton.PerformClick()
+                detect._progLocoButton.PerformClick()
                 Assert.True(detect.IsRunning())
-                WaitWhile(Function() detect._saveProgBackgroundWorker.IsBusy, 20000)
-                Assert.True(cs.WaitFor(m, "PAR write 120 = 76", 1, 0))
-                Assert.True(cs.WaitFor(m, "PAR write 124 = 55", 1, 0))
+                WaitWhile(Function() detect._progBackgroundWorker.IsBusy, 20000)
+                For Each line As String In {"PAR write 124 = 55", "CV write 29 = 6", "CV write 1 = 3"}
+                    Assert.True(cs.WaitFor(m, line, 1, 0), line)
+                Next
                 Dim value As Byte
                 Assert.True(DeviceProtocol.Logger.OnReadParameter(120, value))
                 Assert.Equal(CByte(AscW("L"c)), value)
+                Assert.Equal(L(1433187011), detect.GetStatusLabel().Text)
+
+                m = cs.Mark()
+                detect._saveProgLocoButton.PerformClick()
+                WaitWhile(Function() detect._saveProgBackgroundWorker.IsBusy, 20000)
+                Assert.True(cs.WaitFor(m, "CV write 1 = 3", 1, 0))
+                Assert.True(cs.WaitFor(m, "-08-00-03-0C-03-", 1, 0), "loco entry")
                 Assert.Equal(L(1433169304), detect.GetStatusLabel().Text)
                 Assert.False(detect.IsRunning())
-
-                detect._locoNameTextBox.Text = "Lok 8"
-                detect._progLocoButton.PerformClick()
-                WaitWhile(Function() detect._progBackgroundWorker.IsBusy, 20000)
-                Assert.True(DeviceProtocol.Logger.OnReadParameter(124, value))
-                Assert.Equal(CByte(AscW("8"c)), value)
-                Assert.Equal(L(1433187011), detect.GetStatusLabel().Text)
                 Assert.Empty(answers.Messages)
             End Using
         Finally
@@ -220,6 +227,45 @@ Public Class LocoTests
             End Using
             cab.Close()
         End Using
+    End Sub
+
+    ' The cab opens the record of its loco (LocoData/DashboardPanel.vb:358): the session's counter for the cab's list
+    ' (PageStateSync restores it at start) names loco 7, which the loco list (hidden table) lacks, so the drive controls
+    ' stay off while the record button opens loco 7's record as a modal window. Bound to one loco (BindToValue, as the
+    ' CV programmer inside the record does), the cab fixes both lists and hides the record button.
+    <Fact>
+    Public Sub CabOpensTheRecordOfItsLoco()
+        Dim files As New LocoUserFilesTableAdapter()
+        files.Connection.ConnectionString = Startup.QuotedInstallPath
+        Dim data As New SYNOLIA.BELREBEXDataDataSet()
+        data.LocoUserFiles.Rows.Add(7, "plan.pdf", "plan.pdf")
+        files.Update(data.LocoUserFiles)
+        Startup.QuotedBackupPath = Startup.QuotedInstallPath ' ProgSettings, as in LocoRecordLoadsItsAttachments
+        Startup.GetSession().SetCounter(100, 7)
+        Try
+            Using host As New Form()
+                Dim cab As New DashboardPanel()
+                Dim bound As New DashboardPanel() With {.Left = 210}
+                host.Controls.AddRange({cab, bound})
+                host.Show()
+                cab.Initialize()
+                bound.BindToValue(7)
+                Assert.Equal(7, cab.GetSelectedValue())
+                Assert.False(cab.KryptonTrackBar2.Enabled OrElse cab.LightButton.Enabled OrElse cab.KryptonButton2.Enabled)
+                ' The record's load stops at its file-dialog filter (hidden string), which leaves ShowDialog.
+                Assert.Throws(Of ArgumentException)(Sub() cab.KryptonButton6.PerformClick())
+                Dim record As SYNOLIA.LocoDataForm = Application.OpenForms.OfType(Of SYNOLIA.LocoDataForm)().Single()
+                Assert.Equal(1, record.LocoUserFilesBindingSource.Count)
+                record.Dispose()
+
+                Assert.Equal(7, bound.GetSelectedValue())
+                Assert.False(bound.KryptonButton6.Visible)
+                Assert.True(bound.KryptonPanel1.Visible)
+                Assert.False(bound.KryptonComboBox1.Enabled OrElse bound.KryptonDomainUpDown1.Enabled)
+            End Using
+        Finally
+            Startup.GetSession().SetCounter(100, 0)
+        End Try
     End Sub
 
     ' The loco record as the cab's record button opens it (LocoData/DashboardPanel.vb:358, here without blocking), on a
