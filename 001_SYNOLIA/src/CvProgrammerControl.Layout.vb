@@ -135,7 +135,7 @@ Partial Public NotInheritable Class CvProgrammerControl
         Me.LocoDecoderBindingSource = New BindingSource(Me._components)
         Me.OPMODENamesBindingSource = New BindingSource(Me._components)
         Me.LocoDecoderBindingSource.DataSource = Me.BELREBEXDataDataSet
-        Me.LocoDecoderBindingSource.DataMember = "LocoDecoder"
+        Me.LocoDecoderBindingSource.DataMember = Me.BELREBEXDataDataSet.LocoDecoder.TableName
         Me.LocoValueBindingSource.DataSource = Me.BELREBEXDataDataSet
         Me.LocoValueBindingSource.DataMember = "LocoValue"
         Me.OPMODENamesBindingSource.DataSource = Me.BELREBEXDataDataSet

@@ -538,8 +538,13 @@ Public Class LocoDecoderAdapter
     Inherits BelrebexNamedTableAdapter
 
     Public Sub New()
-        MyBase.New("LocoDecoder")
+        MyBase.New("LocoDecoder", 1, "ID_LOCO", "DecoderGUID", "ManufacturerID", "ProgType", "VersionMajor", "VersionMinor")
     End Sub
+
+    ''' <summary>The data set's table stands under the name the screens bind it by.</summary>
+    Protected Overrides Function TableOf(ByVal dataSet As DataSet) As DataTable
+        Return CType(dataSet, SYNOLIA.BELREBEXDataDataSet).LocoDecoder
+    End Function
 
     Friend Function bao() As SqlCeConnection
         Return Me.Connection
@@ -587,7 +592,7 @@ Public Class LocoValueAdapter
     Inherits BelrebexNamedTableAdapter
 
     Public Sub New()
-        MyBase.New("LocoValue")
+        MyBase.New("LocoValue", 3, "ID_LOCO", "Family", "Number", "Value")
     End Sub
 
     Friend Function cbg() As SqlCeConnection
@@ -620,7 +625,7 @@ Public Class DataAdapterHost
     Inherits BelrebexNamedTableAdapter
 
     Public Sub New()
-        MyBase.New("OPMODENames")
+        MyBase.New("OPMODENames", 1, "OPMODE")
     End Sub
 
     Friend Function gdz() As SqlCeConnection

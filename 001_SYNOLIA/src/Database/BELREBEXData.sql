@@ -90,6 +90,31 @@ CREATE TABLE [LocoDataPicture] (
     [Icon] NVARCHAR(260) NOT NULL PRIMARY KEY
 );
 
+-- The loco's decoder, its stored CV/byte values and the operating-mode names (LocoDecoderAdapter, LocoValueAdapter,
+-- DataAdapterHost; the loco record's CV programmer, SX1 settings panel and decoder page). The files name their columns
+-- only by hidden strings: the data set declares them under those names and the adapters match them by position to
+-- these (the loco id first, as FillByLocoId reads it).
+CREATE TABLE [LocoDecoder] (
+    [ID_LOCO] INT NOT NULL PRIMARY KEY,
+    [DecoderGUID] UNIQUEIDENTIFIER,
+    [ManufacturerID] INT,
+    [ProgType] INT,
+    [VersionMajor] INT,
+    [VersionMinor] INT
+);
+
+CREATE TABLE [LocoValue] (
+    [ID_LOCO] INT NOT NULL,
+    [Family] NVARCHAR(100) NOT NULL,
+    [Number] INT NOT NULL,
+    [Value] INT,
+    PRIMARY KEY ([ID_LOCO], [Family], [Number])
+);
+
+CREATE TABLE [OPMODENames] (
+    [OPMODE] INT NOT NULL PRIMARY KEY
+);
+
 -- ProgSettings is read over Startup.QuotedBackupPath (a path built from hidden strings); the table is made here too.
 CREATE TABLE [ProgSettings] (
     [ID] INT NOT NULL PRIMARY KEY

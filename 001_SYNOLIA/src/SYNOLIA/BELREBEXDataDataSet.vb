@@ -82,9 +82,11 @@ Partial Public Class BELREBEXDataDataSet
     Private ReadOnly _busMapper As New BelrebexTable("BusMapper", "Bus", GetType(Integer), "WP", GetType(Boolean), "VDD", GetType(Boolean), "VDDQ", GetType(Boolean), "VPP", GetType(Boolean), "WSS", GetType(Boolean), "WPWR", GetType(Boolean), "Relay", GetType(Boolean), "Temperature", GetType(Boolean))
     Private ReadOnly _translater As New BelrebexTable("Translater")
     Private ReadOnly _switchBoard As New BelrebexTable("SwitchBoard", "Source", GetType(Integer), "Destination", GetType(Byte))
-    Private ReadOnly _opModeNames As New BelrebexTable("OPMODENames")
-    Private ReadOnly _locoDecoder As New BelrebexTable("LocoDecoder")
-    Private ReadOnly _locoValue As New BelrebexTable("LocoValue")
+    ' Columns under the names the screens read them by (hidden strings), in the order of the schema script's columns.
+    Private ReadOnly _opModeNames As New BelrebexTable("OPMODENames", StringResources.LookupString(1433148666), GetType(Integer))
+    ' The loco's decoder table stands under the name that the decoder page and the detect dialog bind it by.
+    Private ReadOnly _locoDecoder As New BelrebexTable(StringResources.LookupString(1433166887), StringResources.LookupString(1433146161), GetType(Integer), StringResources.LookupString(1433167307), GetType(Guid), StringResources.LookupString(1433143339), GetType(Integer), StringResources.LookupString(1433143350), GetType(Integer), StringResources.LookupString(1433143303), GetType(Integer), StringResources.LookupString(1433143316), GetType(Integer))
+    Private ReadOnly _locoValue As New BelrebexTable("LocoValue", StringResources.LookupString(1433146161), GetType(Integer), StringResources.LookupString(1433156510), GetType(String), StringResources.LookupString(1433156492), GetType(Integer), StringResources.LookupString(1433174047), GetType(Integer))
     Private ReadOnly _locoData As New BelrebexTable("LocoData")
     Private ReadOnly _locoUserData As New BelrebexTable("LocoUserData", "ID_LOCO", GetType(Integer), "OBJ_NAME", GetType(String), "VALUE", GetType(String))
     Private ReadOnly _locoClass As New BelrebexTable("LocoClass")
