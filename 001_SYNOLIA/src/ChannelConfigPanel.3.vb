@@ -328,7 +328,7 @@ Partial Public NotInheritable Class ChannelConfigPanel
     End Sub
 
     Private Sub LoadFileName()
-        Me._helpFilePath = GetDeviceBindings().Current(StringResources.LookupString(1433147343)).ToString()
+        Me._helpFilePath = __ncc8fefa54a8edaeb73d8dd60().Current(StringResources.LookupString(1433147343)).ToString()
         If _helpFilePath <> String.Empty Then
             _helpFilePath = Startup.AppDirectoryPath & StringResources.LookupString(1433153555) & _helpFilePath
             ' The help button is shown only when the combined path exists on disk. An empty file

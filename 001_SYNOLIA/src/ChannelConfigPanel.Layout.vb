@@ -244,7 +244,8 @@ Partial Public NotInheritable Class ChannelConfigPanel
                 Dim key As String = FamilyName() & CStr(index)
                 Dim text As String = String.Format(StringResources.LookupString(1433181431), FamilyName(), CStr(index), .Item(row)(StringResources.LookupString(1433157017)), CStr(_dataBytes(index)))
                 Dim node As TreeNode = GetNodeTree().Nodes.Add(key, text)
-                node.Tag = key
+                ' OnTreeNodeSelected reads the byte number from characters 3 to 6 of the tag.
+                node.Tag = "SX" & index.ToString("0000")
                 node.ForeColor = _bitColors(index)
             Next
         End With
@@ -259,7 +260,7 @@ Partial Public NotInheritable Class ChannelConfigPanel
         Else
             shown = CStr(value)
         End If
-        Dim position As Integer = GetChannelBindings().Find(_groupProperties(StringResources.LookupString(1433156492)), index)
+        Dim position As Integer = GetChannelBindings().Find(StringResources.LookupString(1433156492), index)
         If position >= 0 Then
             found(0).Text = String.Format(StringResources.LookupString(1433181431), FamilyName(), CStr(index), GetChannelBindings().Item(position)(StringResources.LookupString(1433157017)), shown)
         End If
@@ -275,7 +276,7 @@ Partial Public NotInheritable Class ChannelConfigPanel
     ''' <summary>Shows one byte: its description, its value, and its bits or its presets.</summary>
     Private Sub ShowBlock(ByVal index As Integer)
         _currentAddress = index
-        Dim position As Integer = GetChannelBindings().Find(_groupProperties(StringResources.LookupString(1433156492)), index)
+        Dim position As Integer = GetChannelBindings().Find(StringResources.LookupString(1433156492), index)
         RemoveHandler GetBaudRateBox().ValueChanged, AddressOf OnValueChanged
         GetBaudRateBox().Value = _dataBytes(index)
         AddHandler GetBaudRateBox().ValueChanged, AddressOf OnValueChanged
@@ -384,7 +385,7 @@ Partial Public NotInheritable Class ChannelConfigPanel
         Me.locoValueBindingSource = New BindingSource(Me._components)
         Me.opmodeNamesBindingSource = New BindingSource(Me._components)
         Me._locoDecoderBindingSource.DataSource = Me._belrebexDataDataSet
-        Me._locoDecoderBindingSource.DataMember = "LocoDecoder"
+        Me._locoDecoderBindingSource.DataMember = Me._belrebexDataDataSet.LocoDecoder.TableName
         Me.locoValueBindingSource.DataSource = Me._belrebexDataDataSet
         Me.locoValueBindingSource.DataMember = "LocoValue"
         Me.opmodeNamesBindingSource.DataSource = Me._belrebexDataDataSet
