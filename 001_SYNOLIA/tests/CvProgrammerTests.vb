@@ -45,8 +45,8 @@ Public Class CvProgrammerTests
         Assert.False(busy())
     End Sub
 
-    ' The programmer as the loco record hosts it, loaded for loco 7: the profile database lacks the loco's decoder
-    ' tables, so LoadLocoData logs the failed fill and leaves no decoder (no programming mode) and no CV.
+    ' The programmer as the loco record hosts it, loaded for loco 7: the profile database holds no decoder row for it,
+    ' so LoadLocoData leaves no decoder (no programming mode) and no CV.
     Private Shared Function Load(ByVal host As Form) As CvProgrammerControl
         Dim programmer As New CvProgrammerControl()
         host.Controls.Add(programmer)
@@ -102,23 +102,17 @@ Public Class CvProgrammerTests
         End Using
     End Sub
 
-    ' The load with the loco's decoder row in the profile database: the shipped script lacks the loco's decoder, value
-    ' and mode tables (the files name their columns only by hidden ids), so the test makes them under those ids. The
-    ' load finds the row by the loco's address (its version shows), then stops at the decoder filter, a hidden string
-    ' (CvProgrammerControl.2.vb:127): the control disables itself and lists no CV, so no CV job can be started.
+    ' The load with the loco's decoder row in the profile database: the load finds the row by the loco's address (its
+    ' version shows), then stops at the decoder filter, a hidden string (CvProgrammerControl.2.vb:127): the control
+    ' disables itself and lists no CV, so no CV job can be started.
     <Fact>
     Public Sub LoadFindsTheLocosDecoderAndStopsAtTheHiddenDecoderFilter()
         Using connection As New System.Data.SqlServerCe.SqlCeConnection() With {.ConnectionString = Startup.QuotedInstallPath}
             connection.Open()
-            For Each sql As String In {"CREATE TABLE [OPMODENames] ([{6}] INT)", "CREATE TABLE [LocoValue] ([{0}] INT, [{7}] INT)",
-                                       "CREATE TABLE [LocoDecoder] ([{0}] INT, [{1}] UNIQUEIDENTIFIER, [{2}] INT, [{3}] INT, [{4}] INT, [{5}] INT)",
-                                       "INSERT INTO [LocoDecoder] VALUES (7, @p, 97, 16, 1, 2)"}
-                Using command As New System.Data.SqlServerCe.SqlCeCommand() With {.Connection = connection,
-                        .CommandText = String.Format(sql, L(1433146161), L(1433167307), L(1433143339), L(1433143350), L(1433143303), L(1433143316), L(1433148666), L(1433156492))}
-                    command.Parameters.Add(New System.Data.SqlServerCe.SqlCeParameter() With {.ParameterName = "@p", .Value = Guid.NewGuid()})
-                    command.ExecuteNonQuery()
-                End Using
-            Next
+            Using command As New System.Data.SqlServerCe.SqlCeCommand("INSERT INTO [LocoDecoder] VALUES (7, @p, 97, 16, 1, 2)", connection)
+                command.Parameters.Add(New System.Data.SqlServerCe.SqlCeParameter() With {.ParameterName = "@p", .Value = Guid.NewGuid()})
+                command.ExecuteNonQuery()
+            End Using
         End Using
         ' The program's decoder data: one decoder type (Mono takes the CV list's relation only from a list with rows).
         Dim data As New SYNOLIA.DecoderDataSet()

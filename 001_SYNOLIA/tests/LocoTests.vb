@@ -304,8 +304,7 @@ Public Class LocoTests
     End Sub
 
     ' The CV programmer of the loco record (HandIDint / SelectAddress): its cab is bound to the loco (BindToValue). The
-    ' loco's decoder table is not in the profile database (its columns are hidden strings), so LoadLocoData logs the
-    ' failed fill (its own error path) and lists no CVs.
+    ' loco has no decoder row in the profile database, so it lists no CVs.
     <Fact>
     Public Sub CvProgrammerBindsItsCabToTheLoco()
         Using host As New Form()
@@ -320,8 +319,8 @@ Public Class LocoTests
         End Using
     End Sub
 
-    ' The SX1 settings panel of the loco record (ArchiveInz): its load stops at the help file named in the loco's decoder
-    ' row (ChannelConfigPanel.3.vb:331), which the profile database lacks (LocoDecoder's columns are hidden strings).
+    ' The SX1 settings panel of the loco record (ArchiveInz): its load stops at a hidden filter
+    ' (ChannelConfigPanel.2.vb:110).
     ' Read takes bytes 2-5 from the decoder on the station into the panel; save writes bytes 1-8 back.
     <Fact>
     Public Sub SettingsPanelReadsAndWritesTheDecoderBytes()
@@ -331,10 +330,7 @@ Public Class LocoTests
             Dim panel As New ChannelConfigPanel()
             host.Controls.Add(panel)
             host.Show()
-            Try
-                panel.ArchiveInz(7)
-            Catch ex As NullReferenceException
-            End Try
+            panel.ArchiveInz(7)
             Dim m As Integer = cs.Mark()
             panel._readAllButton.PerformClick()
             WaitWhile(Function() panel._readWorker.IsBusy, 20000)
@@ -350,8 +346,8 @@ Public Class LocoTests
         End Using
     End Sub
 
-    ' The decoder page of the loco record (LocoData_Browser_Inz): its load stops at the loco's decoder table, which
-    ' the profile database lacks. Reading the identity takes the decoder on the programming track (its format CV and
+    ' The decoder page of the loco record (LocoData_Browser_Inz): its load stops at a hidden sort
+    ' (CapabilityPickerPanel_Code.vb:59). Reading the identity takes the decoder on the programming track (its format CV and
     ' name); the decoder there (address 3) is not this loco's (7), so the panel asks before it takes it over.
     ' Programming with an empty name is refused before anything is collected.
     <Fact>
@@ -362,7 +358,7 @@ Public Class LocoTests
             host.Show()
             Try
                 picker.LocoData_Browser_Inz(7)
-            Catch ex As System.Data.SqlServerCe.SqlCeException
+            Catch ex As ArgumentException
             End Try
             picker.NameBox.Text = String.Empty
             picker.SecondButton.PerformClick()
