@@ -102,6 +102,8 @@ Partial Public Class BELREBEXDataDataSet
         MyBase.New()
         Me.DataSetName = "BELREBEXDataDataSet"
         _locoPictures.PrimaryKey = New Global.System.Data.DataColumn() {_locoPictures.Columns(0), _locoPictures.Columns(2)}
+        _locoUserData.PrimaryKey = New Global.System.Data.DataColumn() {_locoUserData.Columns(0), _locoUserData.Columns(1)}
+        _locoUserFiles.PrimaryKey = New Global.System.Data.DataColumn() {_locoUserFiles.Columns(0), _locoUserFiles.Columns(1)}
         For Each table As Global.System.Data.DataTable In New Global.System.Data.DataTable() {_qc, _qr, _comPort, _locoBus, _busMapper, _translater, _switchBoard, _opModeNames, _locoDecoder, _locoValue, _locoData, _locoUserData, _locoClass, _locoFuncClass, _locoFuncDesc, _funcTemplate, _locoDataPicture, _lsoMechanicsType, _lsoDiagrams, _lsoPowerSourceType, _locoUserFiles, _locoPictures}
             Me.Tables.Add(table)
         Next

@@ -1,0 +1,147 @@
+Imports System.Reflection
+
+' Issue 9: the loco record window (SYNOLIA.LocoDataForm) on a profile database made from the shipped scripts. The
+' record's load stops at the picture dialog's filter, a hidden string (LocoDataForm.3.vb:249), so its panel stays
+' hidden; the tests reach the buttons, boxes and lists through the handlers the screen wires to them (Click).
+Public Class LocoRecordTests
+    Implements IClassFixture(Of CommandStationFixture), IDisposable
+
+    Private ReadOnly cs As CommandStationFixture
+    Private ReadOnly folder As String = Path.Combine(Path.GetTempPath(), "record" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly oldInstallPath As String = Startup.QuotedInstallPath
+    Private ReadOnly oldBackupPath As String = Startup.QuotedBackupPath
+    Private ReadOnly oldRegistryPath As String = Startup.RegistryInstallPath
+    Private ReadOnly oldDataDirectory As Object = AppDomain.CurrentDomain.GetData("DataDirectory")
+    Private ReadOnly record As SYNOLIA.LocoDataForm
+
+    Private Shared Function L(ByVal id As Integer) As String
+        Return StringResources.LookupString(id)
+    End Function
+
+    ' A new profile (its database files from the shipped scripts) in its own folder, and the record of loco 7 opened
+    ' as the cab opens it (here without blocking). ProgSettings is read over a path built from hidden strings: the
+    ' profile database here.
+    Public Sub New(ByVal fixture As CommandStationFixture)
+        cs = fixture
+        Directory.CreateDirectory(folder)
+        AppDomain.CurrentDomain.SetData("DataDirectory", folder)
+        DatabaseFiles.EnsureDatabaseFiles(Global.My.MySettings.Default)
+        Startup.RegistryInstallPath = folder
+        Startup.QuotedInstallPath = "Data Source=" & Path.Combine(folder, "BELREBEXData.sdf")
+        Startup.QuotedBackupPath = Startup.QuotedInstallPath
+        record = New SYNOLIA.LocoDataForm(7)
+        Try
+            record.Show()
+        Catch ex As ArgumentException
+        End Try
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        record.Dispose()
+        Startup.QuotedInstallPath = oldInstallPath
+        Startup.QuotedBackupPath = oldBackupPath
+        Startup.RegistryInstallPath = oldRegistryPath
+        AppDomain.CurrentDomain.SetData("DataDirectory", oldDataDirectory)
+    End Sub
+
+    ' Raises a control's event as the user would (OnClick, OnDragDrop, ...), so the handler the screen wires runs.
+    Private Shared Sub Raise(ByVal target As Control, ByVal onEvent As String, ByVal e As EventArgs)
+        target.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
+    End Sub
+
+    Private Function StatusRows() As Dictionary(Of String, String)
+        Dim rows As New Dictionary(Of String, String)
+        Dim adapter As New LocoUserDataTableAdapter()
+        adapter.Connection.ConnectionString = Startup.QuotedInstallPath
+        For Each row As DataRow In adapter.GetLocoUserDataRowList()
+            If CInt(row(0)) = 7 Then rows(CStr(row(1))) = CStr(row(2))
+        Next
+        Return rows
+    End Function
+
+    ' Fills in a file dialog (Mono's own dialog window) with a path and confirms it.
+    Private Shared Sub Choose(ByVal dialog As Form, ByVal file As String)
+        dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+        dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+    End Sub
+
+    ' Save and close: every tagged field of the data page becomes a status row keyed by its Tag (a function name
+    ' by its Tag and "_text"), with the picture flag; a text that is no date in a date field is not stored.
+    <Fact>
+    Public Sub SaveAndCloseStoresTheFieldsByTag()
+        record.kryptonTextBox2.Text = "Baureihe 50"
+        record.kryptonComboBox6.Text = "Epoche III"
+        record.kryptonTextBox7.Text = "kein Datum"
+        record.KryptonComboBox3.Text = "Pfeife"
+        Raise(record.locoDataSaveButton, "OnClick", EventArgs.Empty)
+        Dim rows = StatusRows()
+        Assert.Equal("Baureihe 50", rows("kryptonTextBox2"))
+        Assert.Equal("Epoche III", rows("kryptonComboBox6"))
+        Assert.Equal("Pfeife", rows(record.KryptonComboBox3.Tag & "_text"))
+        Assert.Equal("False", rows("PICTURE"))
+        Assert.False(rows.ContainsKey("kryptonTextBox7"))
+        Assert.False(record.Visible)
+    End Sub
+
+    ' Save without closing, twice: a changed field updates its row, a field made blank removes its row, the other
+    ' rows of the loco stay; the record stays open.
+    <Fact>
+    Public Sub SaveUpdatesChangedFieldsAndRemovesBlankOnes()
+        record.kryptonTextBox2.Text = "Baureihe 50"
+        record.kryptonTextBox3.Text = "Tender"
+        record.kryptonTextBox9.Text = "120"
+        Raise(record.SaveButton, "OnClick", EventArgs.Empty)
+        record.kryptonTextBox2.Text = "Baureihe 52"
+        record.kryptonTextBox3.Text = String.Empty
+        Raise(record.SaveButton, "OnClick", EventArgs.Empty)
+        Dim rows = StatusRows()
+        Assert.Equal("Baureihe 52", rows("kryptonTextBox2"))
+        Assert.False(rows.ContainsKey("kryptonTextBox3"))
+        Assert.Equal("120", rows("kryptonTextBox9"))
+        Assert.True(record.Visible)
+    End Sub
+
+    ' Cancel drops the edits and closes the record: nothing is written.
+    <Fact>
+    Public Sub CancelClosesWithoutSaving()
+        record.kryptonTextBox2.Text = "Baureihe 50"
+        Raise(record.locoDataCancelButton, "OnClick", EventArgs.Empty)
+        Assert.Empty(StatusRows())
+        Assert.False(record.Visible)
+    End Sub
+
+    ' The record refuses to close while its SX1 settings panel is busy with the decoder (a read from the station),
+    ' and closes once it is done. A changed CV of the CV programmer blocks the close too, but the programmer lists no
+    ' CVs: the loco's decoder table is not in the profile database.
+    <Fact>
+    Public Sub CloseIsRefusedWhileTheDecoderIsBeingRead()
+        cs.Connect()
+        Dim panel As ChannelConfigPanel = record.ksX1ProgramControlEmbedded1
+        Raise(panel._readAllButton, "OnClick", EventArgs.Empty)
+        record.Close()
+        Assert.True(record.Visible)
+        Dim until As Date = Date.Now.AddSeconds(20)
+        While panel.IsEditing() AndAlso Date.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+        record.Close()
+        Assert.False(record.Visible)
+    End Sub
+
+    ' Dates: a day picked on either calendar goes into its field as a short date, and is stored as such.
+    <Fact>
+    Public Sub CalendarsFillTheDateFields()
+        Dim day As New Date(2024, 5, 17)
+        record.kryptonMonthCalendar1.SelectionStart = day
+        Raise(record.kryptonMonthCalendar1, "OnDateSelected", New DateRangeEventArgs(day, day))
+        record.kryptonMonthCalendar2.SelectionStart = day.AddDays(1)
+        Raise(record.kryptonMonthCalendar2, "OnDateSelected", New DateRangeEventArgs(day.AddDays(1), day.AddDays(1)))
+        Assert.Equal(day.ToShortDateString(), record.kryptonTextBox7.Text)
+        Raise(record.SaveButton, "OnClick", EventArgs.Empty)
+        Dim rows = StatusRows()
+        Assert.Equal(day.ToShortDateString(), rows("kryptonTextBox7"))
+        Assert.Equal(day.AddDays(1).ToShortDateString(), rows("kryptonTextBox8"))
+    End Sub
+
+End Class
