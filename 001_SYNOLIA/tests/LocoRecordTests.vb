@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports System.Drawing
 
 ' Issue 9: the loco record window (SYNOLIA.LocoDataForm) on a profile database made from the shipped scripts. The
 ' record's load stops at the picture dialog's filter, a hidden string (LocoDataForm.3.vb:249), so its panel stays
@@ -142,6 +143,51 @@ Public Class LocoRecordTests
         Dim rows = StatusRows()
         Assert.Equal(day.ToShortDateString(), rows("kryptonTextBox7"))
         Assert.Equal(day.AddDays(1).ToShortDateString(), rows("kryptonTextBox8"))
+    End Sub
+
+    Private Function NewPicture(ByVal name As String) As String
+        Dim file As String = Path.Combine(folder, name)
+        Using picture As New Bitmap(8, 6)
+            picture.Save(file, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Return file
+    End Function
+
+    ' The loco photo: a picture loaded from a file is shown and, on save, copied into the profile's folder under a new
+    ' name that the PHOTO_FILE row holds; cleared and saved again, the row goes. (Its export names the file after the
+    ' loco table's "locomotive_id", a column that table lacks: LocoDataForm.6.vb:283 shows its "Problem saving file.")
+    <Fact>
+    Public Sub PhotoIsLoadedStoredAndCleared()
+        Dim photo As String = NewPicture("lok.png")
+        Using answers As New DialogAnswerer(record)
+            answers.Handler = Sub(dialog As Form) Choose(dialog, photo)
+            Raise(record.loadPictureButton, "OnClick", EventArgs.Empty)
+        End Using
+        Assert.Equal(New Size(8, 6), record.locoPictureBox.Image.Size)
+        Assert.True(record.DeletePictureButton.Enabled AndAlso record.SavePictureButton.Enabled)
+        Raise(record.SaveButton, "OnClick", EventArgs.Empty)
+        Dim stored As String = StatusRows()("PHOTO_FILE")
+        Assert.EndsWith(".png", stored)
+        Assert.True(File.Exists(Path.Combine(folder, stored)))
+
+        Raise(record.DeletePictureButton, "OnClick", EventArgs.Empty)
+        Assert.Null(record.locoPictureBox.Image)
+        Assert.False(record.DeletePictureButton.Enabled)
+        Raise(record.SaveButton, "OnClick", EventArgs.Empty)
+        Assert.False(StatusRows().ContainsKey("PHOTO_FILE"))
+    End Sub
+
+    ' A file dropped on the photo has its formats and names listed in message boxes (the drop handler does no more).
+    ' (Paste reads the clipboard through GetDataObject, which under Mono's X11 clipboard lists no image formats, so it
+    ' leaves the photo as it is.)
+    <Fact>
+    Public Sub DropOnThePhotoListsWhatWasDropped()
+        Dim photo As String = NewPicture("drop.png")
+        Using answers As New DialogAnswerer(record)
+            Dim drop As New DataObject(DataFormats.FileDrop, New String() {photo})
+            Raise(record.locoPictureBox, "OnDragDrop", New DragEventArgs(drop, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+            Assert.Contains(photo, answers.Messages)
+        End Using
     End Sub
 
 End Class

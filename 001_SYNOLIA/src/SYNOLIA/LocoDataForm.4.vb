@@ -121,7 +121,7 @@ Partial Public Class LocoDataForm
                 End If
             ' No picture: the PHOTO_FILE row and the stored file are both removed; a failed delete
             ' is ignored, and the row is gone either way.
-            Case String.Empty
+            Case String.Empty, "No picture found."
                 index = GetStatusBindingSource.Find(KeyProperties("OBJ_NAME"), "PHOTO_FILE")
                 If index >= 0 Then GetStatusBindingSource.RemoveAt(index)
                 If System.IO.File.Exists(ImageFilePath) Then
