@@ -13,7 +13,7 @@ Public Class LocoRecordTests
     Private ReadOnly oldBackupPath As String = Startup.QuotedBackupPath
     Private ReadOnly oldRegistryPath As String = Startup.RegistryInstallPath
     Private ReadOnly oldDataDirectory As Object = AppDomain.CurrentDomain.GetData("DataDirectory")
-    Private ReadOnly record As SYNOLIA.LocoDataForm
+    Private record As SYNOLIA.LocoDataForm
 
     Private Shared Function L(ByVal id As Integer) As String
         Return StringResources.LookupString(id)
@@ -27,9 +27,14 @@ Public Class LocoRecordTests
         Directory.CreateDirectory(folder)
         AppDomain.CurrentDomain.SetData("DataDirectory", folder)
         DatabaseFiles.EnsureDatabaseFiles(Global.My.MySettings.Default)
-        Startup.RegistryInstallPath = folder
+        Startup.RegistryInstallPath = folder & Path.DirectorySeparatorChar
         Startup.QuotedInstallPath = "Data Source=" & Path.Combine(folder, "BELREBEXData.sdf")
         Startup.QuotedBackupPath = Startup.QuotedInstallPath
+        Open()
+    End Sub
+
+    Private Sub Open()
+        If record IsNot Nothing Then record.Dispose()
         record = New SYNOLIA.LocoDataForm(7)
         Try
             record.Show()
@@ -43,6 +48,7 @@ Public Class LocoRecordTests
         Startup.QuotedBackupPath = oldBackupPath
         Startup.RegistryInstallPath = oldRegistryPath
         AppDomain.CurrentDomain.SetData("DataDirectory", oldDataDirectory)
+        Directory.Delete(folder, True)
     End Sub
 
     ' Raises a control's event as the user would (OnClick, OnDragDrop, ...), so the handler the screen wires runs.
@@ -187,6 +193,137 @@ Public Class LocoRecordTests
             Dim drop As New DataObject(DataFormats.FileDrop, New String() {photo})
             Raise(record.locoPictureBox, "OnDragDrop", New DragEventArgs(drop, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
             Assert.Contains(photo, answers.Messages)
+        End Using
+    End Sub
+
+    ' The symbol from a file of the user's: the own-file choice enables browsing; the picture browsed to is shown and,
+    ' on save, copied into the profile's folder ("st" and a new name) that the STATE_PICT row holds. (The linked file
+    ' of that choice is found under a hidden key, LocoDataForm.5.vb:107, so the default icon stands first; the export
+    ' names its file after the loco table's "locomotive_id", which that table lacks, LocoDataForm.6.vb:226.)
+    <Fact>
+    Public Sub SymbolFromAFileIsShownAndStored()
+        record.customIconRadioButton.Checked = True
+        Assert.True(record.loadIconButton.Enabled AndAlso record.SaveIconButton.Enabled)
+        Assert.False(record.DBIconButton.Enabled)
+        Dim symbol As String = NewPicture("symbol.png")
+        Using answers As New DialogAnswerer(record)
+            answers.Handler = Sub(dialog As Form) Choose(dialog, symbol)
+            Raise(record.loadIconButton, "OnClick", EventArgs.Empty)
+        End Using
+        Assert.Equal(New Size(8, 6), record.locoIconPictureBox.Image.Size)
+        Raise(record.SaveButton, "OnClick", EventArgs.Empty)
+        Dim stored As String = StatusRows()("STATE_PICT")
+        Assert.StartsWith("st", stored)
+        Assert.True(File.Exists(Path.Combine(folder, stored)))
+    End Sub
+
+    ' The built-in symbols: a type's icon is shown and the file buttons are off; the symbol choice opens the chooser,
+    ' which lists the images of the symbol resources (none here: their resource name is hidden,
+    ' ImageResources3.Designer.vb:20) and shows what it returns. Neither is stored as a file: STATE_PICT stays away.
+    <Fact>
+    Public Sub BuiltInSymbolsAndTheChooser()
+        Dim before As Image = record.locoIconPictureBox.Image
+        record.electricRadioButton.Checked = True
+        Assert.NotSame(before, record.locoIconPictureBox.Image)
+        Assert.False(record.loadIconButton.Enabled OrElse record.pasteIconButton.Enabled OrElse record.SaveIconButton.Enabled OrElse record.DBIconButton.Enabled)
+
+        record.DBIconRadioButton.Checked = True
+        Assert.True(record.DBIconButton.Enabled)
+        Dim listed As Integer = -1
+        before = record.locoIconPictureBox.Image
+        Using answers As New DialogAnswerer(record)
+            answers.Handler = Sub(dialog As Form)
+                                  Dim chooser As SYNOLIA.LSymbolChooser = DirectCast(dialog, SYNOLIA.LSymbolChooser)
+                                  listed = chooser.SymbolListView.Items.Count
+                                  chooser.OkButton.PerformClick()
+                              End Sub
+            Raise(record.DBIconButton, "OnClick", EventArgs.Empty)
+        End Using
+        Assert.Equal(0, listed)
+        Assert.NotSame(before, record.locoIconPictureBox.Image)
+    End Sub
+
+    Private Function Attachments() As String()
+        Dim files As New LocoUserFilesTableAdapter()
+        files.Connection.ConnectionString = Startup.QuotedInstallPath
+        Return files.GetData().Rows.Cast(Of DataRow)().Select(Function(r) String.Join(" ", r.ItemArray.Select(Function(v) Convert.ToString(v)))).ToArray()
+    End Function
+
+    ' Clicks the button of a message box that has this text.
+    Private Shared Sub Answer(ByVal box As Form, ByVal button As String)
+        box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
+    End Sub
+
+    ' Attachments: a file added is copied into the profile's store under a new name and listed in the LocoUserFiles
+    ' row of the loco; the preview shows a text file's text. Delete asks first: No keeps the row, Yes removes the row
+    ' and the stored copy. (Selecting another attachment previews it only once the load has wired the list,
+    ' LocoDataForm.3.vb:530, after the stop; a drop on the list looks for a hidden data format, .5.vb:280.)
+    <Fact>
+    Public Sub AttachmentIsAddedPreviewedAndDeleted()
+        Dim plan As String = Path.Combine(folder, "plan.txt")
+        File.WriteAllText(plan, "Gleisplan")
+        Using answers As New DialogAnswerer(record)
+            answers.Handler = Sub(dialog As Form) Choose(dialog, plan)
+            Raise(record.loadFileButton, "OnClick", EventArgs.Empty)
+        End Using
+        Dim row As String = Attachments().Single()
+        Assert.StartsWith("7 plan.txt ", row)
+        Dim stored As String = Startup.RegistryInstallPath & L(1433211573) & row.Split(" "c)(2)
+        Assert.Equal("Gleisplan", File.ReadAllText(stored))
+
+        Using answers As New DialogAnswerer(record)
+            answers.Handler = Sub(box As Form) Answer(box, "No")
+            Raise(record.deleteFileButton, "OnClick", EventArgs.Empty)
+        End Using
+        Assert.Equal({row}, Attachments())
+        Assert.Equal("Gleisplan", record.PreviewTextBox.Text)
+
+        Using answers As New DialogAnswerer(record)
+            answers.Handler = Sub(box As Form) Answer(box, "Yes")
+            Raise(record.deleteFileButton, "OnClick", EventArgs.Empty)
+        End Using
+        Assert.Empty(Attachments())
+        Assert.False(File.Exists(stored))
+    End Sub
+
+    ' Save a copy: the current scanned picture of the loco (a LocoPictures row, its file in the profile's store) is
+    ' copied to the file chosen in the save dialog, which suggests the picture's note as the name. (Scanning itself
+    ' stops at the scanner dialog's id, a hidden string made into a Guid: ScanModule.vb:10.)
+    <Fact>
+    Public Sub SaveACopyWritesTheScannedPictureToTheChosenFile()
+        Dim pictures As New BelrebexNamedTableAdapter("LocoPictures")
+        pictures.Connection.ConnectionString = Startup.QuotedInstallPath
+        Dim data As New SYNOLIA.BELREBEXDataDataSet()
+        data.LocoPictures.Rows.Add(7, "Drehgestell.png", "scan1.png")
+        pictures.Update(data.LocoPictures)
+        File.Move(NewPicture("scan.png"), Startup.RegistryInstallPath & L(1433211573) & "scan1.png")
+        Open()
+        Dim suggested As String = Nothing
+        Dim copy As String = Path.Combine(folder, "kopie.png")
+        Using answers As New DialogAnswerer(record)
+            answers.Handler = Sub(dialog As Form)
+                                  suggested = dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text
+                                  Choose(dialog, copy)
+                              End Sub
+            Raise(record.saveFileButton, "OnClick", EventArgs.Empty)
+        End Using
+        Assert.Equal("Drehgestell.png", suggested)
+        Using stored As Image = Image.FromFile(copy)
+            Assert.Equal(New Size(8, 6), stored.Size)
+        End Using
+    End Sub
+
+    ' Print asks for the printer first (answered OK); with no attachment to print, it says it cannot print. (With one,
+    ' it hands the file to the shell's print verb, which this machine lacks.)
+    <Fact>
+    Public Sub PrintWithoutAnAttachmentIsRefused()
+        Using answers As New DialogAnswerer(record)
+            answers.Handler = Sub(dialog As Form)
+                                  answers.Handler = Nothing
+                                  Answer(dialog, "OK")
+                              End Sub
+            Raise(record.PrintButton, "OnClick", EventArgs.Empty)
+            Assert.Equal({"Unable to print the receipt."}, answers.Messages)
         End Using
     End Sub
 

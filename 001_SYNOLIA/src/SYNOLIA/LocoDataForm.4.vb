@@ -170,7 +170,7 @@ Partial Public Class LocoDataForm
                     GetStatusBindingSource.Current("OBJ_NAME") = "STATE_PICT"
                     GetStatusBindingSource.Current("VALUE") = SignatureSource
                 End If
-            Case "clipboard"
+            Case "clipboard", "#CLIPBOARD_IMAGE"
                 Dim g As Guid = Guid.NewGuid
                 Dim str As String = "st" & g.ToString("D") & ".png"
                 Dim sFilename As String = Startup.RegistryInstallPath & "\" & str
