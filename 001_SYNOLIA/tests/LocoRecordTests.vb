@@ -21,7 +21,8 @@ Public Class LocoRecordTests
 
     ' A new profile (its database files from the shipped scripts) in its own folder, and the record of loco 7 opened
     ' as the cab opens it (here without blocking). ProgSettings is read over a path built from hidden strings: the
-    ' profile database here.
+    ' profile database here. The attachment store's folder is a hidden path segment (L(1433211573)) after the profile
+    ' folder, which here ends in a separator so that the stored files stay in it.
     Public Sub New(ByVal fixture As CommandStationFixture)
         cs = fixture
         Directory.CreateDirectory(folder)
