@@ -109,7 +109,7 @@ Public Class CvProgrammerTests
     Public Sub LoadFindsTheLocosDecoderAndStopsAtTheHiddenDecoderFilter()
         Using connection As New System.Data.SqlServerCe.SqlCeConnection() With {.ConnectionString = Startup.QuotedInstallPath}
             connection.Open()
-            Using command As New System.Data.SqlServerCe.SqlCeCommand("INSERT INTO [LocoDecoder] VALUES (7, @p, 97, 16, 1, 2)", connection)
+            Using command As New System.Data.SqlServerCe.SqlCeCommand() With {.Connection = connection, .CommandText = "INSERT INTO [LocoDecoder] VALUES (7, @p, 97, 16, 1, 2)"}
                 command.Parameters.Add(New System.Data.SqlServerCe.SqlCeParameter() With {.ParameterName = "@p", .Value = Guid.NewGuid()})
                 command.ExecuteNonQuery()
             End Using
