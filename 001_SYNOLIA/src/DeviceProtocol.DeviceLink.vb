@@ -45,8 +45,10 @@ Partial Module DeviceProtocol
             request(0) = 8
             request(1) = CByte(Adr \ 256)
             request(2) = CByte(Adr Mod 256)
-            request(3) = De3
-            request(4) = De0
+            ' The reply (DeviceProtocol.vb, frame 8) reads byte 3 as the status and byte 4 as the value, in the order
+            ' the callers pass them (De0 the status, De3 the value).
+            request(3) = De0
+            request(4) = De3
             SyncLock _syncRoot
                 Return TrySend(request, FahrE)
             End SyncLock

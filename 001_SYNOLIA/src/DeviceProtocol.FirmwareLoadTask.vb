@@ -328,7 +328,7 @@ Partial Module DeviceProtocol
         End Function
 
         ''' <summary>
-        ''' Stores a locomotive in the station: {8, high, low, De3, De0, name}. The station answers
+        ''' Stores a locomotive in the station: {8, high, low, De0, De3, name}. The station answers
         ''' with the same frame 8, which is handled like any other.
         ''' </summary>
         Public Overrides Function SetValue(ByVal Adr As Integer, ByVal De0 As Byte, ByVal De3 As Byte, ByVal De4 As String, Optional ByVal FahrE As Boolean = False) As Boolean
@@ -346,8 +346,10 @@ Partial Module DeviceProtocol
             request(0) = 8
             request(1) = CByte(Adr \ 256)
             request(2) = CByte(Adr Mod 256)
-            request(3) = De3
-            request(4) = De0
+            ' The reply (DeviceProtocol.vb, frame 8) reads byte 3 as the status and byte 4 as the value, in the order
+            ' the callers pass them (De0 the status, De3 the value).
+            request(3) = De0
+            request(4) = De3
             Array.Copy(name, 0, request, 5, name.Length)
             SyncLock _syncRoot
                 If Not SendFrame(request, FahrE) Then Return False

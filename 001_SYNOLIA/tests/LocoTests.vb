@@ -124,8 +124,9 @@ Public Class LocoTests
     ' Program and save in a format of the decoder type picked in the decoder lists (from the decoder database). Program
     ' only writes the short DCC address (CV29, CV1; the station's decoder keeps its address 3 for the other tests) and
     ' the name (SX2 parameters 120 on), which reads back from the station. Program and save also stores the loco in the
-    ' station (frame 8: address 3, format 12), then stops at the database step: the loco's row is written with hidden
-    ' SQL (SaveDecoderEntry, DecoderDataSetModule.vb:1104).
+    ' station (frame 8: address 3, loco number 3, format 12; its echo gives the session the format as the loco's group),
+    ' then stops at the database step: the loco's row is written with hidden SQL (SaveDecoderEntry,
+    ' DecoderDataSetModule.vb:1104).
     <Fact>
     Public Sub ProgramWritesAddressFormatAndName()
         Dim dialog = OpenDetection()
@@ -153,7 +154,8 @@ Public Class LocoTests
                 detect._saveProgLocoButton.PerformClick()
                 WaitWhile(Function() detect._saveProgBackgroundWorker.IsBusy, 20000)
                 Assert.True(cs.WaitFor(m, "CV write 1 = 3", 1, 0))
-                Assert.True(cs.WaitFor(m, "-08-00-03-0C-03-", 1, 0), "loco entry")
+                Assert.True(cs.WaitFor(m, "-08-00-03-03-0C-", 1, 0), "loco entry")
+                Assert.Equal(12, Startup.GetSession().GetGroup(3))
                 Assert.Equal(L(1433169304), detect.GetStatusLabel().Text)
                 Assert.False(detect.IsRunning())
                 Assert.Empty(answers.Messages)
