@@ -23,11 +23,8 @@ Public Class CvProgrammerTests
         Text.Encoding.RegisterProvider(New GermanSevenBitCodePage())
         cs.Connect()
         DeviceProtocol.Logger.SetEnabledFlag(False)
-        ' Init_Main_Window loads the session's loco list; its table name is hidden (the load makes the empty lists).
-        Try
-            Startup.GetSession().LoadRows()
-        Catch ex As System.Data.SqlServerCe.SqlCeException
-        End Try
+        ' Init_Main_Window loads the session's loco list (empty in a new profile).
+        Startup.GetSession().LoadRows()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

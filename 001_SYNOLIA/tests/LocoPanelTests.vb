@@ -17,8 +17,8 @@ Public Class LocoPanelTests
     ''' <summary>
     ''' A new profile: its database files made from the shipped scripts, and as the program's decoder data one maker
     ''' and one decoder type (all formats) with bytes 1-5 of the SX1 family (defaults 10 ... 50; display type not the
-    ''' bits one, so each shows presets); the link to the stand-in open. Init_Main_Window's loco list load meets its
-    ''' hidden table name.
+    ''' bits one, so each shows presets); the link to the stand-in open, and the session's loco list loaded as
+    ''' Init_Main_Window loads it (empty in a new profile).
     ''' </summary>
     Public Sub New(ByVal fixture As CommandStationFixture)
         cs = fixture
@@ -70,10 +70,7 @@ Public Class LocoPanelTests
         DecoderDataSetModule.MainDecoderDataSet = data
         Text.Encoding.RegisterProvider(New GermanSevenBitCodePage())
         cs.Connect()
-        Try
-            Startup.GetSession().LoadRows()
-        Catch ex As System.Data.SqlServerCe.SqlCeException
-        End Try
+        Startup.GetSession().LoadRows()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

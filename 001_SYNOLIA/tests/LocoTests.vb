@@ -53,12 +53,8 @@ Public Class LocoTests
         DecoderDataSetModule.MainDecoderDataSet = data
         Text.Encoding.RegisterProvider(New GermanSevenBitCodePage())
         cs.Connect()
-        ' Init_Main_Window loads the session's loco list (MainForm.vb:396); its table name is hidden, so the load
-        ' meets "no such table" after it has made the (empty) lists.
-        Try
-            Startup.GetSession().LoadRows()
-        Catch ex As System.Data.SqlServerCe.SqlCeException
-        End Try
+        ' Init_Main_Window loads the session's loco list (MainForm.vb:397), empty in a new profile.
+        Startup.GetSession().LoadRows()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -203,36 +199,58 @@ Public Class LocoTests
         End Try
     End Sub
 
-    ' The cab as the main window has it after the licence check (Init_Main_Window runs the session's LoadRows first).
-    ' The loco list's table name is hidden (LoadRows meets "no such table"), so the cab lists only its placeholder:
-    ' no loco is picked, the drive controls stay off, and the record button opens no record.
+    ' The cab as the main window has it after the licence check: the profile database lists loco 3 (format 12, 31 speed
+    ' steps) and loco 4 (format 1, 14 steps, in list 5), which Init_Main_Window's LoadRows puts into the session's lists
+    ' and the cab's Initialize into its own. Picked by name, loco 3 drives: the speed bar, the direction and halt
+    ' buttons and F0, F1 and F16 reach the station as its frames. Picked by number, loco 4's format leaves F2-F16 off.
+    ' (The picture is read from the loco's stored data through a hidden filter, DashboardPanel.4.vb:15: none is stored.)
     <Fact>
-    Public Sub CabWithoutLocoListOffersNoLoco()
+    Public Sub CabDrivesTheListedLoco()
+        Dim store As New DeviceProtocol.DataStore()
+        store.Connection.ConnectionString = Startup.QuotedInstallPath
+        Dim list As DataTable = store.GetData()
+        For Each loco As Integer() In {New Integer() {3, 31, 12}, New Integer() {4, 14, 1}}
+            Dim levels = Enumerable.Range(2, 17).Select(Function(level) CObj(level = 5 AndAlso loco(0) = 4))
+            list.Rows.Add(New Object() {loco(0), 0, loco(1), "Lok " & loco(0), 0, 0}.Concat(levels).Concat({CObj(loco(2))}).ToArray())
+        Next
+        store.Update(list)
+        Startup.GetSession().LoadRows()
+        Assert.Equal({4}, Startup.GetSession().GetIdsForLevel(5).ToArray())
+
         Using host As New Form()
             Dim cab As New DashboardPanel()
             host.Controls.Add(cab)
             host.Show()
             cab.Initialize()
-            Application.DoEvents()
-            Assert.Equal(1, cab.KryptonComboBox1.Items.Count)
-            Assert.Equal({0}, cab.KryptonDomainUpDown1.Items.Cast(Of Object)().ToArray())
-            cab.SetSelectedValue(3)
-            Assert.Equal(0, cab.GetSelectedValue())
-            Assert.False(cab.KryptonTrackBar2.Enabled)
-            Assert.False(cab.KryptonButton3.Enabled)
-            Assert.False(cab.F2Button.Enabled OrElse cab.F16Button.Enabled)
-            Assert.True(cab.KryptonComboBox1.Enabled AndAlso cab.KryptonDomainUpDown1.Enabled AndAlso cab.KryptonButton6.Enabled)
-            Using answers As New DialogAnswerer(host)
-                cab.KryptonButton6.PerformClick()
-                Application.DoEvents()
-                Assert.Empty(answers.Messages)
-            End Using
+            Assert.Equal({0, 3, 4}, cab.KryptonDomainUpDown1.Items.Cast(Of Object)().ToArray())
+            Dim m As Integer = cs.Mark()
+            cab.KryptonComboBox1.SelectedItem = "Lok 3"
+            Assert.Equal(3, cab.GetSelectedValue())
+            Assert.Equal(31, cab.KryptonTrackBar2.Maximum)
+            cab.KryptonTrackBar2.Value = 10
+            Assert.True(cs.WaitFor(m, "address 3 speed 10 dir 0", 1, 3000), "speed")
+            cab.KryptonButton2.PerformClick()
+            Assert.True(cs.WaitFor(m, "address 3 speed 10 dir 1", 1, 3000), "direction")
+            cab.KryptonButton4.PerformClick()
+            Assert.True(cs.WaitFor(m, "address 3 speed 0 dir 1", 1, 3000), "halt")
+            cab.LightButton.PerformClick()
+            Assert.True(cs.WaitFor(m, "address 3 1 0 0", 1, 3000), "F0")
+            For Each button As LatchCheckButton In {cab.F1Button, cab.F16Button}
+                GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(button, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+            Next
+            Assert.True(cs.WaitFor(m, "address 3 3 0 1", 1, 3000), "F1 and F16")
+
+            cab.KryptonDomainUpDown1.SelectedItem = 4
+            Assert.Equal("Lok 4", cab.KryptonComboBox1.SelectedItem)
+            Assert.Equal(14, cab.KryptonTrackBar2.Maximum)
+            Assert.True(cab.LightButton.Enabled AndAlso cab.F1Button.Enabled)
+            Assert.False(cab.F2Button.Enabled OrElse cab.F9Button.Enabled OrElse cab.F16Button.Enabled)
             cab.Close()
         End Using
     End Sub
 
     ' The cab opens the record of its loco (LocoData/DashboardPanel.vb:358): the session's counter for the cab's list
-    ' (PageStateSync restores it at start) names loco 7, which the loco list (hidden table) lacks, so the drive controls
+    ' (PageStateSync restores it at start) names loco 7, which the loco list lacks, so the drive controls
     ' stay off while the record button opens loco 7's record as a modal window. Bound to one loco (BindToValue, as the
     ' CV programmer inside the record does), the cab fixes both lists and hides the record button.
     <Fact>

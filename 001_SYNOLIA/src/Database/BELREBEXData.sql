@@ -115,6 +115,35 @@ CREATE TABLE [OPMODENames] (
     [OPMODE] INT NOT NULL PRIMARY KEY
 );
 
+-- The session's loco list (DeviceProtocol.DataStore, read by BelrebexDevice.LoadRows by column position): the loco
+-- address, mode, speed steps (Index), name (Label), Offset, Length, the flags of lists 2 to 18 and the format (Cv).
+CREATE TABLE [LocoRowList] (
+    [ID] INT NOT NULL PRIMARY KEY,
+    [Mode] INT,
+    [Index] INT,
+    [Label] NVARCHAR(100),
+    [Offset] INT,
+    [Length] INT,
+    [Level2] BIT,
+    [Level3] BIT,
+    [Level4] BIT,
+    [Level5] BIT,
+    [Level6] BIT,
+    [Level7] BIT,
+    [Level8] BIT,
+    [Level9] BIT,
+    [Level10] BIT,
+    [Level11] BIT,
+    [Level12] BIT,
+    [Level13] BIT,
+    [Level14] BIT,
+    [Level15] BIT,
+    [Level16] BIT,
+    [Level17] BIT,
+    [Level18] BIT,
+    [Cv] INT
+);
+
 -- ProgSettings is read over Startup.QuotedBackupPath (a path built from hidden strings); the table is made here too.
 CREATE TABLE [ProgSettings] (
     [ID] INT NOT NULL PRIMARY KEY
