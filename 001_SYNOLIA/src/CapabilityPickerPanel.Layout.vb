@@ -222,6 +222,10 @@ Partial Public NotInheritable Class CapabilityPickerPanel
         AddHandler EnableCheck.CheckedChanged, AddressOf OnSlotToggled
         AddHandler ListCombo.SelectedIndexChanged, AddressOf OnSlotValueChanged
         AddHandler CountUpDown.ValueChanged, AddressOf OnLimitChanged
+        AddHandler RangeBindingSource.DataSourceChanged, AddressOf OnSourceChanged
+        AddHandler RangeBindingSource.CurrentChanged, AddressOf OnCurrentChanged
+        AddHandler RangeBindingSource.PositionChanged, AddressOf OnPositionChanged
+        AddHandler RangeBindingSource.ListChanged, AddressOf OnListChanged
     End Sub
 #End Region
 

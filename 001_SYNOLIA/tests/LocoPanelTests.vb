@@ -68,7 +68,6 @@ Public Class LocoPanelTests
         Next
         data.AcceptChanges()
         DecoderDataSetModule.MainDecoderDataSet = data
-        Text.Encoding.RegisterProvider(New GermanSevenBitCodePage())
         cs.Connect()
         Startup.GetSession().LoadRows()
     End Sub
@@ -228,6 +227,28 @@ Public Class LocoPanelTests
             Assert.True(DeviceProtocol.Logger.OnReadParameter(1, value))
             Assert.Equal(CByte(9), value)
             Assert.Empty(answers.Messages)
+        End Using
+    End Sub
+
+    ' The preset list follows the decoder type that the range list moves to: the modes that the type allows, and its
+    ' own mode picked.
+    <Fact>
+    Public Sub DecoderPageOffersThePresetsOfThePickedDecoderType()
+        Dim decoders As DataTable = DecoderDataSetModule.MainDecoderDataSet.Tables(L(1433147087))
+        Dim row As DataRow = decoders.NewRow()
+        row.ItemArray = decoders.Rows(0).ItemArray
+        row(L(1433147032)) = Guid.NewGuid()
+        row(L(1433155292)) = "Typ B"
+        row(L(1433156033)) = False
+        row(L(1433156143)) = False
+        row(L(1433156013)) = L(1433156055)
+        decoders.Rows.Add(row)
+        decoders.AcceptChanges()
+        Using host As New Form(), answers As New DialogAnswerer(host)
+            Dim picker = OpenDecoderPage(host)
+            picker.RangeBindingSource.Position = picker.RangeBindingSource.Find(L(1433155292), "Typ B")
+            Assert.Equal({L(1433173920), L(1433165922), L(1433173916)}, picker.PresetCombo.Items.Cast(Of Object)())
+            Assert.Equal(L(1433165922), picker.PresetCombo.SelectedItem)
         End Using
     End Sub
 
