@@ -11,7 +11,7 @@ Public Class Installer1Tests
     Private WithEvents answerer As New Timer() With {.Interval = 50}
 
     Public Sub New()
-        Directory.CreateDirectory(Path.Combine(folder, "target"))
+        Directory.CreateDirectory(Path.Combine(folder, "Target"))
         answerer.Start()
     End Sub
 
@@ -35,16 +35,20 @@ Public Class Installer1Tests
         Return inst
     End Function
 
+    ' As the README runs it, from the library's folder: through the install-utility stand-in (stubs/InstallUtil), which
+    ' hands the parameters on with their values as given, into a target folder whose path has capitals.
     <Fact>
     Public Sub InstallRunsThroughTheNativeImagesAndMovesTheBetaData()
-        Dim target As String = Path.Combine(folder, "target")
+        Dim target As String = Path.Combine(folder, "Target")
         IO.File.WriteAllText(Path.Combine(target, "Helper.dll"), "")
         Dim oldData As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "valdarix digital", "BELREBEX-PC-Zentrale 2.0")
         Directory.CreateDirectory(oldData)
         IO.File.WriteAllText(Path.Combine(oldData, "licence.dat"), "beta")
 
-        Create("AppFile=" & Path.Combine(target, "App.exe"), "TargetDir=" & target, "SerialNo=123",
-               "PersonalFolderPath=" & folder & "\\").Install(New Hashtable())
+        Dim host As Reflection.MethodInfo = Reflection.Assembly.Load("InstallUtil").EntryPoint
+        Assert.Equal(0, host.Invoke(Nothing, New Object() {New String() {"/AppFile=" & Path.Combine(target, "App.exe"),
+            "/TempPath=" & Path.GetTempPath(), "/SourcePath=" & folder, "/SerialNo=123", "/TargetDir=" & target,
+            "/PersonalFolderPath=" & folder & "\\", "SYNOLIAInstallerLibrary.dll"}}))
 
         ' Under Mono the registry's access rules and the native-image tool are not there: each
         ' failure is told and passed over, one per library in TargetDir and one for the application.

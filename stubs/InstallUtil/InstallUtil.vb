@@ -1,7 +1,7 @@
 ' Stand-in for the install utility host (installutil) as the installer class expects it: Mono's installutil
 ' calls Install without an InstallContext, so the class's parameters never arrive. This host loads the
 ' assembly, creates each class marked <RunInstaller(True)>, hands it the /Name=value parameters in its
-' Context and calls Install, or Uninstall with /u.
+' Context with their values as given and calls Install, or Uninstall with /u.
 ' Use: mono InstallUtil.exe [/u] [/Name=value ...] Assembly.dll
 Imports System.Collections
 Imports System.ComponentModel
@@ -30,7 +30,12 @@ Module InstallUtilHost
             Dim marks() As Object = t.GetCustomAttributes(GetType(RunInstallerAttribute), False)
             If Not t.IsSubclassOf(GetType(Installer)) OrElse marks.Length = 0 OrElse Not CType(marks(0), RunInstallerAttribute).RunInstaller Then Continue For
             Dim inst As Installer = CType(Activator.CreateInstance(t), Installer)
-            inst.Context = New InstallContext(Nothing, parameters.ToArray())
+            ' Each value as given (Mono's own parsing lowercases values too); the keys stay case-insensitive.
+            inst.Context = New InstallContext(Nothing, New String() {})
+            For Each parameter As String In parameters
+                Dim pair() As String = parameter.Split(New Char() {"="c}, 2)
+                inst.Context.Parameters(pair(0)) = If(pair.Length = 2, pair(1), String.Empty)
+            Next
             Try
                 If uninstall Then
                     inst.Uninstall(Nothing)
