@@ -333,13 +333,7 @@ Partial Module DeviceProtocol
         ''' </summary>
         Public Overrides Function SetValue(ByVal Adr As Integer, ByVal De0 As Byte, ByVal De3 As Byte, ByVal De4 As String, Optional ByVal FahrE As Boolean = False) As Boolean
             Dim name() As Byte
-            Dim encoding As System.Text.Encoding
-            Try
-                encoding = System.Text.Encoding.GetEncoding(20106)
-            Catch ex As Exception
-                encoding = System.Text.Encoding.ASCII
-            End Try
-            name = encoding.GetBytes(If(De4, String.Empty))
+            name = System.Text.Encoding.GetEncoding(20106).GetBytes(If(De4, String.Empty))
             If name.Length > 12 Then ReDim Preserve name(11)
             Dim request(4 + name.Length), response() As Byte
             response = New Byte(20) {}

@@ -20,7 +20,6 @@ Public Class CvProgrammerTests
         AppDomain.CurrentDomain.SetData("DataDirectory", folder)
         DatabaseFiles.EnsureDatabaseFiles(Global.My.MySettings.Default)
         Startup.QuotedInstallPath = "Data Source=" & Path.Combine(folder, "BELREBEXData.sdf")
-        Text.Encoding.RegisterProvider(New GermanSevenBitCodePage())
         cs.Connect()
         DeviceProtocol.Logger.SetEnabledFlag(False)
         ' Init_Main_Window loads the session's loco list (empty in a new profile).

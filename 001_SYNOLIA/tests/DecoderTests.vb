@@ -12,8 +12,9 @@ Public Class DecoderTests
     Private ReadOnly oldDataDirectory As Object = AppDomain.CurrentDomain.GetData("DataDirectory")
     Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "dec" & Guid.NewGuid().ToString("N"))
 
+    ' The program's start (My.MyApplication) registers the code pages that the programmer shows a byte's letter in.
     Shared Sub New()
-        Text.Encoding.RegisterProvider(New GermanSevenBitCodePage())
+        ProjectInstances.GetKf()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -183,6 +184,23 @@ Public Class DecoderTests
         End Using
     End Sub
 
+    ' The CV programmer's edit-parameter dialog (OnEditParam): a letter typed in its letter box becomes the default
+    ' value's byte, and the byte shows as its letter, in code page 20106 (91 "Ä", 92 "Ö"). Its parameter constructor
+    ' stops under the stand-in at the display-type list, which the designer binds by a plain table name where the data
+    ' set names its tables by hidden strings; so the dialog is made as its designer makes it, and the byte is shown by
+    ' the step that the constructor ends with (DoValueOperations).
+    <Fact>
+    Public Sub EditParamDialogShowsAByteAsItsLetterAndStoresATypedLetter()
+        Using dialog As New SYNOLIA.KEditParamDialog()
+            Assert.Equal(65D, dialog.ParamDefaultValueNumericUpDown.Value)
+            dialog.ParamLetterTextBox.Text = "Ö"
+            Assert.Equal(92D, dialog.ParamDefaultValueNumericUpDown.Value)
+            dialog.ParamDefaultValueNumericUpDown.Value = 91
+            GetType(SYNOLIA.KEditParamDialog).GetMethod("DoValueOperations", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dialog, Nothing)
+            Assert.Equal("Ä", dialog.ParamLetterTextBox.Text)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Sx1EditorReadsAndWritesTheConfigBytesThroughTheDevice()
         MakeDecoderData()
@@ -271,18 +289,4 @@ Public Class DecoderTests
             Assert.Equal(232D, programmer.ParamValueNumericUpDown.Value)
         End Using
     End Sub
-End Class
-
-' Mono has no data for code page 20106 (the 7-bit German set) that the programmer shows a byte's letter in; this
-' stands in for it with ASCII, which has the same letters and digits.
-Friend NotInheritable Class GermanSevenBitCodePage
-    Inherits Text.EncodingProvider
-
-    Public Overrides Function GetEncoding(ByVal codepage As Integer) As Text.Encoding
-        Return If(codepage = 20106, Text.Encoding.ASCII, Nothing)
-    End Function
-
-    Public Overrides Function GetEncoding(ByVal name As String) As Text.Encoding
-        Return Nothing
-    End Function
 End Class

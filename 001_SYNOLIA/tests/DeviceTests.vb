@@ -48,6 +48,8 @@ Public NotInheritable Class CommandStationFixture
         station.BeginOutputReadLine()
         Assert.True(WaitFor(0, "READY", 1, 20000), "the stand-in did not start")
 
+        ' The program's start (My.MyApplication) registers the code pages that names go to and from the station in.
+        ProjectInstances.GetKf()
         ' The session as the program has it behind the licence check (ProcessGuard.Initialize, XMP kinds). The log
         ' (LogCore.FileLogWriter) goes into the documents folder, which a fresh home may lack.
         Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments))
@@ -183,6 +185,16 @@ Public Class DeviceTests
         ' the slot the station gave (frame 32) is kept for the locomotive
         Assert.True(cs.WaitFor(0, "SLOT 1 address 3", 1, 0))
         Assert.Equal(1, session.GetBalance(3))
+    End Sub
+
+    ' A loco stored in the station (frame 8) goes out and comes back in the echo with its name in code page 20106.
+    <Fact>
+    Public Sub LocoStoredInTheStationReadsBackWithItsName()
+        Dim link = cs.Connect()
+        Dim m As Integer = cs.Mark()
+        Assert.True(link.SetValue(5, 1, 12, "Lok ÄÖÜ"))
+        Assert.True(cs.WaitFor(m, "-08-00-05-01-0C-4C-6F-6B-20-5B-5C-5D-", 2, 1000), "name bytes out and back")
+        Assert.Equal("Lok ÄÖÜ", link.GetBelrebexChannel().GetTitle(5))
     End Sub
 
     ' The CV programmer screens go through RegisterAccessor: TryReadValueWide writes, TryReadValue reads.

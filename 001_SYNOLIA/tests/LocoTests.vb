@@ -51,7 +51,6 @@ Public Class LocoTests
         decoders.Rows.Add(row)
         data.AcceptChanges()
         DecoderDataSetModule.MainDecoderDataSet = data
-        Text.Encoding.RegisterProvider(New GermanSevenBitCodePage())
         cs.Connect()
         ' Init_Main_Window loads the session's loco list (MainForm.vb:397), empty in a new profile.
         Startup.GetSession().LoadRows()

@@ -171,9 +171,7 @@ Module CommandStation
                 Send(0, 0)
             Case 8
                 If count < 5 Then Return
-                ' The name is not echoed: the driver reads it with code page 20106, which Mono
-                ' lacks.
-                Send(8, payload(1), payload(2), payload(3), payload(4))
+                Send(payload)
             Case &HD0
                 HandleBlock(payload, count)
             Case &HE8

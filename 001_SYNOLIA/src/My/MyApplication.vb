@@ -5,6 +5,11 @@ Namespace My
     ''' </summary>
     Partial Friend Class MyApplication
 
+        ' Code page 20106 (IA5 German), in which the program reads and writes loco names and parameter letters.
+        Shared Sub New()
+            System.Text.Encoding.RegisterProvider(System.Text.CodePagesEncodingProvider.Instance)
+        End Sub
+
         Protected Overrides Sub OnCreateMainForm()
             Me.MainForm = Global.MainForm
         End Sub
