@@ -16,13 +16,19 @@ for tests in */tests/bin/Debug/*.Tests.dll; do
     for class in $(grep -hoE "^Public (NotInheritable )?Class [A-Za-z0-9_]+Tests\b" "$project"/*.vb | awk '{print $NF}'); do
         class="${namespace:+$namespace.}$class"
         log=$(mktemp)
-        home=$(mktemp -d)
-        # the runner's folder is the test process's base folder (|DataDirectory|): a fresh copy each run
-        cp -r "$(dirname "$runner")" "$home/runner"
-        # ptyshim.so (stubs/CommandStation) lets Mono's SerialPort open the command-station stand-in's pseudo-terminal.
-        (cd "$(dirname "$tests")" && LD_PRELOAD="$(ls "$PWD/ptyshim.so" 2>/dev/null)" HOME="$home" MONO_REGISTRY_PATH="$home/registry" \
-            timeout 900 xvfb-run -a -s "-screen 0 1280x1024x24" \
-            mono "$home/runner/xunit.console.exe" "$(basename "$tests")" -class "$class" -parallel none -noappdomain) 2>&1 | tee "$log"
+        # Mono's X11 driver now and then dies with a SIGSEGV in native code (seen in XDrawLine), so a run that ends
+        # without a result is run once more; a test that fails still counts at once.
+        for attempt in 1 2; do
+            home=$(mktemp -d)
+            # the runner's folder is the test process's base folder (|DataDirectory|): a fresh copy each run
+            cp -r "$(dirname "$runner")" "$home/runner"
+            # ptyshim.so (stubs/CommandStation) lets Mono's SerialPort open the command-station stand-in's pseudo-terminal.
+            (cd "$(dirname "$tests")" && LD_PRELOAD="$(ls "$PWD/ptyshim.so" 2>/dev/null)" HOME="$home" MONO_REGISTRY_PATH="$home/registry" \
+                timeout 900 xvfb-run -a -s "-screen 0 1280x1024x24" \
+                mono "$home/runner/xunit.console.exe" "$(basename "$tests")" -class "$class" -parallel none -noappdomain) 2>&1 | tee "$log"
+            rm -rf "$home"
+            grep -qE "Total: [0-9]+" "$log" && break
+        done
         summary=$(grep -oE "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" "$log" | tail -1)
         if [ -z "$summary" ]; then
             echo "$class: the test run ended without a result"
@@ -32,7 +38,7 @@ for tests in */tests/bin/Debug/*.Tests.dll; do
             passed=$((passed + total - fails - skipped))
             failed=$((failed + fails + errors))
         fi
-        rm -rf "$log" "$home"
+        rm -f "$log"
     done
 done
 echo "$passed passed, $failed failed"
