@@ -20,7 +20,7 @@ Public NotInheritable Class ActionPanel
         Instance.StartPosition = FormStartPosition.Manual
         Instance.DesktopLocation = MousePosition
         Instance.ShowDialog()
-        Instance = Nothing
+        Instance.Dispose()
     End Sub
 
     Private Sub Unblock_FeedB6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonButton2.Click
@@ -36,7 +36,7 @@ Public NotInheritable Class ActionPanel
         Instance.StartPosition = FormStartPosition.Manual
         Instance.DesktopLocation = MousePosition
         Instance.ShowDialog()
-        Instance = Nothing
+        Instance.Dispose()
     End Sub
 
     Private Sub Unblock_FeedT2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonButton4.Click
@@ -44,7 +44,7 @@ Public NotInheritable Class ActionPanel
         Instance.StartPosition = FormStartPosition.Manual
         Instance.DesktopLocation = MousePosition
         Instance.ShowDialog()
-        Instance = Nothing
+        Instance.Dispose()
     End Sub
 
     ''' <summary>
@@ -57,10 +57,10 @@ Public NotInheritable Class ActionPanel
     End Sub
     Private Sub RevampTankScheduleForm_Load()
         Try
-            ' The call is marshalled to the UI thread only while the panel is visible. When the
-            ' panel is hidden, the update runs on the calling thread. Any exception is swallowed,
+            ' The call is marshalled to the UI thread whenever it arrives on another thread,
+            ' whether or not the panel is visible. Any exception is swallowed,
             ' and the button keeps its previous state.
-            If Me.Visible AndAlso Me.InvokeRequired Then
+            If Me.InvokeRequired Then
                 Me.Invoke(New MethodInvoker(AddressOf UnblockFeedB5CommandAccess))
             Else
                 UnblockFeedB5CommandAccess()
@@ -70,7 +70,7 @@ Public NotInheritable Class ActionPanel
     End Sub
     Private Sub UpdateFeedB6Access()
         Try
-            If Me.Visible AndAlso Me.InvokeRequired Then
+            If Me.InvokeRequired Then
                 Me.Invoke(New MethodInvoker(AddressOf UnblockFeedB6CommandAccess))
             Else
                 UnblockFeedB6CommandAccess()
@@ -80,7 +80,7 @@ Public NotInheritable Class ActionPanel
     End Sub
     Private Sub UpdateFeedT2Access()
         Try
-            If Me.Visible AndAlso Me.InvokeRequired Then
+            If Me.InvokeRequired Then
                 Me.Invoke(New MethodInvoker(AddressOf UnblockFeedT2CommandAccess))
             Else
                 UnblockFeedT2CommandAccess()
@@ -90,7 +90,7 @@ Public NotInheritable Class ActionPanel
     End Sub
     Private Sub UpdateFeed5Access()
         Try
-            If Me.Visible AndAlso Me.InvokeRequired Then
+            If Me.InvokeRequired Then
                 Me.Invoke(New MethodInvoker(AddressOf UnblockFeed5CommandAccess))
             Else
                 UnblockFeed5CommandAccess()
