@@ -120,7 +120,7 @@ Public NotInheritable Class BelrebexDataTableAdapter3
         Me._adapter.DeleteCommand.Connection = Me.Connection
         Me._adapter.DeleteCommand.CommandText = "DELETE FROM [QRInfo] WHERE (([ID] = @Original_ID))"
         Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@ID", Global.System.Data.SqlDbType.[Decimal], 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "ID", Global.System.Data.DataRowVersion.Original, Nothing))
+        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@Original_ID", Global.System.Data.SqlDbType.[Decimal], 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "ID", Global.System.Data.DataRowVersion.Original, Nothing))
         Me._adapter.InsertCommand = New Global.System.Data.SqlServerCe.SqlCeCommand()
         Me._adapter.InsertCommand.Connection = Me.Connection
         Me._adapter.InsertCommand.CommandText = "INSERT INTO [QRInfo] ([ID], [Name], [InvalidPrefix], [InvalidSuffix], [InvalidZer"& _ 
