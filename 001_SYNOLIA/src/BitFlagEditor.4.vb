@@ -14,6 +14,8 @@ Partial Public NotInheritable Class BitFlagEditor
 
     '-- Status --
 
+    Private _numericEditable As Boolean = True
+
     '-- Misc --
 
 #End Region
@@ -71,7 +73,8 @@ Partial Public NotInheritable Class BitFlagEditor
             m_IsInput = GetEntryBindingSource().Current(StringResources.LookupString(1433157240))
 
             ' Input records are read-only, so the numeric is disabled for them.
-            GetPageNumeric().Enabled = Not m_IsInput
+            _numericEditable = Not m_IsInput
+            GetPageNumeric().Enabled = _numericEditable
 
             '-- Show the good panel --
 
@@ -100,6 +103,7 @@ Partial Public NotInheritable Class BitFlagEditor
             m_Max = 255
             m_Rec_Type = 0
 
+            _numericEditable = True
             GetPageNumeric().Enabled = True
 
             GetMainPanel().Visible = False
@@ -108,8 +112,10 @@ Partial Public NotInheritable Class BitFlagEditor
         End If
 
 
+        _isBusy2 = True
         Me.GetPageNumeric().Minimum = m_Min
         Me.GetPageNumeric().Maximum = m_Max
+        _isBusy2 = False
 
         '-- Load the global configuration --
         str_NR = StringResources.LookupString(1433181394) & m_Min & StringResources.LookupString(1433181346) & m_Max & StringResources.LookupString(1433181360) & m_Rec_Type
@@ -219,7 +225,7 @@ Partial Public NotInheritable Class BitFlagEditor
 
         Me.GetProgressLabel().Visible = False
 
-        Me.GetPageNumeric().Enabled = True
+        Me.GetPageNumeric().Enabled = _numericEditable
 
         _isBusy = False
 
