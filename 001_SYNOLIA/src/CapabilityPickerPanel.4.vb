@@ -404,7 +404,7 @@ Partial Public NotInheritable Class CapabilityPickerPanel
 
         ' On failure the busy state is simply left. On success the bar is forced to 100 and
         ' IsCompleted allows the operation to be finished through the reset button.
-        If e.Result = False Then
+        If e.Error IsNot Nothing OrElse e.Result = False Then
             ExitBusyState()
         Else ' Erfolgsfall - Erfolgsanzeige
             IsCompleted = True ' Fertigstellen der Operation erlauben

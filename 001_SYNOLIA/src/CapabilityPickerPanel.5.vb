@@ -242,7 +242,7 @@ Partial Public Class CapabilityPickerPanel
     Private Sub OnWorkCompleted2(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
         ' On failure, leave the busy state so the user can retry. On success, IsCompleted lets OK
         ' close the dialog with DialogResult.OK.
-        If e.Result = False Then
+        If e.Error IsNot Nothing OrElse e.Result = False Then
             Call ExitBusyState()
         Else
             Me.IsCompleted = True
