@@ -264,7 +264,7 @@ Partial Public Class CapabilityPickerPanel
             ' Only Yes and No are offered. Yes keeps the stored name and continues despite the
             ' mismatch. No resets the panel and returns, and WorkerCompleted still runs
             ' ExitBusyState afterwards.
-            Select Case MsgBox(StringResources.LookupString(1433167516), MsgBoxStyle.Critical Or MsgBoxStyle.YesNo Or MsgBoxStyle.Question, StringResources.LookupString(1433172829))
+            Select Case MsgBox(StringResources.LookupString(1433167516), MsgBoxStyle.Critical Or MsgBoxStyle.YesNo, StringResources.LookupString(1433172829))
                 Case MsgBoxResult.Yes
                     GetNameBox().Text = ResultText
                 Case MsgBoxResult.No
@@ -602,10 +602,19 @@ Partial Public Class CapabilityPickerPanel
                                     End If
                             End Select
 
+                            Dim rangeRow As Object = Nothing
+                            If position >= 0 AndAlso position < .Count Then
+                                rangeRow = .Item(position)
+                            End If
+
                             If Len(rangeFilters(0)) > 0 And Len(rangeFilters(1)) > 0 Then
                                 .Filter = rangeFilters(0) & StringResources.LookupString(1433168691) & rangeFilters(1)
                             Else
                                 .Filter = rangeFilters(0) & rangeFilters(1)
+                            End If
+
+                            If rangeRow IsNot Nothing Then
+                                position = .IndexOf(rangeRow)
                             End If
 
                             If position >= 0 Then
