@@ -38,6 +38,8 @@ Partial Public NotInheritable Class ChannelConfigPanel
     Friend WithEvents kryptonLabel7 As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents opmodeLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
 
+    Private _levelHandlerAdded As Boolean
+
     Public Sub LoadRecord(index As Integer)
         _currentParamIndex = index
         ' The record's level is stored in the second byte before binding begins.
@@ -46,8 +48,11 @@ Partial Public NotInheritable Class ChannelConfigPanel
         ' The selector is bound only after BindDataSources has positioned every source for this
         ' record.
         locoSelector.BindToValue(_currentParamIndex)
-        ' A level handler is registered on each call to LoadRecord.
-        DeviceProtocol.BelrebexDevice.AddLevelHandler(New DeviceProtocol.BelrebexDevice.IntValueCallback(AddressOf HandleInvalidate))
+        ' A level handler is registered on the first call to LoadRecord only.
+        If Not _levelHandlerAdded Then
+            DeviceProtocol.BelrebexDevice.AddLevelHandler(New DeviceProtocol.BelrebexDevice.IntValueCallback(AddressOf HandleInvalidate))
+            _levelHandlerAdded = True
+        End If
         UpdateActionButtonText()
         LoadFileName()
 
@@ -237,6 +242,8 @@ Partial Public NotInheritable Class ChannelConfigPanel
                 Exit Sub
             End If
 
+            RemoveHandler GetBaudRateBox().ValueChanged, AddressOf OnValueChanged
+            RemoveHandler GetTopPanel().VisibleChanged, AddressOf UpdateLevelVisibility
             AddHandler GetBaudRateBox().ValueChanged, AddressOf OnValueChanged
             AddHandler GetTopPanel().VisibleChanged, AddressOf UpdateLevelVisibility
         Catch ex As Exception
