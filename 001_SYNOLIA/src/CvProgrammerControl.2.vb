@@ -11,6 +11,7 @@ Partial Public NotInheritable Class CvProgrammerControl
         _address = address
         LoadLocoData()
         KLoco1.BindToValue(_address)
+        DeviceProtocol.BelrebexDevice.RemoveLevelHandler(New DeviceProtocol.BelrebexDevice.IntValueCallback(AddressOf OnRefreshRequested))
         DeviceProtocol.BelrebexDevice.AddLevelHandler(New DeviceProtocol.BelrebexDevice.IntValueCallback(AddressOf OnRefreshRequested))
         UpdatePowerButtonText()
         UpdateDocumentPath()
@@ -193,6 +194,8 @@ Partial Public NotInheritable Class CvProgrammerControl
             End With
             ' These handlers are attached only when every step above succeeded. Each early exit
             ' leaves them unattached.
+            RemoveHandler DepthUpDown.ValueChanged, AddressOf OnValueChanged
+            RemoveHandler OptionsPanel.VisibleChanged, AddressOf UpdateBitVisibility
             AddHandler DepthUpDown.ValueChanged, AddressOf OnValueChanged
             AddHandler OptionsPanel.VisibleChanged, AddressOf UpdateBitVisibility
         Catch ex As Exception
