@@ -61,7 +61,6 @@ Partial Public NotInheritable Class CvProgrammerControl
                     wert = Me._cvValues(Para)
                     Me._bitSelected(Para) = False
                 End If
-                wert = Me._cvValues(Para).ToString()
                 ' The node key and Tag are both family plus parameter number. UpdateNodeText and
                 ' SelectTreeNode search for that key through all levels.
                 newNode = groupNode.Nodes.Add(Me._decoderFamily & CStr(Para), String.Format(StringResources.LookupString(1433181431), Me._decoderFamily, CStr(Para), DsView.Item(i - 1)(StringResources.LookupString(1433157017)), wert))
@@ -420,8 +419,13 @@ Partial Public NotInheritable Class CvProgrammerControl
         End Try
         ' Here bitnumValue holds the upper limit and lblval the lower one, the reverse of the
         ' names used in LoadEntry.
-        Dim bitnumValue As Integer = Me.PageBinding.Item(FoundPos)(StringResources.LookupString(1433147208))
-        Dim lblval As Integer = Me.PageBinding.Item(FoundPos)(StringResources.LookupString(1433147260))
+        ' Without a row, the range falls back to 0..255 as in LoadEntry.
+        Dim bitnumValue As Integer = 255
+        Dim lblval As Integer = 0
+        If FoundPos >= 0 Then
+            bitnumValue = Me.PageBinding.Item(FoundPos)(StringResources.LookupString(1433147208))
+            lblval = Me.PageBinding.Item(FoundPos)(StringResources.LookupString(1433147260))
+        End If
         If decValue > bitnumValue Or decValue < lblval Then
             Me.DepthUpDown.StateCommon.Content.Color1 = Color.Red
         Else
