@@ -111,6 +111,7 @@ Partial Public NotInheritable Class CvProgrammerControl
                         If rowIndex = 1 Then
                             _failedCv = CV
                             _aborted = True
+                            If _isLocked Then Thread.Sleep(100) : _portLock.SetStoredFlag(CPL)
                             Return False
                         End If
                     End If
@@ -150,6 +151,7 @@ Partial Public NotInheritable Class CvProgrammerControl
                         If rowIndex = 1 Then
                             _failedCv = CV
                             _aborted = True
+                            If _isLocked Then Thread.Sleep(100) : _portLock.SetStoredFlag(CPL)
                             Return False
                         End If
                     End If
@@ -159,6 +161,7 @@ Partial Public NotInheritable Class CvProgrammerControl
                 CV_BS.MoveNext()
             Else
                 e.ReportProgress((rowIndex * 95) \ numRows, StringResources.LookupString(1433181880))
+                If _isLocked Then Thread.Sleep(100) : _portLock.SetStoredFlag(CPL)
                 Return False
             End If
         Next
