@@ -132,7 +132,10 @@ Partial Friend NotInheritable Class DashboardPanel
             cmbxName.Items.AddRange(Device.GetNamesForLevel(_categoryIndex).ToArray())
 
         Catch ex As Exception
-
+            LogCore.FileLogWriter.WriteEntry(ex.ToString())
+            For i As Integer = cmbxName.Items.Count To cmbxScreen.Items.Count - 1
+                cmbxName.Items.Add(CStr(cmbxScreen.Items(i)))
+            Next
         End Try
 
     End Sub
@@ -193,7 +196,7 @@ Partial Friend NotInheritable Class DashboardPanel
                 _activeChannel = 0
             End If
 
-            Device.SetCounter(_categoryIndex, vStationNo)
+            Device.SetCounter(_categoryIndex, _activeChannel)
 
         End If
 
