@@ -33,7 +33,7 @@ Partial Friend NotInheritable Class DashboardPanel
 							If iPosition >= 0 Then
 								.Position = iPosition
 								Dim sImageFile As String = Startup.RegistryInstallPath & StringResources.LookupString(1433185093)
-								Dim imgX As Image
+								Dim imgX As Image = Nothing
 								Dim sImagePath As String = sImageFile & .Current(StringResources.LookupString(1433156378))
 								If System.IO.File.Exists(sImagePath) Then
 
@@ -63,7 +63,9 @@ Partial Friend NotInheritable Class DashboardPanel
 
 										imgNew = imgX.GetThumbnailImage(iSwaTemp, iHeight, Nothing, IntPtr.Zero)
 
+										Dim imgOld As Image = PreviewPictureBox.Image
 										PreviewPictureBox.Image = imgNew
+										If imgOld IsNot Nothing Then imgOld.Dispose()
 
 										' A new preview sets the countdown to 40. A function
 										' change in SetFunctionState sets it to 17.
@@ -73,6 +75,7 @@ Partial Friend NotInheritable Class DashboardPanel
 										' box, so the loaded file image can be released here.
 										imgX.Dispose()
 									Catch exA As Exception
+										If imgX IsNot Nothing Then imgX.Dispose()
 										_imageLoaded = False
 									End Try
 
@@ -116,8 +119,10 @@ Partial Friend NotInheritable Class DashboardPanel
 								Else
 									sImagePath = Startup.RegistryInstallPath & StringResources.LookupString(1433185251) & sImagePath
 									If System.IO.File.Exists(sImagePath) Then
-										Dim imgCustom As Image = Image.FromFile(sImagePath)
-										ChannelIconBox.Image = imgCustom
+										Using imgFile As Image = Image.FromFile(sImagePath)
+											Dim imgCustom As Image = New Bitmap(imgFile)
+											ChannelIconBox.Image = imgCustom
+										End Using
 									Else
 										ChannelIconBox.Image = ImageResources2.GetBitmap43()
 									End If
