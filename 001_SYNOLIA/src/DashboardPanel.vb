@@ -79,8 +79,8 @@ Partial Friend NotInheritable Class DashboardPanel
     Private _savedLevel As Integer
     ''' <summary>
     ''' Field initializers run before the constructor body, so both timers and KLFB exist before
-    ''' InitializeComponent. They are not added to _components, so the Dispose below does not
-    ''' release them.
+    ''' InitializeComponent. They are not added to _components, so the Dispose below releases the
+    ''' two timers itself.
     ''' </summary>
     Friend WithEvents SpeedUpTimer As System.Windows.Forms.Timer = New System.Windows.Forms.Timer()
     Friend WithEvents SpeedDownTimer As System.Windows.Forms.Timer = New System.Windows.Forms.Timer()
@@ -131,6 +131,10 @@ Partial Friend NotInheritable Class DashboardPanel
             ' runs.
             If e AndAlso _components IsNot Nothing Then
                 _components.Dispose()
+            End If
+            If e Then
+                If SpeedUpTimer IsNot Nothing Then SpeedUpTimer.Dispose()
+                If SpeedDownTimer IsNot Nothing Then SpeedDownTimer.Dispose()
             End If
         Finally
             MyBase.Dispose(e)
