@@ -453,10 +453,17 @@ Partial Public NotInheritable Class DataEntryControl
                                         index = .Find(_commonNameProperties(StringResources.LookupString(1433155985)), True)
                                     End If
                             End Select
+                            Dim defaultRow As Object = Nothing
+                            If index >= 0 Then
+                                defaultRow = .Item(index)
+                            End If
                             If Len(commonFilters(0)) > 0 And Len(commonFilters(1)) > 0 Then
                                 .Filter = commonFilters(0) & StringResources.LookupString(1433168691) & commonFilters(1)
                             Else
                                 .Filter = commonFilters(0) & commonFilters(1)
+                            End If
+                            If defaultRow IsNot Nothing Then
+                                index = .IndexOf(defaultRow)
                             End If
                             If index >= 0 Then
                                 .Position = index
