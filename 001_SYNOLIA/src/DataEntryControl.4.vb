@@ -95,6 +95,7 @@ Partial Public NotInheritable Class DataEntryControl
                 .Current(StringResources.LookupString(1433156378)) = GetPageBindingSource().Current(StringResources.LookupString(1433155292))
                 .EndEdit()
 
+                If GetDecoderBindingSource().Current IsNot Nothing Then
                 position = .Find(_bitDescriptors(StringResources.LookupString(1433167274)), StringResources.LookupString(1433169489))
                 If position >= 0 Then
                     .Position = position
@@ -106,6 +107,7 @@ Partial Public NotInheritable Class DataEntryControl
                 .Current(StringResources.LookupString(1433167274)) = StringResources.LookupString(1433169489)
                 .Current(StringResources.LookupString(1433156378)) = GetDecoderBindingSource().Current(StringResources.LookupString(1433155292))
                 .EndEdit()
+                End If
 
             End With
             GetOptionsAdapter().__nd4a9b18a60aca9e5bfc7ff10(GetBelrebexData().msm)
