@@ -191,9 +191,9 @@ Public NotInheritable Class DataMigrationPanel
         RaiseEvent Completed()
     End Sub
     Private Sub DBCancelButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DBCancelButton.Click
+        ShowProgress(100, "Backing up database in progress ...")
         ' From here on, worker progress reports are ignored until SyncCancelled clears the flag.
         DBProgressBarBlock = True
-        ShowProgress(100, "Backing up database in progress ...")
         ' Only the sync can be cancelled. The button is shown only by SyncButton.
         DBWorker.CancelSync()
     End Sub
