@@ -328,6 +328,10 @@ Module DecoderDataSetModule
             CentralLoadFileBackgroundWorker.RunWorkerAsync(s)
         End Sub
         Private Sub CentralLoadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles CentralLoadFileBackgroundWorker.RunWorkerCompleted
+            If e.Error IsNot Nothing Then
+                LogCore.FileLogWriter.WriteEntry(e.Error.ToString)
+                RaiseEvent LoadProgress(100, e.Error.Message)
+            End If
             RaiseEvent LoadCompleted()
         End Sub
 
@@ -883,9 +887,9 @@ Module DecoderDataSetModule
             cn.Open()
             l = cmd1.ExecuteScalar()
             If l Is Nothing Then
-                cmd1.CommandText = StringResources.LookupString(1433147802) + sWcond1 + StringResources.LookupString(1433147431) + sFldNam + StringResources.LookupString(1433147431) + sWcond + StringResources.LookupString(1433147498)
+                cmd1.CommandText = StringResources.LookupString(1433147802) + sWcond1 + StringResources.LookupString(1433147431) + sFldNam + StringResources.LookupString(1433147431) + EscapeSqlText(sWcond) + StringResources.LookupString(1433147498)
             Else
-                cmd1.CommandText = StringResources.LookupString(1433147994) + sWcond + StringResources.LookupString(1433147954) + sWcond1 + StringResources.LookupString(1433147696) + sFldNam + StringResources.LookupString(1433147498)
+                cmd1.CommandText = StringResources.LookupString(1433147994) + EscapeSqlText(sWcond) + StringResources.LookupString(1433147954) + sWcond1 + StringResources.LookupString(1433147696) + sFldNam + StringResources.LookupString(1433147498)
             End If
             Try
                 cmd1.ExecuteNonQuery()
@@ -1869,7 +1873,7 @@ Module DecoderDataSetModule
                 res = CStr(cmd1.ExecuteScalar())
                 ' The statement runs only for a numeric value below 4000: 3999 runs it, while 4000
                 ' and a missing value do not.
-                If IsNumeric(res) And CDbl(res) < 4000 Then
+                If IsNumeric(res) AndAlso CDbl(res) < 4000 Then
                     cmd1.CommandText = StringResources.LookupString(1433144195)
                     cmd1.ExecuteNonQuery()
                 End If
@@ -1973,7 +1977,7 @@ Module DecoderDataSetModule
             ' skipped. The third pass logs without showing a message box.
             rdr = cmdOld.ExecuteReader()
             While rdr.Read()
-                cmd1.CommandText = StringResources.LookupString(1433147802) & rdr(0) & StringResources.LookupString(1433147431) & rdr(1) & StringResources.LookupString(1433147431) & rdr(2) & StringResources.LookupString(1433147498)
+                cmd1.CommandText = StringResources.LookupString(1433147802) & rdr(0) & StringResources.LookupString(1433147431) & rdr(1) & StringResources.LookupString(1433147431) & EscapeSqlText(Convert.ToString(rdr(2))) & StringResources.LookupString(1433147498)
                 Try
                     cmd1.ExecuteNonQuery()
                 Catch ex As Exception
@@ -2070,7 +2074,7 @@ Module DecoderDataSetModule
         ''' EscapeSqlText doubles each single quote so the value fits inside a quoted SQL text
         ''' literal: it's becomes it''s. Nothing becomes an empty string.
         ''' </summary>
-        Private Shared Function EscapeSqlText(ByVal value As String) As String
+        Friend Shared Function EscapeSqlText(ByVal value As String) As String
             If value Is Nothing Then
                 Return String.Empty
             End If
@@ -2234,6 +2238,7 @@ Module DecoderDataSetModule
                     rdr.Close()
                     cn.Close()
                 Catch ex As Exception
+                    cn.Close()
                     isCurrent = False
                 End Try
             End If
@@ -2547,9 +2552,9 @@ Module DecoderDataSetModule
             cn.Open()
             l = cmd1.ExecuteScalar
             If l Is Nothing Then
-                cmd1.CommandText = StringResources.LookupString(1433147489) + sWcond1 + StringResources.LookupString(1433147431) + sFldDfn + StringResources.LookupString(1433147498)
+                cmd1.CommandText = StringResources.LookupString(1433147489) + sWcond1 + StringResources.LookupString(1433147431) + SqlCeDataAccess.EscapeSqlText(sFldDfn) + StringResources.LookupString(1433147498)
             Else
-                cmd1.CommandText = StringResources.LookupString(1433147453) + sFldDfn + StringResources.LookupString(1433147410) + sWcond1 + StringResources.LookupString(1433147498)
+                cmd1.CommandText = StringResources.LookupString(1433147453) + SqlCeDataAccess.EscapeSqlText(sFldDfn) + StringResources.LookupString(1433147410) + sWcond1 + StringResources.LookupString(1433147498)
             End If
             Try
                 If cmd1.ExecuteNonQuery > 0 Then sret = True
