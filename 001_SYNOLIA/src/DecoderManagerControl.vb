@@ -152,12 +152,13 @@ Friend NotInheritable Class DecoderManagerControl
   End Sub
 
   ''' <summary>
-  ''' Expects a current decoder row. With an empty decoder list Current is Nothing and the column
-  ''' reads throw.
+  ''' Expects a current decoder row. With an empty decoder list Current is Nothing and nothing is
+  ''' updated.
   ''' </summary>
   Private Sub DecoderTable_PositionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
     Dim ActivationDCC As Boolean
     Dim Activation As Boolean = False
+    If DecoderTableBindingSource.Current Is Nothing Then Return
     Application.UseWaitCursor = True
     Dim ActivationSX1 As Boolean
     Dim DecoderHasCVAddress As Boolean
@@ -287,7 +288,7 @@ Friend NotInheritable Class DecoderManagerControl
     If CBool(DecoderTableBindingSource.Current("ManualProgOnly")) = False Then
 
       answer = MsgBox("Sind Sie sicher das sie den Decoder (""" & DecoderTableBindingSource.Current("Name") & _
-                                                                              """) wirklich löschen wollen?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question, StringResources.LookupString(1433179562))
+                                                                              """) wirklich löschen wollen?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo, StringResources.LookupString(1433179562))
       If answer = MsgBoxResult.Yes Then
 
         filename = CStr(Startup.AppDataRoot & StringResources.LookupString(1433161420) & DecoderTableBindingSource.Current("Filename2"))
@@ -514,6 +515,8 @@ Friend NotInheritable Class DecoderManagerControl
           Me.DecoderData.RejectChanges()
         End If
       Catch exception As Exception
+        Me.DecoderData.RejectChanges()
+        MsgBox(StringResources.LookupString(1433177235), MsgBoxStyle.Exclamation, StringResources.LookupString(1433179562))
       End Try
       AddHandler DecoderTableBindingSource.PositionChanged, AddressOf DecoderTable_PositionChanged
     End If
@@ -848,6 +851,7 @@ Friend NotInheritable Class DecoderManagerControl
 
     IntValue = Me.DecoderTableBindingSource.Find(DecoderTablepropertyDescriptorCollection("DecoderTypeId"), DetectDlg.GetProgress().Decoder)
     Me.DecoderTableBindingSource.Position = IntValue
+    DecoderTable_PositionChanged(Me, New EventArgs)
   End Sub
 
   Private Sub InfoButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InfoButton.Click
