@@ -81,8 +81,9 @@ Friend NotInheritable Class DecoderStatusControl
     End Sub
 
     Private Sub AssistButton_Click(sender As System.Object, e As System.EventArgs) Handles AssistButton.Click
-        Dim Dlg As New SYNOLIA.KDetectDecoderDialog()
-        Dlg.StartPosition = FormStartPosition.CenterParent
-        Dlg.ShowDialog()
+        Using Dlg As New SYNOLIA.KDetectDecoderDialog()
+            Dlg.StartPosition = FormStartPosition.CenterParent
+            Dlg.ShowDialog()
+        End Using
     End Sub
 End Class
