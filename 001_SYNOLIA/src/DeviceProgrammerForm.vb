@@ -58,9 +58,12 @@ Public Class DeviceProgrammerForm
 
     'STEP1
     mStep1 = 2
-    mReleaseProtection = 1
+    mReleaseProtection = 0
     ' Step value is 2, or 4 when protected blocks are to be released.
-    If ReleaseCheckBox.Checked Then mStep1 = 4
+    If ReleaseCheckBox.Checked Then
+      mStep1 = 4
+      mReleaseProtection = 1
+    End If
 
 
     ' Drop any confirmation left over from an earlier run.
@@ -128,6 +131,10 @@ Public Class DeviceProgrammerForm
     ADDR2UpDown.Enabled = True
     ProgramButton.Enabled = True
 
+    If e.Error IsNot Nothing Then
+      StatusLabel.Text = "FAIL>[" & e.Error.Message & "]"
+    End If
+
   End Sub
 
   Private Sub ResetButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetButton.Click
@@ -150,7 +157,7 @@ Public Class DeviceProgrammerForm
 
     ' Waits up to 5 minutes for the Continue button to set mStop. On timeout the flag is cleared
     ' so the next run does not start already confirmed.
-    While Interlocked.Read(mStop) <> True
+    While mStop <> True
       If Now > ListTime Then
 
 
@@ -210,7 +217,7 @@ Public Class DeviceProgrammerForm
     ListTime = Now.AddMinutes(5)
 
     'WAITING
-    While Interlocked.Read(mStop) <> True
+    While mStop <> True
       If Now > ListTime Then
         backgroundUS.ReportProgress(100, "FAIL>[Time out]")
         Interlocked.Exchange(mStop, False)
@@ -238,10 +245,10 @@ Public Class DeviceProgrammerForm
     End While
 
     ListTime = Now.AddMilliseconds(10000)
-    While SX.PeekCell(mAddress1, 1) <> &H0
+    While SX.PeekCell(mAddress2, 1) <> &H0
       If Now > ListTime Then
         backgroundUS.ReportProgress(100, "WRITED > FAIL | Time Out|")
-        SX.WriteCellReversed(mAddress1, 0, 1)
+        SX.WriteCellReversed(mAddress2, 0, 1)
         Return False
       Else
         Threading.Thread.Sleep(1)
