@@ -37,6 +37,8 @@ Partial Public NotInheritable Class DeviceProgrammerPanel
         ADDR1UpDown.Enabled = True
         ParamNumericUpDown.Enabled = True
         ParamValueNumericUpDown.Enabled = True
+        RestartCheckBox.Enabled = True
+        ParamBlockNumericUpDown.Enabled = True
         ProgramButton.Enabled = True
         ReadButton.Enabled = True
     End Sub
@@ -46,6 +48,8 @@ Partial Public NotInheritable Class DeviceProgrammerPanel
         ADDR1UpDown.Enabled = False
         ParamNumericUpDown.Enabled = False
         ParamValueNumericUpDown.Enabled = False
+        RestartCheckBox.Enabled = False
+        ParamBlockNumericUpDown.Enabled = False
         ProgramButton.Enabled = False
         ReadButton.Enabled = False
     End Sub
@@ -53,6 +57,7 @@ Partial Public NotInheritable Class DeviceProgrammerPanel
         ' Zeroes every cached parameter value, not just the selected one.
         ReDim paramValues(255)
         ParamNumericUpDown.Value = 0
+        ParamValueNumericUpDown.Value = 0
         StatusLabel.Text = StringResources.LookupString(1433145488)
         ProgramProgressBar.Value = 0
     End Sub
