@@ -462,7 +462,9 @@ Partial Friend Module DeviceProtocol
                 If Not ComPort.CtsHolding Then
                     _logger.LogFrameText("CTS = " & ComPort.CtsHolding)
                     _logger.LogFrameText("TrackVoltageOff.")
-                    SX1_Disconnect()
+                    SyncLock _syncRoot
+                        SX1_Disconnect()
+                    End SyncLock
                     New_txt = "Gleisspannung aus"
                     BELREBEX.RenameAsync(New_txt)
                 End If
@@ -515,8 +517,9 @@ Partial Friend Module DeviceProtocol
                         ' If data avaiable Process transmission
                         Dim bytesAvailable As Integer = ComPort.BytesToRead
                         If bytesAvailable > 0 Then
-                            ReadFrame(SerialReadBuffer, 500)
-                            ProcessMessage(SerialReadBuffer)
+                            If ReadFrame(SerialReadBuffer, 500) <> &HFF Then
+                                ProcessMessage(SerialReadBuffer)
+                            End If
                         End If
                     End If
                 End SyncLock
