@@ -311,11 +311,13 @@ Partial Module DeviceProtocol
                     If Interlocked.Read(Me._stopRequested) <> 0 Then Exit Do
 
                     'Main inputs
-                    While _pendingWrites.Count <> 0
-                        rxData = _pendingWrites.Dequeue
-                        Me.SendDirect(rxData(0), rxData(1))
+                    SyncLock _pendingWrites
+                        While _pendingWrites.Count <> 0
+                            rxData = _pendingWrites.Dequeue
+                            Me.SendDirect(rxData(0), rxData(1))
 
-                    End While
+                        End While
+                    End SyncLock
 
                     SyncLock _syncLock
                         SendCommand(currentIDX, value)
@@ -403,7 +405,9 @@ Partial Module DeviceProtocol
                 If byteValue <> value Then
                     ' The queue is drained only by the reader thread in RunPollLoop, and only
                     ' while that thread runs.
-                    Me._pendingWrites.Enqueue(New Byte() {index, value})
+                    SyncLock Me._pendingWrites
+                        Me._pendingWrites.Enqueue(New Byte() {index, value})
+                    End SyncLock
                 End If
             End If
 
