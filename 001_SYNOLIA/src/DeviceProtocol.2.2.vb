@@ -33,7 +33,12 @@ Partial Friend Module DeviceProtocol
         Public Function Connect() As Boolean
             If ChannelControl.GetIsRunning() Then
                 If Not _connected Then
-                    ComPort.PortName = _settings.GetSettingValue(StringResources.LookupString(1433204252), String.Empty)
+                    Try
+                        ComPort.PortName = _settings.GetSettingValue(StringResources.LookupString(1433204252), String.Empty)
+                    Catch ex As Exception
+                        _log.LogSentText(ex.ToString)
+                        Return False
+                    End Try
                     ComPort.BaudRate = CInt(_settings.GetSettingValue(StringResources.LookupString(1433204462), StringResources.LookupString(1433173496)))
                     ComPort.Parity = IO.Ports.Parity.None
                     ComPort.DataBits = 8
@@ -168,6 +173,7 @@ Partial Friend Module DeviceProtocol
             Dim idleCount As Integer
             Dim bytesAvailable As Integer
             Interlocked.Exchange(_readerRunning, True)
+            Try
             ' The loop stops on disconnect, on closing, or when the port is no longer open.
             While Interlocked.Read(_connected) = True And Interlocked.Read(_closing) = False And ComPort.IsOpen
                 ' ReadLoop and OnDataReceived both call fce under _portLock, so only one of them
@@ -188,12 +194,16 @@ Partial Friend Module DeviceProtocol
                     Thread.Sleep(1)
                 End If
             End While
-            Interlocked.Exchange(_readerRunning, False)
+            Catch ex As Exception
+                _log.LogSentText(ex.ToString)
+            Finally
+                Interlocked.Exchange(_readerRunning, False)
+            End Try
         End Sub
 
         Private Sub OnDataReceived(ByVal sender As Object, ByVal e As IO.Ports.SerialDataReceivedEventArgs)
             SyncLock _portLock
-                If ComPort.BytesToRead >= 1 Then
+                If ComPort.IsOpen AndAlso ComPort.BytesToRead >= 1 Then
                     fce()
                 End If
             End SyncLock
