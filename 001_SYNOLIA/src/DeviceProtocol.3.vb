@@ -59,6 +59,7 @@ Partial Module DeviceProtocol
             State.Description = String.Empty
             State.Mode = 0
             State.Timeout = 0
+            State.IsLocked = False
 
             For i = 0 To 255
                 State.Mask1(i) = False
@@ -216,7 +217,7 @@ Partial Module DeviceProtocol
             Try
                 ' Every per-register array is sized Width + 1, one slot per register.
                 ReDim hexBlocks(State.Width), State.Buffer1(State.Width), State.Buffer2(State.Width), State.Buffer3(State.Width), State.Labels(State.Width)
-                For k = 0 To State.Width - 1
+                For k = 0 To State.Width
                     State.Labels(k) = StringResources.LookupString(1433251960)
                 Next
                 ReDim State.Buffer4(State.Width), State.Fillers(State.Width), State.Levels(State.Width), State.Offsets(State.Width), baseOffsets(State.Width), State.Flags(State.Width)
@@ -382,7 +383,7 @@ Partial Module DeviceProtocol
                                 ' 0x10000.
                                 baseOffsets(reg) = ((recordBytes(4) * 256 + recordBytes(5)) * 65536)
                             Case Else
-                                MsgBox(StringResources.LookupString(1433252129) & FormatHex(recordBytes(0)), MsgBoxStyle.Exclamation, StringResources.LookupString(1433172829))
+                                MsgBox(StringResources.LookupString(1433252129) & FormatHex(recordBytes(3)), MsgBoxStyle.Exclamation, StringResources.LookupString(1433172829))
                                 Return False
                         End Select
                     Next
