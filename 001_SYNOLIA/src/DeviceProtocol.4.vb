@@ -141,7 +141,7 @@ RetrySetBlockMode:
                                     If response(1) = 8 AndAlso retryCount <= 5 Then
                                         retryCount = retryCount + 1
                                         System.Threading.Thread.Sleep(200 * retryCount)
-                                        SendFrame(retryPacket, False)
+                                        SendFrame(packet, False)
                                         GoTo RetrySetBlockMode
                                     Else
                                         ' A skipped module gets no pages and no end packet.
@@ -267,7 +267,7 @@ RetryAddressJump:
                                 ' 4096 blocks of 16 bytes cover one 64 KiB page, and the last
                                 ' block starts at 65520 (&HFFF0). The absolute index is address +
                                 ' page * &H10000, so page 2, address &H1230 is &H21230.
-                                For address = 0 To 65519 Step 16
+                                For address = 0 To 65520 Step 16
                                     If worker.CancellationPending = False Then
                                         hasData = False
                                         ' The filler mode decides whether a block is sent.
@@ -490,6 +490,11 @@ RetryAddressJump:
                         System.Threading.Thread.Sleep(500)
                     Next
                 End SyncLock
+            Else
+                _logger.LogFrameText(StringResources.LookupString(1433252597))
+                worker.ReportProgress(progress, StringResources.LookupString(1433252565))
+                Handshake()
+                Return False
             End If
             If State.IsLocked Then
                 System.Threading.Thread.Sleep(3000)
