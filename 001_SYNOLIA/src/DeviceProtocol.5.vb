@@ -101,7 +101,11 @@ Partial Module DeviceProtocol
                 ' within the reader loop (a failed read reaches Stop3 through ProcessIncoming)
                 ' without waiting on itself.
                 Do While System.Threading.Interlocked.Read(_isCancelled) = -1 AndAlso Thread.CurrentThread IsNot _readerThread
-                    Thread.Sleep(1)
+                    If Monitor.IsEntered(_lockObject) Then
+                        Monitor.Wait(_lockObject, 1)
+                    Else
+                        Thread.Sleep(1)
+                    End If
                 Loop
                 _readerThread = Nothing
                 _pageFlags(0) = False
@@ -169,7 +173,7 @@ Partial Module DeviceProtocol
 
             ' Stays set while the loop runs; Stop3 waits for it to clear.
             System.Threading.Interlocked.Exchange(_isCancelled, True)
-
+            Try
             Do While System.Threading.Interlocked.Read(_isConnected) = -1 And System.Threading.Interlocked.Read(_isRunning) = 0
                 If GetComPort().IsOpen Then
                     ' Shares _lockObject with OnDataReceived so only one path reads a packet at a
@@ -197,6 +201,9 @@ Partial Module DeviceProtocol
                         Thread.Sleep(0)
                 End Select
             Loop
+            Catch ex As Exception
+                _log.LogText(ex.ToString)
+            End Try
             System.Threading.Interlocked.Exchange(_isCancelled, False)
         End Sub
 
@@ -206,7 +213,7 @@ Partial Module DeviceProtocol
             SyncLock _lockObject
                 ' Reads only once more than a 5-byte header is buffered; smaller arrivals are left
                 ' to the reader loop.
-                If GetComPort().BytesToRead > 5 Then
+                If GetComPort().IsOpen AndAlso GetComPort().BytesToRead > 5 Then
                     ProcessIncoming()
                 End If
             End SyncLock
