@@ -92,8 +92,12 @@ Partial Friend Module DeviceProtocol
 
         _pollThread = Nothing
 
-        _trafficLog.LogReceivedBytes(New Byte() {&H7E, 0})
-        ComPort.Write(New Byte() {&H7E, 0}, 0, 2)
+        Try
+          _trafficLog.LogReceivedBytes(New Byte() {&H7E, 0})
+          ComPort.Write(New Byte() {&H7E, 0}, 0, 2)
+        Catch ex As Exception
+
+        End Try
 
         Interlocked.Exchange(_lastChannel, 0)
         Try
@@ -166,8 +170,8 @@ Partial Friend Module DeviceProtocol
               If Interlocked.Read(_stopRequested) Then Exit Do
               ' Queued writes are drained before every register read, so a write waits at most one
               ' read, up to its 1000 ms timeout.
-              While _pendingWrites.Count
-                Dim pending() As Byte = _pendingWrites.Dequeue
+              Dim pending() As Byte = Nothing
+              While TryDequeueWrite(pending)
                 SendChannel(pending(0), pending(1), pending(2))
               End While
 
@@ -257,10 +261,20 @@ Partial Friend Module DeviceProtocol
       ' StateTable is updated before the write is sent, so a later poll returning the same value
       ' raises no event. A repeated identical write is never queued.
       If Interlocked.Exchange(StateTable(address, channel), value) <> value Then
-        _pendingWrites.Enqueue(New Byte() {address, value, channel})
+        SyncLock _pendingWrites
+          _pendingWrites.Enqueue(New Byte() {address, value, channel})
+        End SyncLock
       End If
     End Sub
 
+
+    Private Function TryDequeueWrite(ByRef pending() As Byte) As Boolean
+      SyncLock _pendingWrites
+        If _pendingWrites.Count = 0 Then Return False
+        pending = _pendingWrites.Dequeue
+        Return True
+      End SyncLock
+    End Function
 
     Private Sub SendChannel(ByVal address As Byte, ByVal value As Byte, ByVal channel As Byte)
       Dim command(1) As Byte
