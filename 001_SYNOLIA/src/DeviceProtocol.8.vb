@@ -143,6 +143,7 @@ Partial Friend Module DeviceProtocol
 					Me.RepeatTimer.Stop()
 					Me.DelayTimer.Stop()
 					Threading.Interlocked.Exchange(Me._timerRunning, 0)
+					Threading.Interlocked.Exchange(Me._pendingStep, False)
 					Threading.Interlocked.Exchange(DeviceProtocol.DelayedCounter._channelLimits(Me._channelIndex), PresentSpeed)
 					Threading.Interlocked.Exchange(Me._lastValue, Me._activeValue)
 					Select Case (PresentSpeed)
