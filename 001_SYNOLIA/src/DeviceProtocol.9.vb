@@ -269,11 +269,11 @@ Partial Friend Module DeviceProtocol
                     Dim ProcessCollection As New System.Management.ManagementObjectSearcher(ProcessName)
                     Dim ProcessSet As System.Management.ManagementObjectCollection = ProcessCollection.Get
                     For Each ManagObj As System.Management.ManagementObject In ProcessSet
-                        Dim CmdLine As String = ManagObj(StringResources.LookupString(1433240874)).ToString
+                        Dim CmdLine As String = Convert.ToString(ManagObj(StringResources.LookupString(1433240874)))
                         ' InStr returns 1 for an empty search string, so with empty Args any
                         ' instance whose command line contains the path counts as running. A
-                        ' process with no readable command line throws on ToString, which ends the
-                        ' whole search and leaves Started False.
+                        ' process with no readable command line reads as an empty string and is
+                        ' skipped, so the search goes on.
                         If ((InStr(CmdLine, FilePath) >= 1) And (InStr(CmdLine, Args) >= 1)) Then
                             Started = True
                             Exit For
@@ -297,9 +297,8 @@ Partial Friend Module DeviceProtocol
             ' A failed query also leaves Started False, so the program is started in that case
             ' too.
             If Not Started Then
-                Dim TmpProc As New Process
-                Process.Start(FilePath, Args)
-                TmpProc.Dispose()
+                Dim TmpProc As Process = Process.Start(FilePath, Args)
+                If TmpProc IsNot Nothing Then TmpProc.Dispose()
             End If
         End Sub
     End Class
@@ -504,6 +503,7 @@ Partial Friend Module DeviceProtocol
             Dim Msg As Boolean = False
 
             Call System.Threading.Interlocked.Exchange(_readerActive, True)
+            Try
             Do While (System.Threading.Interlocked.Read(IsOpen) = -1) And (System.Threading.Interlocked.Read(_stopRequested) = 0)
 
                 ' The lock serialises this read with the writes in SendFrame. The sleep stays
@@ -542,6 +542,9 @@ Partial Friend Module DeviceProtocol
                 End If
                 '-----------------------------------------------------------------------------------
             Loop
+            Catch ex As Exception
+                Call _codec.LogReceivedText(ex.ToString())
+            End Try
 
             Call System.Threading.Interlocked.Exchange(_readerActive, False)
             Call _codec.LogReceivedText(StringResources.LookupString(1433241331))
