@@ -57,6 +57,7 @@ Partial Friend Module DeviceProtocol
                 End If
             Catch ex As Exception
                 closeError = ex
+                _logger.LogFrameText(closeError.ToString())
             End Try
             _logger.LogFrameText("Serial Thread Terminated")
             ' With this setting off, a single all-zero row is passed on instead.
@@ -122,6 +123,7 @@ Partial Friend Module DeviceProtocol
                 End If
             Catch ex As Exception
                 closeError = ex
+                _logger.LogFrameText(closeError.ToString())
             End Try
             _logger.LogFrameText("Serial Thread Terminated")
             If CBool(_config.GetSettingValue("dataFileFaults", CStr(False))) Then
@@ -174,13 +176,15 @@ Partial Friend Module DeviceProtocol
             'Serial Line status Change
             _logger.LogFrameText("Spurious Serial Pin Event " + e.EventType.ToString())
             _logger.LogFrameText("Closing connection")
-            CloseConnection(False)
+            SyncLock _syncRoot
+                CloseConnection(False)
+            End SyncLock
             GetBelrebexChannel().RenameAsync("SP#007")
         End Sub
 
         Private Sub OnErrorReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialErrorReceivedEventArgs)
             'Serial Line Error
-            _logger.LogFrameText("Serial Error Event Received " + e.EventType.GetType().ToString)
+            _logger.LogFrameText("Serial Error Event Received " + e.EventType.ToString())
             ' Only acts while the link is busy, so errors raised after SetBusy(False) are ignored.
             ' OnPinChanged has no such check.
             If Interlocked.Read(_callbackPending) Then
@@ -239,6 +243,7 @@ Partial Friend Module DeviceProtocol
             heartbeat(0) = 4
             heartbeat(1) = 0
             _logger.LogFrameText("Initialise Serial Link")
+            Interlocked.Exchange(_isPolling, True)
             While Interlocked.Read(_callbackPending) = True And Interlocked.Read(_stopRequested) = False
                 ' Set again on every pass so the shutdown routine can wait until this loop has let
                 ' go of the port.
