@@ -340,10 +340,13 @@ Module DeviceTables
             For Each Nx As DataRow In XDB.GetData()
                 row = Nx(0)
                 Db = False
+                IK = 0
                 For cx = 1 To 8
-                    Db = Nx(cx)
-                    pmt1(row, cx) = Db
-                    IK = IK Or Interlocked.Read(pmt2(row, cx))
+                    pmt1(row, cx) = Nx(cx)
+                    If pmt1(row, cx) Then
+                        Db = True
+                        IK = IK Or Interlocked.Read(pmt2(row, cx))
+                    End If
                 Next
 
                 If Db Then
