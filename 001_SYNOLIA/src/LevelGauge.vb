@@ -57,9 +57,12 @@ Partial Public Class LevelGauge
         Dim ReMultipli As Single
 
         ' The level is taken as a fraction of the range. Example: value 50, maximum 100, minimum 0
-        ' gives 0.5. If maximum equals minimum the divisor is zero, the Single result is infinity
-        ' or NaN, and the CInt conversions below throw.
-        ReMultipli = cpbProgressBar * 1.0! / (cpbMaximum - cpbMinimum)
+        ' gives 0.5. If maximum equals minimum the range is empty and the fraction is taken as 0.
+        If cpbMaximum = cpbMinimum Then
+            ReMultipli = 0
+        Else
+            ReMultipli = (cpbProgressBar - cpbMinimum) * 1.0! / (cpbMaximum - cpbMinimum)
+        End If
 
         intAR = colorA.A
         intRR = colorA.R
@@ -74,7 +77,7 @@ Partial Public Class LevelGauge
         ' Each channel moves from the start colour toward the end colour by the fraction. With the
         ' default colours at 0.5, red is 210 - 210 * 0.5 = 105, green is 0 + 211 * 0.5 = 105.5,
         ' truncated to 105, and blue is 20. Math.Abs keeps every channel at or above zero.
-        IntColorA = CInt(Fix(Math.Abs(intAR + (intAR - IntColorA) * ReMultipli)))
+        IntColorA = CInt(Fix(Math.Abs(intAR - (intAR - IntColorA) * ReMultipli)))
         IntColorR = CInt(Fix(Math.Abs(intRR - (intRR - IntColorR) * ReMultipli)))
         IntColorG = CInt(Fix(Math.Abs(IntGR - (IntGR - IntColorG) * ReMultipli)))
         IntColorB = CInt(Fix(Math.Abs(intBR - (intBR - IntColorB) * ReMultipli)))
@@ -125,7 +128,10 @@ Partial Public Class LevelGauge
 
         Dim clip As Drawing2D.GraphicsPath = RoundedRectProg(r, CSng(2), CSng(2), CSng(2), CSng(2))
 
-        G.FillPath(New SolidBrush(cpbBackColor), clip)
+        Using br As New SolidBrush(cpbBackColor)
+            G.FillPath(br, clip)
+        End Using
+        clip.Dispose()
 
     End Sub
 
@@ -138,10 +144,12 @@ Partial Public Class LevelGauge
         Dim rect1 As New Rectangle(2, 2, Width - 5, CInt(9))
         Dim G1 As New Drawing2D.LinearGradientBrush(rect1, Color.FromArgb(CInt(30), CInt(0), CInt(0), CInt(0)), Color.Transparent, Drawing2D.LinearGradientMode.Vertical)
         G.FillRectangle(G1, rect1)
+        G1.Dispose()
 
         Dim rect2 As New Rectangle(2, Height - 12, Width - 5, 10)
         Dim G2 As New Drawing2D.LinearGradientBrush(rect2, Color.Transparent, Color.FromArgb(CInt(20), CInt(0), CInt(0), CInt(0)), Drawing2D.LinearGradientMode.Vertical)
         G.FillRectangle(G2, rect2)
+        G2.Dispose()
 
     End Sub
 
@@ -153,10 +161,13 @@ Partial Public Class LevelGauge
 
         ' The bar grows upward from the bottom edge. Example: Height 264, value 50 of 100 gives a
         ' height of 131 and a top of 133.
-        r.Height = CInt((Fix(((Me.cpbProgressBar * 1.0F) / (cpbMaximum - cpbMinimum) * Me.Height) - 1)))
+        If cpbMaximum = cpbMinimum Then Exit Sub
+        r.Height = CInt((Fix((((Me.cpbProgressBar - cpbMinimum) * 1.0F) / (cpbMaximum - cpbMinimum) * Me.Height) - 1)))
         r.Y = CInt((Fix(((cpbMaximum - cpbProgressBar) * 1.0F / (cpbMaximum - cpbMinimum)) * Me.Height) + 1))
 
-        G.FillRectangle(New SolidBrush(ColorMix()), r)
+        Using br As New SolidBrush(ColorMix())
+            G.FillRectangle(br, r)
+        End Using
 
     End Sub
 
@@ -173,6 +184,8 @@ Partial Public Class LevelGauge
         Dim gc1 As New Drawing2D.LinearGradientBrush(rect1, Color.FromArgb(CInt(128), Color.White), Color.Transparent, Drawing2D.LinearGradientMode.Horizontal)
         G.FillPath(gc1, path1)
         G.ResetClip()
+        gc1.Dispose()
+        path1.Dispose()
 
         Dim rect2 As New Rectangle(Width - 8, 2, 6, Height - 2)
         Dim path2 As Drawing2D.GraphicsPath = RoundedRectProg(rect2, CSng(0), CSng(0), CSng(2), CSng(2))
@@ -181,6 +194,8 @@ Partial Public Class LevelGauge
         Dim gc2 As New Drawing2D.LinearGradientBrush(rect2, Color.Transparent, Color.FromArgb(CInt(100), cpbBorderColor), Drawing2D.LinearGradientMode.Horizontal)
         G.FillPath(gc2, path2)
         G.ResetClip()
+        gc2.Dispose()
+        path2.Dispose()
 
     End Sub
 
@@ -199,7 +214,10 @@ Partial Public Class LevelGauge
 
         Dim clip As Drawing2D.GraphicsPath = RoundedRectProg(r, CSng(2), CSng(2), CSng(2), CSng(2))
 
-        G.DrawPath(New Pen(Color.FromArgb(CInt(100), Color.White)), clip)
+        Using pn As New Pen(Color.FromArgb(CInt(100), Color.White))
+            G.DrawPath(pn, clip)
+        End Using
+        clip.Dispose()
 
     End Sub
 
@@ -214,7 +232,10 @@ Partial Public Class LevelGauge
 
         Dim clip As Drawing2D.GraphicsPath = RoundedRectProg(r, CSng(2), CSng(2), CSng(2), CSng(2))
 
-        G.DrawPath(New Pen(Color.FromArgb(CInt(178), CInt(178), CInt(178))), clip)
+        Using pn As New Pen(Color.FromArgb(CInt(178), CInt(178), CInt(178)))
+            G.DrawPath(pn, clip)
+        End Using
+        clip.Dispose()
 
     End Sub
 
@@ -297,7 +318,7 @@ Partial Public Class LevelGauge
         Draw_Background(e.Graphics)
         Draw_Gradient(e.Graphics)
         Draw_Fill(e.Graphics)
-        Draw_Diamond(e.Graphics)
+        If cpbStep Then Draw_Diamond(e.Graphics)
         Draw_BorderGlow(e.Graphics)
         Draw_Border(e.Graphics)
 
@@ -420,6 +441,7 @@ Partial Public Class LevelGauge
 
     Public Sub SetShowHighlight(ByVal value As Boolean)
         cpbStep = value
+        Invalidate()
     End Sub
 
     ' [ Overlay Color ]
