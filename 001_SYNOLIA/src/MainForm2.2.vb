@@ -940,7 +940,6 @@ Partial Friend NotInheritable Class MainForm2
         ' 
         Me.CheckedMenuItem4.Checked = My.MySettings.Default.LocoboardVisible
         Me.CheckedMenuItem4.CheckOnClick = True
-        Me.CheckedMenuItem4.CheckState = System.Windows.Forms.CheckState.Checked
         Me.CheckedMenuItem4.Name = StringResources.LookupString(1433190571)
         Me.CheckedMenuItem4.Size = New System.Drawing.Size(177, 22)
         Me.CheckedMenuItem4.Text = StringResources.LookupString(1433190531)
