@@ -408,13 +408,13 @@ Partial Friend NotInheritable Class MainForm2
     End Sub
 
     ''' <summary>
-    ''' This goes through Invoke only when the form is visible and the caller is off the UI thread.
-    ''' Otherwise the update runs on the calling thread. Invoke waits until the UI thread has run
+    ''' This goes through Invoke whenever the caller is off the UI thread, even while the form is
+    ''' hidden. Otherwise the update runs on the calling thread. Invoke waits until the UI thread has run
     ''' the update. Any exception from either path is discarded here.
     ''' </summary>
     Private Sub UpdateStatusSafe(ByRef value As Boolean)
         Try
-            If Me.Visible AndAlso Me.InvokeRequired Then
+            If Me.InvokeRequired Then
                 Me.Invoke(New MethodInvoker(AddressOf Me.UpdateStatusUi))
             Else
                 Me.UpdateStatusUi()
@@ -428,7 +428,7 @@ Partial Friend NotInheritable Class MainForm2
     ''' failure reaches the caller.
     ''' </summary>
     Private Sub UpdateSyncEnabledSafe(ByRef value As Boolean)
-        If Me.Visible AndAlso Me.InvokeRequired Then
+        If Me.InvokeRequired Then
             Me.Invoke(New MethodInvoker(AddressOf Me.UpdateSyncEnabledUi))
         Else
             Me.UpdateSyncEnabledUi()
@@ -436,7 +436,7 @@ Partial Friend NotInheritable Class MainForm2
     End Sub
 
     Private Sub UpdateNetworkInfoSafe(ByRef value As Boolean)
-        If Me.Visible AndAlso Me.InvokeRequired Then
+        If Me.InvokeRequired Then
             Me.Invoke(New MethodInvoker(AddressOf Me.UpdateNetworkInfoUi))
         Else
             Me.UpdateNetworkInfoUi()
@@ -444,7 +444,7 @@ Partial Friend NotInheritable Class MainForm2
     End Sub
 
     Private Sub UpdateServiceEnabledSafe(ByRef value As Boolean)
-        If Me.Visible AndAlso Me.InvokeRequired Then
+        If Me.InvokeRequired Then
             Me.Invoke(New MethodInvoker(AddressOf Me.UpdateServiceEnabledUi))
         Else
             Me.UpdateServiceEnabledUi()
@@ -452,7 +452,7 @@ Partial Friend NotInheritable Class MainForm2
     End Sub
 
     Private Sub UpdateRemoteEnabledSafe(ByRef value As Boolean)
-        If Me.Visible AndAlso Me.InvokeRequired Then
+        If Me.InvokeRequired Then
             Me.Invoke(New MethodInvoker(AddressOf Me.UpdateRemoteEnabledUi))
         Else
             Me.UpdateRemoteEnabledUi()
@@ -595,16 +595,16 @@ Partial Friend NotInheritable Class MainForm2
 
     ''' <summary>
     ''' A child is shown only if both its right and bottom edges fit within the limits built from
-    ''' the container's Location plus its ClientSize. For example, with the container at X=10 and
-    ''' 200 wide, the limit is 210. A child at X=150 and 70 wide reaches 220, so it is hidden. Going
+    ''' the container's ClientSize. For example, with the container's client area 200 wide, the
+    ''' limit is 200. A child at X=150 and 70 wide reaches 220, so it is hidden. Going
     ''' past either limit is enough to hide it.
     ''' </summary>
     Private Sub HideControlsOutsideBounds(ByVal container As Control)
-        Dim right As Integer = container.Location.X + container.ClientSize.Width
-        Dim bottom As Integer = container.Location.Y + container.ClientSize.Height
+        Dim right As Integer = container.ClientSize.Width
+        Dim bottom As Integer = container.ClientSize.Height
         Dim child As Control
         For Each child In container.Controls
-            If child.Location.X + child.ClientSize.Width > right Or (child.Location.Y + child.ClientSize.Height) > bottom Then
+            If child.Location.X + child.Width > right Or (child.Location.Y + child.Height) > bottom Then
                 child.Visible = False
             Else
                 child.Visible = True
