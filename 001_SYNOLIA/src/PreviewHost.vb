@@ -96,30 +96,33 @@ Partial Public NotInheritable Class PreviewHost
 
         ' Path.GetExtension turns "C:\docs\a.pdf" into ".pdf". A missing key yields Nothing, and
         ' the method returns Guid.Empty.
-        Dim extensionKey As RegistryKey = Registry.ClassesRoot.OpenSubKey(Path.GetExtension(fileName))
+        Using extensionKey As RegistryKey = Registry.ClassesRoot.OpenSubKey(Path.GetExtension(fileName))
 
-        If extensionKey IsNot Nothing Then
-            Dim className As String
+            If extensionKey IsNot Nothing Then
+                Dim className As String
 
-            ' Retrieve the handler's GUID.
-            Dim clsidKey As RegistryKey = extensionKey.OpenSubKey(StringResources.LookupString(1433224951))
-            If clsidKey IsNot Nothing Then
-                ' Convert.ToString turns a missing default value into an empty string, and New
-                ' Guid then throws. PreviewFile catches this and shows the message.
-                Return New Guid(Convert.ToString(clsidKey.GetValue(Nothing)))
-            End If
+                ' Retrieve the handler's GUID.
+                Using clsidKey As RegistryKey = extensionKey.OpenSubKey(StringResources.LookupString(1433224951))
+                    If clsidKey IsNot Nothing Then
+                        ' Convert.ToString turns a missing default value into an empty string, and New
+                        ' Guid then throws. PreviewFile catches this and shows the message.
+                        Return New Guid(Convert.ToString(clsidKey.GetValue(Nothing)))
+                    End If
+                End Using
 
-            ' Get the class name referenced in the root extension key.
-            className = Convert.ToString(extensionKey.GetValue(Nothing))
-            If className IsNot Nothing Then
-                ' This falls back to the class named by the extension's default value, and is used
-                ' only when the extension has no direct subkey.
-                clsidKey = Registry.ClassesRoot.OpenSubKey(className + StringResources.LookupString(1433224866))
-                If clsidKey IsNot Nothing Then
-                    Return New Guid(Convert.ToString(clsidKey.GetValue(Nothing)))
+                ' Get the class name referenced in the root extension key.
+                className = Convert.ToString(extensionKey.GetValue(Nothing))
+                If className IsNot Nothing Then
+                    ' This falls back to the class named by the extension's default value, and is used
+                    ' only when the extension has no direct subkey.
+                    Using clsidKey As RegistryKey = Registry.ClassesRoot.OpenSubKey(className + StringResources.LookupString(1433224866))
+                        If clsidKey IsNot Nothing Then
+                            Return New Guid(Convert.ToString(clsidKey.GetValue(Nothing)))
+                        End If
+                    End Using
                 End If
             End If
-        End If
+        End Using
 
         ' Guid.Empty means no handler was found, and PreviewFile reports it as a status message.
         Return Guid.Empty
@@ -197,17 +200,19 @@ Partial Public NotInheritable Class PreviewHost
             Try
                 ' If the class hasn't yet been loaded, do so.
                 If clsid <> handlerClsid Then
-                    handlerClsid = clsid
+                    handlerClsid = Guid.Empty
                     ' Destroy the current preview handler if it exists.
                     If previewHandler IsNot Nothing Then
                         ' The old handler is released completely before a different class replaces
                         ' it.
                         Marshal.FinalReleaseComObject(previewHandler)
+                        previewHandler = Nothing
                     End If
 
-                    typ = System.Type.GetTypeFromCLSID(handlerClsid)
+                    typ = System.Type.GetTypeFromCLSID(clsid)
                     ' This throws if the CLSID is not registered, and the Catch below reports it.
                     previewHandler = Activator.CreateInstance(typ)
+                    handlerClsid = clsid
                 End If
 
                 ' If the IInitializeWithFile interface is supported, 
@@ -220,7 +225,7 @@ Partial Public NotInheritable Class PreviewHost
                 ElseIf TypeOf (previewHandler) Is IInitializeWithStream Then
                     If File.Exists(fileName) Then
                         ' Open the file, and keep the stream open
-                        currentStream = File.Open(fileName, FileMode.Open)
+                        currentStream = File.Open(fileName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                         ' The wrapper exposes the .NET stream to the handler as a COM stream.
                         dfs = New ComStreamWrapper(currentStream)
                         CType(previewHandler, IInitializeWithStream).Initialize(dfs, 0)
@@ -288,14 +293,16 @@ Partial Public NotInheritable Class PreviewHost
             Try
                 ' If the class hasn't yet been loaded, do so.
                 If clsid <> handlerClsid Then
-                    handlerClsid = clsid
+                    handlerClsid = Guid.Empty
                     ' Destroy the current preview handler if it exists.
                     If previewHandler IsNot Nothing Then
                         Marshal.FinalReleaseComObject(previewHandler)
+                        previewHandler = Nothing
                     End If
 
-                    typ = System.Type.GetTypeFromCLSID(handlerClsid)
+                    typ = System.Type.GetTypeFromCLSID(clsid)
                     previewHandler = Activator.CreateInstance(typ)
+                    handlerClsid = clsid
                 End If
 
                 ' If the class supports the IInitializeWithStream 
