@@ -75,6 +75,9 @@ Partial Public NotInheritable Class ProgramControl
 
     Private Sub ProgramBackgroundWorker_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles ProgramBackgroundWorker.RunWorkerCompleted
         ' Re-enables the controls that ProgramButton_Click disabled, whatever the result.
+        If e.Error IsNot Nothing Then
+            StatusLabel.Text = e.Error.Message
+        End If
         ResetButton.Enabled = True
         ReleaseCheckBox.Enabled = True
         ADDR1UpDown.Enabled = True
@@ -109,11 +112,12 @@ Partial Public NotInheritable Class ProgramControl
         ADDR2UpDown.Enabled = False
         ProgramButton.Enabled = False
         ' Data values written to each processor after Continue: 2 for the main one, or 4 when
-        ' ReleaseCheckBox is checked, and 1 for the release one.
+        ' ReleaseCheckBox is checked; the release processor gets 1, and only when it is checked.
         mb_Data1 = 2
-        mb_Data2 = 1
+        mb_Data2 = 0
         If ReleaseCheckBox.Checked = True Then
             mb_Data1 = 4
+            mb_Data2 = 1
         End If
         Interlocked.Exchange(mb_BackgroundWorkerCancel, False)
         ProgramBackgroundWorker.RunWorkerAsync()
@@ -146,7 +150,7 @@ Partial Public NotInheritable Class ProgramControl
         ' maps both to showing the Continue button.
         BackgroundWorker.ReportProgress(2 \ li_PlacesSaved)
         Delay = Now.AddMinutes(5)
-        While Interlocked.Read(mb_BackgroundWorkerCancel) <> True
+        While Volatile.Read(mb_BackgroundWorkerCancel) <> True
             If Now() > Delay Then
                 BackgroundWorker.ReportProgress(100, "5 minutes elapsed")
                 Interlocked.Exchange(mb_BackgroundWorkerCancel, False)
@@ -195,7 +199,7 @@ Partial Public NotInheritable Class ProgramControl
         BackgroundWorker.ReportProgress(51)             ' for the second processor being programmed
         Delay = Now.AddMinutes(5)
 
-        While Interlocked.Read(mb_BackgroundWorkerCancel) <> True
+        While Volatile.Read(mb_BackgroundWorkerCancel) <> True
             If Now() > Delay Then
                 BackgroundWorker.ReportProgress(100, "5 minutes elapsed")
                 Interlocked.Exchange(mb_BackgroundWorkerCancel, False)
