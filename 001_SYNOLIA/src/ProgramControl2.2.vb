@@ -212,7 +212,7 @@ Partial Public NotInheritable Class ProgramControl2
         NumericUpDown2.Enabled = True
         Krypton_NumericUpDown1.Enabled = True
         ' A failed run pulses the logger's error state for 200 ms on the UI thread.
-        If e.Result = False Then
+        If e.Error IsNot Nothing OrElse e.Result = False Then
             DeviceProtocol.Logger.SetErrorState(True)
             System.Threading.Thread.Sleep(200)
             DeviceProtocol.Logger.SetErrorState(False)
@@ -227,7 +227,7 @@ Partial Public NotInheritable Class ProgramControl2
         DeviceProtocol.Logger.SetErrorState(False)
         Me.Validate()
         ' With the second pass requested, both addresses must differ.
-        If System.Threading.Interlocked.Read(_cancelRequested) = True And _controlByte1 = _controlByte2 Then
+        If System.Threading.Volatile.Read(_cancelRequested) = True And _controlByte1 = _controlByte2 Then
             MsgBox(StringResources.LookupString(1433260842), MsgBoxStyle.Exclamation, StringResources.LookupString(1433260830))
             Return
         End If
@@ -237,7 +237,7 @@ Partial Public NotInheritable Class ProgramControl2
         NumericUpDown2.Enabled = False
         Krypton_NumericUpDown1.Enabled = False
         _controlByte3 = _selectedProgram
-        If System.Threading.Interlocked.Read(_cancelRequested) = True Then
+        If System.Threading.Volatile.Read(_cancelRequested) = True Then
             ' A non-zero _controlByte4 makes RunProgrammingSequence run a second pass that writes
             ' this value to _controlByte2.
             _controlByte4 = 64
@@ -266,7 +266,7 @@ Partial Public NotInheritable Class ProgramControl2
         Dim deadline As Date = Now.AddMinutes(5)
         ' This waits up to five minutes for OnStopClick. On timeout the flag is cleared so the
         ' next run starts waiting again.
-        While System.Threading.Interlocked.Read(_isLoaded) <> True
+        While System.Threading.Volatile.Read(_isLoaded) <> True
             If Now > deadline Then
                 worker.ReportProgress(100, StringResources.LookupString(1433146029))
                 System.Threading.Interlocked.Exchange(_isLoaded, False)
@@ -318,7 +318,7 @@ Partial Public NotInheritable Class ProgramControl2
         worker.ReportProgress(51)
 
         deadline = Now.AddMinutes(5)
-        While System.Threading.Interlocked.Read(_isLoaded) <> True
+        While System.Threading.Volatile.Read(_isLoaded) <> True
             If Now > deadline Then
                 worker.ReportProgress(100, StringResources.LookupString(1433146029))
                 System.Threading.Interlocked.Exchange(_isLoaded, False)
@@ -342,11 +342,10 @@ Partial Public NotInheritable Class ProgramControl2
             System.Threading.Thread.Sleep(1)
         End While
         deadline = Now.AddMilliseconds(3000)
-        ' This wait polls _controlByte1, not _controlByte2, for 0.
-        While SX.PeekCell(_controlByte1, _commandTag) <> 0
+        While SX.PeekCell(_controlByte2, _commandTag) <> 0
             If Now > deadline Then
                 worker.ReportProgress(100, StringResources.LookupString(1433251001))
-                SX.WriteCellReversed(_controlByte1, 0, _commandTag)
+                SX.WriteCellReversed(_controlByte2, 0, _commandTag)
                 Return False
             End If
             System.Threading.Thread.Sleep(1)
