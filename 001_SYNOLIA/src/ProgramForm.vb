@@ -39,6 +39,7 @@ Public NotInheritable Class ProgramForm
     Private Sub ProgramControl() Handles BELREBEX.Count
         If BELREBEX.GetIsRunning() = False Then
             Interlocked.Exchange(haveAborted, True)
+            Interlocked.Exchange(Salvataggio, True)
         End If
     End Sub
 
@@ -122,7 +123,7 @@ Public NotInheritable Class ProgramForm
         ReadButton.Enabled = True
 
         ' A True result keeps the values that were read on screen.
-        If e.Result = False Then
+        If e.Error IsNot Nothing OrElse e.Result = False Then
             ResetState()
         End If
     End Sub
@@ -219,7 +220,7 @@ Public NotInheritable Class ProgramForm
         worker.ReportProgress(1)
 
         timeout = Now.AddMinutes(5)
-        While Not (SX.PeekCell(2, 1) <> 0 Or Interlocked.Read(haveAborted) = True)
+        While Not (SX.PeekCell(2, 1) <> 0 Or Volatile.Read(haveAborted) = True)
             If (Now > timeout) Then
                 worker.ReportProgress(100, "Timeout su connessione in corso")
                 Return False
@@ -227,7 +228,7 @@ Public NotInheritable Class ProgramForm
             System.Threading.Thread.Sleep(1)
         End While
 
-        If Interlocked.Read(haveAborted) = False Then
+        If Volatile.Read(haveAborted) = False Then
             Threading.Thread.Sleep(300)
             SOFTversion = SX.PeekCell(0, 1)
             SOFTbuild = SX.PeekCell(2, 1)
@@ -245,7 +246,7 @@ Public NotInheritable Class ProgramForm
             timeout = Now.AddMinutes(5)
             ' This loop ends only when Salvataggio is set, never on haveAborted alone. Cancel at
             ' stage 50 sets both flags, so it leaves here and takes the abort path below.
-            While (Interlocked.Read(Salvataggio) <> True)
+            While (Volatile.Read(Salvataggio) <> True)
                 If (Now > timeout) Then
                     DeviceProtocol.Logger.SetReset(True)
                     Threading.Thread.Sleep(100)
@@ -260,7 +261,7 @@ Public NotInheritable Class ProgramForm
             End While
             Interlocked.Exchange(Salvataggio, False)
 
-            If Interlocked.Read(haveAborted) = False Then
+            If Volatile.Read(haveAborted) = False Then
                 worker.ReportProgress(51, "Scrittura memoria")
                 SX.WriteCellReversed(0, Interlocked.Read(VersionMajor), 1)
 
