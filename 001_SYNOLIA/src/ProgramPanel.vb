@@ -88,6 +88,10 @@ Public NotInheritable Class ProgramPanel
     ''' </summary>
     Private Sub ProgramBackgroundWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles ProgramBackgroundWorker.RunWorkerCompleted
 
+        If e.Error IsNot Nothing Then
+            StatusLabel.Text = e.Error.Message
+        End If
+
         ' Benutzeroberfläche freigeben
         BMGroupBox.Enabled = True
         FDGroupBox.Enabled = True
@@ -115,6 +119,9 @@ Public NotInheritable Class ProgramPanel
     End Sub
 
     Private Sub ProgramButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProgramButton.Click
+        ' Commits a value still being typed into an up-down, so its ValueChanged updates
+        ' TempAdr before the clash check and the list are built.
+        Validate()
         Dim isValid As Boolean = True
 
         Dim Temp1 As Byte
@@ -153,9 +160,6 @@ Public NotInheritable Class ProgramPanel
             ResetButton.Enabled = False
             ProgramButton.Enabled = False
 
-            ' Commits a value still being typed into an up-down, so its ValueChanged updates
-            ' TempAdr before the list is built.
-            Validate()
             CreateSaveList()
 
             'Programmierung Starten
@@ -202,7 +206,7 @@ Public NotInheritable Class ProgramPanel
 
         EndTime = Now.AddMinutes(5)
 
-        While Threading.Interlocked.Read(IsUserContinue) <> True
+        While Threading.Volatile.Read(IsUserContinue) <> True
             ' no entry
             If Now > EndTime Then
                 worker.ReportProgress(100, My.Resources.STR_TimeOut)
@@ -255,7 +259,7 @@ Public NotInheritable Class ProgramPanel
 
             EndTime = Now.AddMinutes(5)
 
-            While Threading.Interlocked.Read(IsUserContinue) <> True
+            While Threading.Volatile.Read(IsUserContinue) <> True
                 ' no entry
                 If Now > EndTime Then
                     worker.ReportProgress(100, My.Resources.STR_TimeOut)
