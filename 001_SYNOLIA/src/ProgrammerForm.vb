@@ -61,6 +61,10 @@ Public NotInheritable Class ProgrammerForm
   End Sub
 
   Private Sub ProgramBackgroundWorker_RunWorkerCompleted(sender As System.Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles ProgramBackgroundWorker.RunWorkerCompleted
+    If e.Error IsNot Nothing Then
+      StatusLabel.Text = "Programming did not complete: " & e.Error.Message
+      ContinueButton.Visible = False
+    End If
     ResetButton.Enabled = True
     ReleaseCheckBox.Enabled = True
     ADDR1UpDown.Enabled = True
@@ -113,7 +117,7 @@ Public NotInheritable Class ProgrammerForm
 
     ' The operator has five minutes to press Continue.
     Dim waitTime As Date = Now.AddMinutes(5)
-    While Interlocked.Read(pgmStatus) <> True
+    While Volatile.Read(pgmStatus) <> True
       If (Now > waitTime) Then
         'programming timed out... did not receieve GO command from user.
         worker.ReportProgress(100, "ACTION TIMED OUT. Programming did not complete!")
