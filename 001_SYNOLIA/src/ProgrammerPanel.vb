@@ -115,6 +115,11 @@ Public NotInheritable Class ProgrammerPanel
   ''' </summary>
   Private Sub ProgramBackgroundWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles ProgramBackgroundWorker.RunWorkerCompleted
 
+    If e.Error IsNot Nothing Then
+      Me.StatusLabel.Text = e.Error.Message
+      Me.ContinueButton.Visible = False
+    End If
+
     Me.ArnoldRadioButton.Enabled = True
     Me.MaerklinRadioButton.Enabled = True
     Me.ResetButton.Enabled = True
@@ -202,7 +207,7 @@ Public NotInheritable Class ProgrammerPanel
     Dim TimeOut As DateTime = Now.AddMinutes(5)
 
     'Bestaetigung abwarten'
-    Do Until Threading.Interlocked.Read(Me._Abort) = True
+    Do Until Threading.Volatile.Read(Me._Abort) = True
 
       If Now > TimeOut Then
 
