@@ -80,6 +80,9 @@ Public NotInheritable Class ProgrammingPanel
     ''' This runs after success and after timeout alike, and the returned result is not read.
     ''' </summary>
     Private Sub ProgramBackgroundWorker_Completed(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles ProgramBackgroundWorker.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            StatusLabel.Text = "Status: " & e.Error.Message
+        End If
         Me.PushRadioButton.Enabled = True
         Me.SwitchRadioButton.Enabled = True
         Me.ResetButton.Enabled = True
@@ -180,7 +183,7 @@ Public NotInheritable Class ProgrammingPanel
         MyProgBackgroundWorker.ReportProgress(2 \ LOOP_COUNTER)
         timemsg = Now.AddMinutes(5)
         ' This waits up to five minutes for the Continue click, polling every millisecond.
-        While Interlocked.Read(ProgfLag) <> True
+        While Volatile.Read(ProgfLag) <> True
             If Now > timemsg Then
                 'REPORT ERROR
                 MyProgBackgroundWorker.ReportProgress(100, "Timed Out")
@@ -246,7 +249,7 @@ Public NotInheritable Class ProgrammingPanel
 
         'PROGRESS REPORTING BASED ON PERCENTAGE COMPLETE
         timemsg = Now.AddMinutes(5)
-        While Interlocked.Read(ProgfLag) <> True
+        While Volatile.Read(ProgfLag) <> True
             If Now > timemsg Then
                 'REPORT ERROR
                 MyProgBackgroundWorker.ReportProgress(100, "Timed Out")
