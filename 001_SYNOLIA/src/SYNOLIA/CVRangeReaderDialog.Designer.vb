@@ -66,8 +66,8 @@ Partial Class CVRangeReaderDialog
         Me.AddNewCheckBox.Name = "AddNewCheckBox"
         Me.AddNewCheckBox.Size = New System.Drawing.Size(182, 20)
         Me.AddNewCheckBox.TabIndex = 12
-        Me.AddNewCheckBox.Text = "Remove unexpected regional cards"
-        Me.AddNewCheckBox.Values.Text = "Remove unexpected regional cards"
+        Me.AddNewCheckBox.Text = "Add new initialized cards to the scanning list"
+        Me.AddNewCheckBox.Values.Text = "Add new initialized cards to the scanning list"
         Me.AddNewCheckBox.Visible = False
         '
         'RemoveUnknownCheckBox
@@ -77,8 +77,8 @@ Partial Class CVRangeReaderDialog
         Me.RemoveUnknownCheckBox.Name = "RemoveUnknownCheckBox"
         Me.RemoveUnknownCheckBox.Size = New System.Drawing.Size(228, 20)
         Me.RemoveUnknownCheckBox.TabIndex = 11
-        Me.RemoveUnknownCheckBox.Text = "Add new initialized cards to the scanning list"
-        Me.RemoveUnknownCheckBox.Values.Text = "Add new initialized cards to the scanning list"
+        Me.RemoveUnknownCheckBox.Text = "Remove unexpected regional cards"
+        Me.RemoveUnknownCheckBox.Values.Text = "Remove unexpected regional cards"
         Me.RemoveUnknownCheckBox.Visible = False
         '
         'KryptonLabel2
