@@ -40,7 +40,7 @@ Partial Public Class DecoderEditor
             .RemoveFilter()
             .EndEdit()
             .MoveFirst()
-            Do Until .Position() + 1 >= .Count
+            For i = 1 To .Count
                 ' A decoder is collected only if it is neither marked Changed nor Programmed.
                 If .Current("Changed") = False Then
 
@@ -50,7 +50,7 @@ Partial Public Class DecoderEditor
                     End If
                 End If
                 .MoveNext()
-            Loop
+            Next
 
             ' Every collected GUID is exported before any row is removed.
             For Each item In lst
@@ -127,7 +127,7 @@ Partial Public Class DecoderEditor
         If GetOpenFileDialog().ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim fileName As String = GetOpenFileDialog().FileName
             Dim fi As New FileInfo(fileName)
-            Dim reader As TextReader = New StreamReader(File.Open(fileName, FileMode.Open), Encoding.UTF8)
+            Using reader As TextReader = New StreamReader(File.Open(fileName, FileMode.Open), Encoding.UTF8)
             ' The first line is a header and is discarded.
             Dim text As String = reader.ReadLine()
             text = reader.ReadLine()
@@ -157,7 +157,7 @@ Partial Public Class DecoderEditor
                 End With
                 text = reader.ReadLine()
             End While
-            reader.Close()
+            End Using
 
         End If
     End Sub
@@ -278,7 +278,7 @@ Partial Public Class DecoderEditor
         If GetOpenFileDialog().ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim fileName As String = GetOpenFileDialog().FileName
             Dim fi As New FileInfo(fileName)
-            Dim reader As TextReader = New StreamReader(File.Open(fileName, FileMode.Open), Encoding.UTF8)
+            Using reader As TextReader = New StreamReader(File.Open(fileName, FileMode.Open), Encoding.UTF8)
             Dim text As String = reader.ReadLine()
             ' The first line is a header. Each line after it must yield at least 5 fields.
             text = reader.ReadLine()
@@ -299,7 +299,7 @@ Partial Public Class DecoderEditor
                 End With
                 text = reader.ReadLine()
             End While
-            reader.Close()
+            End Using
 
         End If
     End Sub
