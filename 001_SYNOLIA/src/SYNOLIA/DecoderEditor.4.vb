@@ -18,11 +18,14 @@ Partial Public Class DecoderEditor
             ' The entered text must be non-empty, numeric and at most 255, or nothing is saved.
             ' The text stays in _lastFilePath, so it is offered as the default at the next prompt.
             If Not Me._lastFilePath = String.Empty AndAlso IsNumeric(Me._lastFilePath) AndAlso CDbl(Me._lastFilePath) <= 255.0 Then
+                ' A copy begun with the copy button has no GUID of its own yet (Guid.Empty): it gets a
+                ' fresh one here, which its parameter and bit rows below take as their parent.
+                If Me._editedGuid = Guid.Empty Then Me._editedGuid = Guid.NewGuid()
                 Me.GetEntriesBindingSource().Position = Me.GetEntriesBindingSource().Find(Me._manufacturerPropertyDescriptors(StringResources.LookupString(1433156550)), Me._decoderSortIndex)
                 With Me.GetPagesBindingSource()
                     .Position = .Find(Me._decoderProperties(StringResources.LookupString(1433147032)), Me._decoderGuid)
                     Dim newDecoder As DecoderDataSet.DecoderTableRow = Me.GetDecoderData().GetParamTable().NewDecoderRow()
-                    newDecoder.GUID = .Current(StringResources.LookupString(1433147032))
+                    newDecoder.GUID = Me._editedGuid
                     newDecoder.Name = .Current(StringResources.LookupString(1433155292))
                     newDecoder.ManufacturerID = Me._manufacturerId
                     ' CInt rounds a fractional entry to the nearest integer and sends halves to
@@ -170,6 +173,7 @@ Partial Public Class DecoderEditor
                 If File.Exists(filename) Then File.Delete(filename)
                 ' Encoding.UTF8 makes the writer put a byte order mark at the start of the file.
                 Dim result As TextWriter = New System.IO.StreamWriter(File.Open(filename, FileMode.Create), System.Text.Encoding.UTF8)
+                Try
                 result.WriteLine(header)
                 With Me.GetCategoryBindingSource()
                     .MoveFirst()
@@ -197,7 +201,9 @@ Partial Public Class DecoderEditor
                     Next
                 End With
                 result.Flush()
+                Finally
                 result.Close()
+                End Try
             End If
         End With
     End Sub
