@@ -16,7 +16,7 @@ Partial Public Class DecoderEditor : Inherits KryptonForm
             DecoderDatabaseFileName = ExportDialog.FileName
             If File.Exists(DecoderDatabaseFileName) Then File.Delete(DecoderDatabaseFileName)
             ' Encoding.UTF8 writes a byte order mark before the header line.
-            Dim DecoderDatabasePreviewWriter As IO.TextWriter = New IO.StreamWriter(File.Open(DecoderDatabaseFileName, FileMode.Create), System.Text.Encoding.UTF8)
+            Using DecoderDatabasePreviewWriter As IO.TextWriter = New IO.StreamWriter(File.Open(DecoderDatabaseFileName, FileMode.Create), System.Text.Encoding.UTF8)
             DecoderDatabasePreviewWriter.WriteLine(DecoderDatabaseInfoFirstLine)
             With ResultSource
                 .Filter = String.Format(StringResources.LookupString(1433160751), GetPagesBindingSource.Current(StringResources.LookupString(1433147032)).ToString)
@@ -43,6 +43,7 @@ Partial Public Class DecoderEditor : Inherits KryptonForm
             End With
             DecoderDatabasePreviewWriter.Flush()
             DecoderDatabasePreviewWriter.Close()
+            End Using
         End If
     End Sub
 
