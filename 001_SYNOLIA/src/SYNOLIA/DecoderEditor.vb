@@ -90,6 +90,8 @@ Partial Public Class DecoderEditor
         Me.GetEntryStoreSource.Fill(Me.GetDecoderData.EntryStore)
         Me.GetDecoderAdapter.FillTable(Me.GetDecoderData.Decoders)
         Me.Connections.Fill(Me.GetDecoderData.UpdateFiles)
+        ' Any sort from an earlier load is removed, so each imported row lands at the last position.
+        Me.GetDecoderBindingSource.RemoveSort()
 
 
         For Each fich In IO.Directory.EnumerateFiles(Startup.AppDataRoot & StringResources.LookupString(1433147043), StringResources.LookupString(1433147023))
