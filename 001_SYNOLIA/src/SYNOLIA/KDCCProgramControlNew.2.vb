@@ -87,16 +87,18 @@ Partial Public Class KDCCProgramControlNew
         Dim editable As Boolean
         Dim index As Integer
         ' Static, so it keeps its value between calls. Together with SelectedFileKey it skips the
-        ' whole reload when the same letter and file are requested again.
+        ' whole reload when the same manufacturer, letter and file are requested again.
         Static currentLetter As String = String.Empty
+        Static currentManufacturerId As Integer? = Nothing
 
         With GetBindingSource01()
-            If Not (currentLetter = letter And SelectedFileKey = fileKey) Then
+            If Not (currentManufacturerId.Equals(manufacturerId) And currentLetter = letter And SelectedFileKey = fileKey) Then
                 index = ManufacturersBindingSource.Find(_paramDescriptors(StringResources.LookupString(1433156550)), manufacturerId)
                 ' If the manufacturer is not found, currentLetter and SelectedFileKey stay
                 ' unchanged, so the next call with the same arguments tries again.
                 If index >= 0 Then
                     ManufacturersBindingSource.Position = index
+                    currentManufacturerId = manufacturerId
                     currentLetter = letter
                     SelectedFileKey = fileKey
 
