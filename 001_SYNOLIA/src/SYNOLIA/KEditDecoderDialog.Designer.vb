@@ -396,7 +396,7 @@ Partial Class KEditDecoderDialog
         'KryptonLabel4
         '
         Me.KryptonLabel4.LabelStyle = ComponentFactory.Krypton.Toolkit.LabelStyle.BoldPanel
-        Me.KryptonLabel4.Location = New System.Drawing.Point(3, 304)
+        Me.KryptonLabel4.Location = New System.Drawing.Point(3, 330)
         Me.KryptonLabel4.Name = "KryptonLabel4"
         Me.KryptonLabel4.Size = New System.Drawing.Size(97, 20)
         Me.KryptonLabel4.TabIndex = 94
@@ -405,7 +405,7 @@ Partial Class KEditDecoderDialog
         'KryptonLabel5
         '
         Me.KryptonLabel5.LabelStyle = ComponentFactory.Krypton.Toolkit.LabelStyle.BoldPanel
-        Me.KryptonLabel5.Location = New System.Drawing.Point(3, 330)
+        Me.KryptonLabel5.Location = New System.Drawing.Point(3, 304)
         Me.KryptonLabel5.Name = "KryptonLabel5"
         Me.KryptonLabel5.Size = New System.Drawing.Size(56, 20)
         Me.KryptonLabel5.TabIndex = 95
