@@ -134,6 +134,9 @@ Public Class KEditDecoderDialog
         DataFormatComboBox.Items.Add("DCC")
         DataFormatComboBox.Items.Add("SX2")
         DataFormatComboBox.Items.Add("SX1")
+        ' SupportSet then trims the list to the checked systems; any box that LoadFormData changes
+        ' runs it again.
+        SupportSet()
         LoadFormData()
     End Sub
     Private Sub SupportSet()
