@@ -472,7 +472,7 @@ Partial Class KEditParamDialog
         Me.KryptonLabel6.Size = New System.Drawing.Size(61, 16)
         Me.KryptonLabel6.StateCommon.ShortText.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.KryptonLabel6.TabIndex = 57
-        Me.KryptonLabel6.Values.Text = "Affichage"
+        Me.KryptonLabel6.Values.Text = "Catégorie"
         '
         'VisualStyleComboBox
         '
@@ -499,7 +499,7 @@ Partial Class KEditParamDialog
         Me.KryptonLabel5.Size = New System.Drawing.Size(70, 16)
         Me.KryptonLabel5.StateCommon.ShortText.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.KryptonLabel5.TabIndex = 55
-        Me.KryptonLabel5.Values.Text = "Catégorie"
+        Me.KryptonLabel5.Values.Text = "Affichage"
         '
         'KryptonLabel4
         '
