@@ -293,7 +293,10 @@ Partial Public Class LocoDataForm
             ' ImageSource and the buttons change only if the file loads as an image; on failure
             ' the form is left as it was.
             Try
-                Dim img As Image = Image.FromFile(fileName)
+                Dim img As Image
+                Using loaded As Image = Image.FromFile(fileName)
+                    img = New Bitmap(loaded)
+                End Using
                 GetDropPictureBox.Image = img
                 GetLogoPictureBox.Image = img
                 ImageSource = fileName
