@@ -153,9 +153,11 @@ Partial Public Class LocoDataForm
                     ' file exists
 
                     Try
-                        ' Image.FromFile keeps the file open for as long as the image lives, and
+                        ' The file is read into an in-memory copy, so it is not held open, and
                         ' both picture boxes share this one Image object.
-                        theImage = System.Drawing.Image.FromFile(ImageFilePath)
+                        Using loaded As Image = System.Drawing.Image.FromFile(ImageFilePath)
+                            theImage = New Bitmap(loaded)
+                        End Using
                         LogoPictureBox.Image = theImage
                         DropPictureBox.Image = theImage
 

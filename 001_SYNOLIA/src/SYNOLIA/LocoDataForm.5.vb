@@ -108,10 +108,12 @@ Partial Public Class LocoDataForm
                 If (myPosition >= 0) Then
                     SignatureSource = Startup.RegistryInstallPath & StringResources.LookupString(1433185251) & CStr(MyDBM.Item(myPosition)("Loco_Image_Filename"))
                     If File.Exists(SignatureSource) Then
-                        ' Each box gets its own Image from a separate FromFile call; GDI+ keeps
-                        ' the file open until each image is disposed.
-                        GetLogoPictureBox2().Image = Image.FromFile(SignatureSource)
-                        GetPreviewPictureBox().Image = Image.FromFile(SignatureSource)
+                        ' Each box gets its own in-memory copy of the file image; the file-backed
+                        ' image is disposed straight away so the file is not held open.
+                        Using myLinked As Image = Image.FromFile(SignatureSource)
+                            GetLogoPictureBox2().Image = New Bitmap(myLinked)
+                            GetPreviewPictureBox().Image = New Bitmap(myLinked)
+                        End Using
                     Else
                         GetLogoPictureBox2().Image = ImageResources2.GetBitmap42()
                         GetPreviewPictureBox().Image = ImageResources2.GetBitmap42()
@@ -144,7 +146,10 @@ Partial Public Class LocoDataForm
         If myresult = DialogResult.OK Then
             SignatureSource = GetFileDialog().FileName
             Try
-                Dim myImager = Image.FromFile(SignatureSource)
+                Dim myImager As Image
+                Using loaded As Image = Image.FromFile(SignatureSource)
+                    myImager = New Bitmap(loaded)
+                End Using
                 GetLogoPictureBox2().Image = myImager
                 GetPreviewPictureBox().Image = myImager
             Catch ex As Exception
@@ -509,7 +514,9 @@ Partial Public Class LocoDataForm
                     GetPreviewTextBox().Visible = True
                 ElseIf InStr(".LAY", UCase(myFileInfor.Extension)) > 0 Then
                     GetAttachmentPictureBox().BackgroundImageLayout = ImageLayout.Zoom
-                    GetAttachmentPictureBox().BackgroundImage = Image.FromFile(e)
+                    Using myLayout As Image = Image.FromFile(e)
+                        GetAttachmentPictureBox().BackgroundImage = New Bitmap(myLayout)
+                    End Using
                     'mapping
                 ElseIf InStr(".MAP.KML", UCase(myFileInfor.Extension)) > 0 Then
                     GetMapBrowser().Navigate(e)
