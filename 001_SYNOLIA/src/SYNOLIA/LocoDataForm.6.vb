@@ -65,7 +65,9 @@ Partial Public Class LocoDataForm
                             Cursor = Cursors.WaitCursor
                             ' This waits at most 10 seconds (10000 ms) for the printing
                             ' application, then carries on whether or not it has finished.
-                            receiptProcess.WaitForExit(10000)
+                            If receiptProcess IsNot Nothing Then
+                                receiptProcess.WaitForExit(10000)
+                            End If
                         Catch ex As Exception
                             MsgBox("Unable to print the receipt.")
                         End Try
@@ -244,7 +246,7 @@ Partial Public Class LocoDataForm
                     If File.Exists(SignatureSource) = True Then
                         Dim result As DialogResult
 
-                        GetSaveIconFileDialog().FileName = Regex.Replace(CStr(GetLocoBindingSource().Current("locomotive_id")), "[Cave_Picture_]", String.Empty) & ".png"
+                        GetSaveIconFileDialog().FileName = Regex.Replace(CStr(GetLocoBindingSource().Current("locomotive_id")), "[Cave_Picture_]", String.Empty) & Path.GetExtension(SignatureSource)
 
 
                         result = GetSaveIconFileDialog().ShowDialog
@@ -303,7 +305,7 @@ Partial Public Class LocoDataForm
                     If File.Exists(ImageSource) = True Then
                         Dim sourceInfo As New System.IO.FileInfo(ImageSource)
                         Dim result As DialogResult
-                        GetSavePictureFileDialog().FileName = Regex.Replace(CStr(GetLocoBindingSource().Current("locomotive_id")), "[Cave_Picture_]", String.Empty) & ".jpg" & sourceInfo.Extension
+                        GetSavePictureFileDialog().FileName = Regex.Replace(CStr(GetLocoBindingSource().Current("locomotive_id")), "[Cave_Picture_]", String.Empty) & sourceInfo.Extension
 
                         GetSavePictureFileDialog().DefaultExt = sourceInfo.Extension
                         GetSavePictureFileDialog().Filter = "Picture files|*."
