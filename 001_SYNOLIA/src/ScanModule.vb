@@ -28,11 +28,14 @@ Module ScanModule
             If Not (imageFile Is Nothing) Then
                 res = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
                 imageFile.SaveFile(res)
-                Dim i As Image = Image.FromFile(res)
-                ' The JPEG is written to a new path (the raw path plus a suffix), so the raw scan
-                ' file stays beside it in the temp folder.
-                res = res & StringResources.LookupString(1433248320)
-                i.Save(res, System.Drawing.Imaging.ImageFormat.Jpeg)
+                Dim rawPath As String = res
+                Using i As Image = Image.FromFile(res)
+                    ' The JPEG is written to a new path (the raw path plus a suffix), and the raw scan
+                    ' file is removed from the temp folder once the JPEG is saved.
+                    res = res & StringResources.LookupString(1433248320)
+                    i.Save(res, System.Drawing.Imaging.ImageFormat.Jpeg)
+                End Using
+                File.Delete(rawPath)
             End If
             ' Returns an empty string when no image came back; the stored message is returned only
             ' when acquisition threw.
