@@ -87,6 +87,11 @@ Module SerialPortLookup
                     p = Obj("Name").ToString()
                     s = Obj("Caption").ToString()
 
+                    ' the device name carries the port in brackets, e.g. "USB Serial Port (COM3)"
+                    Dim lp As Integer = p.LastIndexOf("(")
+                    Dim rp As Integer = p.LastIndexOf(")")
+                    If lp >= 0 AndAlso rp > lp Then p = p.Substring(lp + 1, rp - lp - 1)
+
                     ' now add new if found... make sure they are unique COM ports
                     If Not isUSBDeviceFound(Startup.FolderNames, p) Then   ' if not found, then add it into the array elements
                         ' update the array elements with this new USB info
@@ -130,7 +135,7 @@ Module SerialPortLookup
 
                         i = 0
                         For Each strg In Startup.FolderNames
-                            If p.Contains("(COM" & strg & ")") Then
+                            If p.Contains("(" & strg & ")") Then
                                 'it fits... but is the USB port already there... if not add the prolific Adaptor name for this com port
                                 If Startup.FileNames(i) Is Nothing Then
                                     Startup.FileNames(i) = Obj("Caption")
