@@ -34,12 +34,6 @@ Partial Friend NotInheritable Class SignalMonitorForm
         GetOpenButton.Visible = False
         cbxHardwareGroup.Enabled = True
         numZone.Enabled = True
-        numZone.Visible = CBool(Threading.Interlocked.Read(IsBusy))
-        GetContentPanel.Visible = CBool(Threading.Interlocked.Read(IsBusy))
-        If numZone.Visible Then
-            ResultSink.RaiseSent(CByte(numZone.Value))
-        End If
-        lblNoZones.Visible = CBool(Threading.Interlocked.Read(IsBusy))
         GetSaveButton.Enabled = True
         GetResetButton.Enabled = True
         btnZoneLink.Enabled = True
@@ -65,6 +59,12 @@ Partial Friend NotInheritable Class SignalMonitorForm
             System.Threading.Thread.Sleep(200)
             DeviceProtocol.Logger.SetBuzzer(False)
         End If
+        numZone.Visible = CBool(Threading.Interlocked.Read(IsBusy))
+        GetContentPanel.Visible = CBool(Threading.Interlocked.Read(IsBusy))
+        If numZone.Visible Then
+            ResultSink.RaiseSent(CByte(numZone.Value))
+        End If
+        lblNoZones.Visible = CBool(Threading.Interlocked.Read(IsBusy))
 
         ' Confirm needs at least one slot and no error bits. The failure branch zeroes StepCount,
         ' so a failed scan always leaves it disabled.
@@ -268,9 +268,10 @@ Partial Friend NotInheritable Class SignalMonitorForm
                     If (thisJunctionModuleID > 0) Then
                         If (Steps(thisJunctionModuleID)._isVisible) Then
 
+                            gotCCC = False
                             If Threading.Interlocked.Read(StepCount) = 0 Then
-                                ' gotCCC is never cleared during a scan, so after the first hit
-                                ' every later visible module is flagged as well.
+                                ' gotCCC is cleared for each visible module, so only modules
+                                ' that fail the check are flagged.
                                 Threading.Interlocked.Exchange(gotCCC, True)
                             Else
 
