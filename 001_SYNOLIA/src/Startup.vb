@@ -121,7 +121,8 @@ Module Startup
             Dim subDirs() As String = {StringResources.LookupString(1433227065), "Backup", "Template"}
             Dim MainDirectoryPath As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & StringResources.LookupString(1433235775)
 
-            Dim RegKey As Microsoft.Win32.RegistryKey
+            Dim RegKey As Microsoft.Win32.RegistryKey = Nothing
+            Dim ParentKey As Microsoft.Win32.RegistryKey = Nothing
             Try
                 If Not Directory.Exists(MainDirectoryPath) Then
                     Directory.CreateDirectory(MainDirectoryPath)
@@ -140,7 +141,9 @@ Module Startup
                 End If
                 ' CreateSubKey opens an existing key, so creating a profile that already exists
                 ' overwrites its MainDirectory.
+                ParentKey = RegKey
                 RegKey = RegKey.CreateSubKey(Name)
+                ParentKey.Close()
                 RegKey.SetValue("MainDirectory", RootPath, RegistryValueKind.String)
 
                 For Each SubDir As String In subDirs
@@ -152,6 +155,9 @@ Module Startup
                 MsgBox(ex.Message.ToString)
                 LogCore.FileLogWriter.WriteEntry(ex.Message.ToString)
                 Return False
+            Finally
+                If RegKey IsNot Nothing Then RegKey.Close()
+                If ParentKey IsNot Nothing Then ParentKey.Close()
             End Try
 
             Return True
@@ -200,11 +206,17 @@ Module Startup
 
         Friend Shared Function MoveProfileFolder(ByVal Name As String, ByVal RootPath As String) As Boolean
             Dim OldRootPath As String
-            Dim RegKey As Microsoft.Win32.RegistryKey
+            Dim RegKey As Microsoft.Win32.RegistryKey = Nothing
             Dim NewDirInfo As DirectoryInfo
             Try
-                RegKey = Registry.CurrentUser.CreateSubKey(StringResources.LookupString(1433227246) & Name)
+                RegKey = Registry.CurrentUser.OpenSubKey(StringResources.LookupString(1433227246) & Name, True)
                 OldRootPath = CStr(RegKey.GetValue("MainDirectory"))
+
+                ' A target that is the profile folder itself or one of its parents is refused.
+                Dim OldFullPath As String = Path.GetFullPath(OldRootPath).Replace("/"c, "\"c).TrimEnd("\"c) & "\"
+                If OldFullPath.StartsWith(Path.GetFullPath(RootPath).Replace("/"c, "\"c).TrimEnd("\"c) & "\", StringComparison.OrdinalIgnoreCase) Then
+                    Return False
+                End If
 
                 ' MoveTo needs a destination that does not exist, so anything already at RootPath
                 ' is deleted with all its contents.
@@ -220,6 +232,8 @@ Module Startup
 
             Catch ex As System.Exception
                 Return False
+            Finally
+                If RegKey IsNot Nothing Then RegKey.Close()
             End Try
 
             Return True
@@ -261,7 +275,9 @@ Module Startup
             Dim OldMainDir As String = DeletedDir & StringResources.LookupString(1433236046)
             Dim CurrentMainDir As String = OldMainDir & StringResources.LookupString(1433236062)
             Try
-                tSubDirs = Registry.CurrentUser.OpenSubKey(StringResources.LookupString(1433204867)).GetSubKeyNames
+                Using tListKey As RegistryKey = Registry.CurrentUser.OpenSubKey(StringResources.LookupString(1433204867))
+                    tSubDirs = tListKey.GetSubKeyNames
+                End Using
                 For Each key As String In tSubDirs
                     ' Exists only ever turns True, so a later key cannot reset it. The loop has no
                     ' early exit.
@@ -330,6 +346,7 @@ Module Startup
                 tRegInfo = New ProfileEntry
                 tRegInfo.Name = name
                 tRegInfo.FolderPath = CStr(tRegistedName.GetValue("MainDirectory"))
+                tRegistedName.Close()
 
                 Profiles.Add(tRegInfo)
             Next
@@ -349,6 +366,7 @@ Module Startup
                 If Name = tName Then
                     tRegistedName = RegKey1.OpenSubKey(tName)
                     Path = CStr(tRegistedName.GetValue("MainDirectory"))
+                    tRegistedName.Close()
                     Exit For
                 End If
             Next
