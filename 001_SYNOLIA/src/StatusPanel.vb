@@ -81,9 +81,10 @@ Partial Friend NotInheritable Class StatusPanel
     End Sub
 
     Private Sub LocoAssistButtonClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles LocoAssistButton.Click
-        Dim exp As New SYNOLIA.KDetectDecoderDialog
-        exp.StartPosition = FormStartPosition.CenterParent
-        exp.ShowDialog()
+        Using exp As New SYNOLIA.KDetectDecoderDialog
+            exp.StartPosition = FormStartPosition.CenterParent
+            exp.ShowDialog()
+        End Using
     End Sub
 
 End Class
