@@ -65,8 +65,8 @@ Friend NotInheritable Class SwitchBoardControl
         Dim maxCtlXCoordinate As Integer
 
         ' Dashboard panels whose right edge passes this limit are hidden. With the designer sizes,
-        ' 885 + 205 = 1090 is within 0 + 1098, so it stays shown.
-        maxCtlXCoordinate = ctl.Location.X + ctl.ClientSize.Width
+        ' 885 + 205 = 1090 is within 1098, so it stays shown.
+        maxCtlXCoordinate = ctl.ClientSize.Width
 
         For Each thisCtl As Control In ctl.Controls
 
