@@ -623,7 +623,7 @@ Friend NotInheritable Class ComStreamWrapper
         Dim readcount As Long = _resultingStream.Read(pv, 0, cb)
         ' COM callers may pass a null pointer when they don't want the count.
         If pcbRead <> IntPtr.Zero Then
-            Marshal.WriteInt64(pcbRead, readcount)
+            Marshal.WriteInt32(pcbRead, CInt(readcount))
         End If
     End Sub
     ''' <summary>
@@ -712,7 +712,7 @@ Friend NotInheritable Class ComStreamWrapper
         ' written.
         _resultingStream.Write(pv, 0, cb)
         If pcbWritten <> IntPtr.Zero Then
-            Marshal.WriteInt64(pcbWritten, cb)
+            Marshal.WriteInt32(pcbWritten, cb)
         End If
     End Sub
 
