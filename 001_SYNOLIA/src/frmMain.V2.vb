@@ -176,9 +176,9 @@ Partial Module DeviceProtocol
 
                             PacketEncoder.TryReadCell(29, cv29, False, False, 0)
 
-                            ' This branch picks types 12 and 13 from CV29 value 4. The other DCC
-                            ' branches use value 2.
-                            If (cv29 And 4) = 4 Then
+                            ' This branch picks types 12 and 13 from CV29 value 2, like the other
+                            ' DCC branches.
+                            If (cv29 And 2) = 2 Then
 
                                 If (cv29 And 32) = 32 Then
 
