@@ -116,7 +116,9 @@ Public Class Installer1
                 Dim myProcess As Process
                 Try
                     myProcess = System.Diagnostics.Process.Start(myProcessStartInfo)
-                    myProcess.WaitForExit()
+                    Using myProcess
+                        myProcess.WaitForExit()
+                    End Using
                 Catch ex As Exception
                     MsgBox("Fehler beim generieren des nativen Images:" & vbNewLine & _
                         myProcessStartInfo.ToString & vbNewLine & _
@@ -131,7 +133,9 @@ Public Class Installer1
         Dim myProcess2 As Process
         Try
             myProcess2 = System.Diagnostics.Process.Start(myProcessStartInfo2)
-            myProcess2.WaitForExit()
+            Using myProcess2
+                myProcess2.WaitForExit()
+            End Using
         Catch ex As Exception
             MsgBox("Fehler beim generieren des nativen Images:" & vbNewLine & _
                     myProcessStartInfo2.ToString & vbNewLine & _
@@ -230,7 +234,9 @@ Public Class Installer1
         Dim myProcess As Process
         Try
             myProcess = System.Diagnostics.Process.Start(myProcessStartInfo)
-            myProcess.WaitForExit()
+            Using myProcess
+                myProcess.WaitForExit()
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
