@@ -80,8 +80,9 @@ Public Class Form1
         Try
             ' Only the first line is shown. Without the file, the label keeps "Version".
             Dim fi As FileInfo = New FileInfo("Version.txt")
-            Dim sr As StreamReader = fi.OpenText()
-            VersionLabel.Text = "Version " & sr.ReadLine()
+            Using sr As StreamReader = fi.OpenText()
+                VersionLabel.Text = "Version " & sr.ReadLine()
+            End Using
         Catch ex As Exception
 
         End Try
