@@ -115,6 +115,9 @@ Public NotInheritable Class DeviceProgrammerPanel2
     ''' stopped early.
     ''' </summary>
     Private Sub ProgramBackgroundWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles ProgramBackgroundWorker.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            StatusLabel.Text = e.Error.Message
+        End If
         ConstantRadioButton.Enabled = True
         ImpulsRadioButton.Enabled = True
         VariabelRadioButton.Enabled = True
@@ -214,7 +217,7 @@ Public NotInheritable Class DeviceProgrammerPanel2
         ' Waits up to five minutes for Continue, polling every millisecond. On timeout it reports
         ' 100 and returns Nothing, which is False for a Boolean.
         Dim ReportTime As Date = Now.AddMinutes(5)
-        While Interlocked.Read(Stopped) <> True
+        While Volatile.Read(Stopped) <> True
             If Now > ReportTime Then
                 worker.ReportProgress(100, "Actie vroegtijdig gestopt.")
                 Interlocked.Exchange(Stopped, False)
@@ -266,7 +269,7 @@ Public NotInheritable Class DeviceProgrammerPanel2
 
 #Region "Wait until stopped"
         ReportTime = Now.AddMinutes(5)
-        While Interlocked.Read(Stopped) <> True
+        While Volatile.Read(Stopped) <> True
             If Now > ReportTime Then
                 worker.ReportProgress(100, "Actie vroegtijdig gestopt.")
                 Interlocked.Exchange(Stopped, False)

@@ -111,6 +111,9 @@ Public NotInheritable Class ProgramControl4
     ''' Re-enables everything that the Program button disabled, whether the run succeeded or failed.
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles ProgramWorker.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            StatusLabel.Text = e.Error.Message
+        End If
         ConstantRadioButton.Enabled = True
         ImpulsRadioButton.Enabled = True
         MixRadioButton.Enabled = True
@@ -228,7 +231,7 @@ Public NotInheritable Class ProgramControl4
 
         ' The user has five minutes to press Continue before the run fails.
         Dim warten As DateTime = Now.AddMinutes(5)
-        While Interlocked.Read(Programmiererfolg) <> True
+        While Volatile.Read(Programmiererfolg) <> True
             If (Now() > warten) Then
                 e.ReportProgress(100, "Programmfehler!")
                 Interlocked.Exchange(Programmiererfolg, False)
@@ -273,7 +276,7 @@ Public NotInheritable Class ProgramControl4
         e.ReportProgress(51)
         ' Programmiervorgang starten
         warten = Now.AddMinutes(5)
-        While Interlocked.Read(Programmiererfolg) <> True
+        While Volatile.Read(Programmiererfolg) <> True
             If (Now() > warten) Then
                 e.ReportProgress(100, "Programmfehler!")
                 Interlocked.Exchange(Programmiererfolg, False)
