@@ -69,7 +69,9 @@ Partial Friend Module DeviceProtocol
                     If Interlocked.Read(Me._closing) Then GoTo ends
                     ' Queued writes go out before every read, so a change waits at most one read.
                     While Me._pendingFrames.Count <> 0
-                        frame = Me._pendingFrames.Dequeue
+                        SyncLock Me._pendingFrames
+                            frame = Me._pendingFrames.Dequeue
+                        End SyncLock
                         SendCommand(frame(0), frame(1))
                     End While
 
@@ -139,7 +141,9 @@ ends:       Interlocked.Exchange(Me._pollingRunning, False)
                 ' Only mode 0 is handled. The table is updated at once, and a frame is queued only
                 ' when the value differs, so repeats are not resent.
                 If Interlocked.Exchange(Me.StateTable(address, 0), value) <> value Then
-                    Me._pendingFrames.Enqueue(New Byte() {address, value})
+                    SyncLock Me._pendingFrames
+                        Me._pendingFrames.Enqueue(New Byte() {address, value})
+                    End SyncLock
                 End If
             End If
         End Sub

@@ -350,6 +350,7 @@ Partial Friend Module DeviceProtocol
             Dim received As Boolean = False
             _frameLog.LogReceivedText(StringResources.LookupString(1433241323))
             Interlocked.Exchange(_workerRunning, True)
+            Try
             While Interlocked.Read(IsOpen) = -1 And Interlocked.Read(_stopRequested) = 0
                 SyncLock _syncLock
                     ' Reading only when a full three-byte frame is buffered keeps Read from
@@ -376,6 +377,9 @@ Partial Friend Module DeviceProtocol
                     Thread.Sleep(1)
                 End If
             End While
+            Catch ex As Exception
+                _frameLog.LogReceivedText(ex.ToString())
+            End Try
             Interlocked.Exchange(_workerRunning, False)
             _frameLog.LogReceivedText(StringResources.LookupString(1433241331))
         End Sub
