@@ -193,6 +193,8 @@ Public Class LocoPanelTests
                 Dim m As Integer = cs.Mark()
                 picker.FourthButton.PerformClick()
                 WaitWhile(Function() picker.ThirdWorker.IsBusy, 20000)
+                ' The save's worker ends in an error there, and the page leaves its busy state.
+                Assert.True(picker.FourthButton.Enabled)
                 Dim rows As New SYNOLIA.BELREBEXDataDataSet()
                 Dim adapter As New LocoDecoderAdapter()
                 adapter.Connection.ConnectionString = Startup.QuotedInstallPath

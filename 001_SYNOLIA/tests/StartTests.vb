@@ -121,6 +121,15 @@ Public Class StartTests
         Assert.False(Startup.ProfileStorage.SetActiveProfile("Fehlt"))
         Assert.Equal(made.Name, Startup.ProfileStorage.GetActiveProfileName())
 
+        ' A move into the profile's own folder or a folder above it is refused, and the folder is kept.
+        Dim parent As String = IO.Path.Combine(IO.Path.GetTempPath(), name), folder As String = IO.Path.Combine(parent, name)
+        IO.Directory.CreateDirectory(folder)
+        SeedProfileKey(name, folder)
+        Assert.False(Startup.ProfileStorage.MoveProfileFolder(name, folder))
+        Assert.False(Startup.ProfileStorage.MoveProfileFolder(name, parent))
+        Assert.True(IO.Directory.Exists(folder))
+        IO.Directory.Delete(parent, True)
+
         SeedProfileKey(name, made.FolderPath)
         Assert.True(Startup.ProfileStorage.RenameProfile(name, renamed))
         Assert.False(IO.Directory.Exists(made.FolderPath))

@@ -138,6 +138,11 @@ Public Class SxProgrammerTests
             Program(pc.ProgramButton, pc.ContinueButton, 2)
             Assert.Equal("Programming Complete !", pc.StatusLabel.Text)
             Assert.Equal("20:4 21:1", bus.Take())
+            ' Without release only the main processor is programmed, after one prompt.
+            pc.ReleaseCheckBox.Checked = False
+            Program(pc.ProgramButton, pc.ContinueButton, 1)
+            Assert.Equal("Programming Complete !", pc.StatusLabel.Text)
+            Assert.Equal("20:2", bus.Take())
 
             ' Push input with single-input mode: config 0x20 to the first, 1 to the second address.
             Dim pp = Page(Of ProgrammingPanel)()
