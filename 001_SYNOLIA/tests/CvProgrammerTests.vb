@@ -1,4 +1,4 @@
-' Issue 9: the CV programmer of the loco record (CvProgrammerControl), driven through its own buttons against the
+' The CV programmer of the loco record (CvProgrammerControl), driven through its own buttons against the
 ' command-station stand-in (CommandStationFixture of DeviceTests.vb). Its load (HandIDint / SelectAddress) stops before
 ' it lists any CV (see the comments), so the CV jobs run as far as that leaves them.
 Public Class CvProgrammerTests

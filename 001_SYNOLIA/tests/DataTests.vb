@@ -1,4 +1,4 @@
-' The data layer (issue 4): the database files of a new profile, the table adapters of the data sets on the
+' The data layer: the database files of a new profile, the table adapters of the data sets on the
 ' SqlServerCe stand-in, SettingsStore, and the error paths the code checks for.
 Imports System.Data.SqlServerCe
 

@@ -1,4 +1,4 @@
-' The decoder database editor (issue 8, DecoderEditor), made as the main window's menu makes it, on a decoder database
+' The decoder database editor (DecoderEditor), made as the main window's menu makes it, on a decoder database
 ' that the program makes from its shipped script. Column and table names of the decoder data set are hidden strings:
 ' the tests name them by their ids as the program does. The editor's Load (ReloadData) stops at hidden SQL (the
 ' parameter-name and decoder adapters) and hidden sort/filter expressions, and Mono then disposes the form; so the

@@ -1,4 +1,4 @@
-' The decoder database page (issue 8): the decoder page, the CV programmer and their dialogs, driven through their
+' The decoder database page: the decoder page, the CV programmer and their dialogs, driven through their
 ' own buttons on a decoder database that the program makes from its shipped script. Column, table and filter names
 ' of the decoder data set are hidden strings: the tests name them by their ids as the program does.
 Public Class DecoderTests

@@ -131,7 +131,7 @@ Public NotInheritable Class CommandStationFixture
     End Sub
 End Class
 
-' Issue 5: the command-station link (FirmwareLoadTask) against the stand-in, and the TCP server.
+' The command-station link (FirmwareLoadTask) against the stand-in, and the TCP server.
 Public Class DeviceTests
     Implements IClassFixture(Of CommandStationFixture)
 

@@ -1,6 +1,6 @@
 Imports System.Threading
 
-' Issue 10: the firmware screen (DialogForm hosting VersionUpdateForm, made as MainForm2's ShowSecondaryDialog2 makes
+' The firmware screen (DialogForm hosting VersionUpdateForm, made as MainForm2's ShowSecondaryDialog2 makes
 ' it) against the command-station stand-in, behind the licence check: an XMP licence kind (whose driver is
 ' FirmwareLoadTask) and the key days that a valid key leaves in Activation.KeyDays.
 Public Class FirmwareTests

@@ -1,4 +1,4 @@
-' Issue 9: the loco record's SX1 settings panel (ChannelConfigPanel) and its decoder page (CapabilityPickerPanel),
+' The loco record's SX1 settings panel (ChannelConfigPanel) and its decoder page (CapabilityPickerPanel),
 ' driven through their own buttons on the profile's databases (made from the shipped scripts) and against the
 ' command-station stand-in (CommandStationFixture of DeviceTests.vb).
 Public Class LocoPanelTests

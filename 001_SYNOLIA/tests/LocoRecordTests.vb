@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports System.Drawing
 
-' Issue 9: the loco record window (SYNOLIA.LocoDataForm) on a profile database made from the shipped scripts. The
+' The loco record window (SYNOLIA.LocoDataForm) on a profile database made from the shipped scripts. The
 ' record's load stops at the picture dialog's filter, a hidden string (LocoDataForm.3.vb:249), so its panel stays
 ' hidden; the tests reach the buttons, boxes and lists through the handlers the screen wires to them (Click).
 Public Class LocoRecordTests

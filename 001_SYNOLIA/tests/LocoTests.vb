@@ -1,4 +1,4 @@
-' Issue 9: decoder detection (DataEntryControl in KDetectDecoderDialog), the loco cab (DashboardPanel) and the loco
+' Decoder detection (DataEntryControl in KDetectDecoderDialog), the loco cab (DashboardPanel) and the loco
 ' record with its CV programmer, SX1 settings panel and decoder page, driven through their own buttons on the
 ' profile's databases (made from the shipped scripts) and against the command-station stand-in (CommandStationFixture
 ' of DeviceTests.vb). Where a screen stops at a hidden string, the test goes up to there (see the comments).

@@ -1,7 +1,7 @@
 Imports System.Threading
 Imports Microsoft.Win32
 
-' The program's start (issue 6): first run, splash, profiles, the licence key dialog, the steps behind the check and the
+' The program's start: first run, splash, profiles, the licence key dialog, the steps behind the check and the
 ' tray menu. Registry paths are the hidden strings' stand-ins (each id stands for itself as text).
 Public Class StartTests
 

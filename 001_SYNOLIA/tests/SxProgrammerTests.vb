@@ -1,6 +1,6 @@
 Imports System.Threading
 
-' Issue 10: the SX-bus module programmers (hosted in SettingsView, the main window's fifth page), the parameter
+' The SX-bus module programmers (hosted in SettingsView, the main window's fifth page), the parameter
 ' programmer, the DCC test, the bus mapper (KBM dialog) and the signal types dialog, started behind the licence check
 ' as MainForm2 opens them. The SX module's side of the handshake is played through SxDevice (see SxModule below).
 Public Class SxProgrammerTests

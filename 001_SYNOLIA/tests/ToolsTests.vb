@@ -1,4 +1,4 @@
-' Joystick input and the load test (issue 11), behind the licence check. The mapping screen's joystick list and
+' Joystick input and the load test, behind the licence check. The mapping screen's joystick list and
 ' profiles, DeviceMapper, the data migration panel (its Load) and the launch settings all read and write through
 ' AppState / SettingsStore, whose connection strings and SQL are hidden strings: those jobs are left out.
 Public Class ToolsTests
