@@ -55,7 +55,7 @@ Public NotInheritable Class ActionPanel
         Dim Result As DialogResult = Instance.ShowDialog
         Instance.Dispose()
     End Sub
-    Private Sub RevampTankScheduleForm_Load()
+    Private Sub UpdateFeedB5Access()
         Try
             ' The call is marshalled to the UI thread whenever it arrives on another thread,
             ' whether or not the panel is visible. Any exception is swallowed,
@@ -124,7 +124,7 @@ Public NotInheritable Class ActionPanel
     ''' shared BelrebexDevice methods, so each later state change calls the matching Update method.
     ''' </summary>
     Private Sub ControlAccess() Handles BELREBEX.Ticked
-        BelrebexDevice.AddCountHandler(New BelrebexDevice.RunningChangedHandler(AddressOf RevampTankScheduleForm_Load))
+        BelrebexDevice.AddCountHandler(New BelrebexDevice.RunningChangedHandler(AddressOf UpdateFeedB5Access))
         BelrebexDevice.AddAlarmHandler(New BelrebexDevice.AlarmHandler(AddressOf UpdateFeed5Access))
         BelrebexDevice.AddSessionHandler(New BelrebexDevice.LockCallback(AddressOf UpdateFeedB6Access))
         BelrebexDevice.AddResultHandler(New BelrebexDevice.LoadedChangedHandler(AddressOf UpdateFeedT2Access))
