@@ -410,7 +410,7 @@ Public NotInheritable Class DecoderTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Insert, true)>  _
-    Public Overloads Function Insert(ByVal NozzleID As System.Guid, ByVal NozzleNr As Integer, ByVal Name As String, ByVal CreatedAt As String, ByVal NozzleType As Integer, ByVal NozzleSize As Integer, ByVal SprayWith As Integer, ByVal SprayWithout As String, ByVal NrOfNozzles As Boolean, ByVal SerialData1 As String, ByVal SerialData2 As String, ByVal SerialData3 As String) As Integer
+    Public Overloads Function Insert(ByVal NozzleID As System.Guid, ByVal NozzleNr As Integer, ByVal Name As String, ByVal CreatedAt As String, ByVal NrOfNozzles As Integer, ByVal NozzleType As Integer, ByVal NozzleSize As Integer, ByVal SprayWith As String, ByVal SprayWithout As Boolean, ByVal SerialData1 As String, ByVal SerialData2 As String, ByVal SerialData3 As String) As Integer
         Me.Adapter.InsertCommand.Parameters(0).Value = CType(NozzleID,System.Guid)
         Me.Adapter.InsertCommand.Parameters(1).Value = CType(NozzleNr,Integer)
         If (Name Is Nothing) Then
@@ -423,15 +423,15 @@ Public NotInheritable Class DecoderTableAdapter
         Else
             Me.Adapter.InsertCommand.Parameters(3).Value = CType(CreatedAt,String)
         End If
-        Me.Adapter.InsertCommand.Parameters(4).Value = CType(NozzleType,Integer)
-        Me.Adapter.InsertCommand.Parameters(5).Value = CType(NozzleSize,Integer)
-        Me.Adapter.InsertCommand.Parameters(6).Value = CType(SprayWith,Integer)
-        If (SprayWithout Is Nothing) Then
-            Throw New Global.System.ArgumentNullException("SprayWithout")
+        Me.Adapter.InsertCommand.Parameters(4).Value = CType(NrOfNozzles,Integer)
+        Me.Adapter.InsertCommand.Parameters(5).Value = CType(NozzleType,Integer)
+        Me.Adapter.InsertCommand.Parameters(6).Value = CType(NozzleSize,Integer)
+        If (SprayWith Is Nothing) Then
+            Throw New Global.System.ArgumentNullException("SprayWith")
         Else
-            Me.Adapter.InsertCommand.Parameters(7).Value = CType(SprayWithout,String)
+            Me.Adapter.InsertCommand.Parameters(7).Value = CType(SprayWith,String)
         End If
-        Me.Adapter.InsertCommand.Parameters(8).Value = CType(NrOfNozzles,Boolean)
+        Me.Adapter.InsertCommand.Parameters(8).Value = CType(SprayWithout,Boolean)
         If (SerialData1 Is Nothing) Then
             Throw New Global.System.ArgumentNullException("SerialData1")
         Else
@@ -466,7 +466,7 @@ Public NotInheritable Class DecoderTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
-    Public Overloads Function Update(ByVal Name As String, ByVal NozzleSize As Integer, ByVal NrOfNozzles As Integer, ByVal NozzleType As Integer, ByVal SprayWith As String, ByVal SprayWithout As String, ByVal SerialData1 As String, ByVal SerialData2 As String, ByVal SprayWithout1 As Boolean, ByVal Original_NozzleID As System.Guid, ByVal Original_NozzleNr As Integer, ByVal Original_Name As String) As Integer
+    Public Overloads Function Update(ByVal Name As String, ByVal NozzleSize As Integer, ByVal NrOfNozzles As Integer, ByVal NozzleType As Integer, ByVal SprayWith As String, ByVal SerialData1 As String, ByVal SerialData2 As String, ByVal SerialData3 As String, ByVal SprayWithout As Boolean, ByVal Original_NozzleID As System.Guid, ByVal Original_NozzleNr As Integer, ByVal Original_Name As String) As Integer
         If (Name Is Nothing) Then
             Throw New Global.System.ArgumentNullException("Name")
         Else
@@ -480,22 +480,22 @@ Public NotInheritable Class DecoderTableAdapter
         Else
             Me.Adapter.UpdateCommand.Parameters(4).Value = CType(SprayWith,String)
         End If
-        If (SprayWithout Is Nothing) Then
-            Throw New Global.System.ArgumentNullException("SprayWithout")
-        Else
-            Me.Adapter.UpdateCommand.Parameters(5).Value = CType(SprayWithout,String)
-        End If
         If (SerialData1 Is Nothing) Then
             Throw New Global.System.ArgumentNullException("SerialData1")
         Else
-            Me.Adapter.UpdateCommand.Parameters(6).Value = CType(SerialData1,String)
+            Me.Adapter.UpdateCommand.Parameters(5).Value = CType(SerialData1,String)
         End If
         If (SerialData2 Is Nothing) Then
             Throw New Global.System.ArgumentNullException("SerialData2")
         Else
-            Me.Adapter.UpdateCommand.Parameters(7).Value = CType(SerialData2,String)
+            Me.Adapter.UpdateCommand.Parameters(6).Value = CType(SerialData2,String)
         End If
-        Me.Adapter.UpdateCommand.Parameters(8).Value = CType(SprayWithout1,Boolean)
+        If (SerialData3 Is Nothing) Then
+            Throw New Global.System.ArgumentNullException("SerialData3")
+        Else
+            Me.Adapter.UpdateCommand.Parameters(7).Value = CType(SerialData3,String)
+        End If
+        Me.Adapter.UpdateCommand.Parameters(8).Value = CType(SprayWithout,Boolean)
         Me.Adapter.UpdateCommand.Parameters(9).Value = CType(Original_NozzleID,System.Guid)
         Me.Adapter.UpdateCommand.Parameters(10).Value = CType(Original_NozzleNr,Integer)
         If (Original_Name Is Nothing) Then

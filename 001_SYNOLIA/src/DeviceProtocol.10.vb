@@ -57,7 +57,7 @@ Partial Friend Module DeviceProtocol
 
         Private Sub PollLoop()
 
-            Dim address As Byte, value As Byte
+            Dim address As Byte, value As Byte, answered As Boolean
             Dim frame() As Byte
             Interlocked.Exchange(Me._pollingRunning, True)
 
@@ -76,21 +76,21 @@ Partial Friend Module DeviceProtocol
                     End While
 
                     SyncLock Me._syncRoot
-                        ReadResponse(address, value)
+                        answered = ReadResponse(address, value)
                     End SyncLock
 
                     ' Exchange returns the old value, so the event fires only on a change. A
-                    ' failed read stores 0 and can fire as a change.
-                    If Interlocked.Exchange(Me.StateTable(address, 0), value) <> value Then Me.RaiseFrameReceived(address, value, 0)
+                    ' failed read leaves the table as it was.
+                    If answered AndAlso Interlocked.Exchange(Me.StateTable(address, 0), value) <> value Then Me.RaiseFrameReceived(address, value, 0)
                     Thread.Sleep(1)
 
                 Next address
 
                 SyncLock Me._syncRoot
-                    ReadResponse(&H7F, value)
+                    answered = ReadResponse(&H7F, value)
                 End SyncLock
 
-                If Interlocked.Exchange(Me.StateTable(127, 0), value) <> value Then Me.RaiseFrameReceived(127, value, 0)
+                If answered AndAlso Interlocked.Exchange(Me.StateTable(127, 0), value) <> value Then Me.RaiseFrameReceived(127, value, 0)
                 Thread.Sleep(1)
 
             Loop Until Interlocked.Read(Me._closing) = True

@@ -133,7 +133,8 @@ Partial Friend Module DeviceProtocol
                         PacketEncoder.TryWriteCell(myCV, myCVdata(myCV), True, False, 0)
                     End If
                 Case 9, 12, 15
-                    If functions And Not functions Then
+                    ' A decoder that also speaks SX1 gets the address in its SX1 record too.
+                    If (functions And ProgCap.SX1_STANDARD) <> 0 Then
                         ok = ok And PacketEncoder.ApplyRecord(myTempCVrecBELREBEX, False)
                         If decoderaddress <= 103 Then
                             myTempCVrecBELREBEX.ProbeX = CByte(decoderaddress)
@@ -155,7 +156,7 @@ Partial Friend Module DeviceProtocol
                     myCVverify(myCV) = CByte(decoderaddress)
                     ok = ok And PacketEncoder.TryReadCell(myCV, myCVverify(myCV), True, False, 0)
                 Case 10, 13, 16
-                    If functions And Not functions Then
+                    If (functions And ProgCap.SX1_STANDARD) <> 0 Then
                         ok = ok And PacketEncoder.ApplyRecord(myTempCVrecBELREBEX, False)
                         If decoderaddress <= 103 Then
                             myTempCVrecBELREBEX.ProbeX = CByte(decoderaddress)

@@ -226,7 +226,10 @@ Friend Module JoystickBridge
             RetryTimer.Stop()
             JS.StopPolling()
             JS.ReleaseJoystick()
+            RemoveHandler JS.Disconnected, AddressOf OnDisconnected
             JS = Nothing
+            ' The session's events are shared: a detached mapper lets go of them.
+            BELREBEX = Nothing
         End Sub
 
         Private Sub RetryAttach() Handles RetryTimer.Elapsed
@@ -569,11 +572,11 @@ Friend Module JoystickBridge
                     Case 248
                         ' With no slot selected, next picks the first slot in the list and
                         ' previous picks the last.
-                        If Not (mSlots Is Nothing) And mSlots.Count >= 1 Then
+                        If Not (mSlots Is Nothing) AndAlso mSlots.Count >= 1 Then
                             SelectSlot(mSlots.Item(0))
                         End If
                     Case 249
-                        If Not (mSlots Is Nothing) And mSlots.Count >= 1 Then
+                        If Not (mSlots Is Nothing) AndAlso mSlots.Count >= 1 Then
                             SelectSlot(mSlots.Item(mSlots.Count - 1))
                         End If
                 End Select

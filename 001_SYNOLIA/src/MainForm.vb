@@ -306,13 +306,14 @@ Partial Friend NotInheritable Class MainForm
 
         Loader.Notify(10, "Computer Identifkation gefunden")
 
-        ' Both checks show E0002 for 10 seconds before the exit is requested.
+        ' Both checks show E0002 for 10 seconds before the exit is requested; the start goes no further.
         If Not (Startup.AppState.Verify()) Then
             Loader.Notify(100, "Bitte Updater als Administrator starten! (E0002)")
             Threading.Thread.Sleep(10000)
             Loader.Notify(100, "Neu starten...")
             LogCore.FileLogWriter.Stop()
             Application.Exit()
+            Exit Sub
         End If
 
         If Not (Startup.GetDataStore().IsAvailable()) Then
@@ -321,6 +322,7 @@ Partial Friend NotInheritable Class MainForm
             Loader.Notify(100, "Neu starten...")
             LogCore.FileLogWriter.Stop()
             Application.Exit()
+            Exit Sub
         Else
             ' The 3 s pause keeps the previous splash message readable before the core data store
             ' is initialised.

@@ -156,7 +156,7 @@ Public NotInheritable Class ProgramControl4
         ' And binds tighter than Or, so each check box counts only when it is both visible and
         ' checked.
         If SeparateCheckBox.Visible And SeparateCheckBox.Checked Or FeedbackCheckBox.Visible And FeedbackCheckBox.Checked Then
-            Addr2UpDown.Value = Save1Adress + 1
+            Addr2UpDown.Value = Math.Min(Save1Adress + 1, Addr2UpDown.Maximum)
         End If
     End Sub
 

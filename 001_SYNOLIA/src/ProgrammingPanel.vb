@@ -111,8 +111,8 @@ Public NotInheritable Class ProgrammingPanel
         SX_400.RaiseReceived(ADDR1)
         If SingleInputCheckBox.Visible And SingleInputCheckBox.Checked Then
             ' While Single Input is checked, the destination follows the source by one. A source
-            ' of 5 gives 6.
-            ADDR2UpDown.Value = ADDR1 + 1
+            ' of 5 gives 6; the highest, 103, gives 103.
+            ADDR2UpDown.Value = Math.Min(ADDR1 + 1, ADDR2UpDown.Maximum)
         End If
     End Sub
 

@@ -229,6 +229,12 @@ Public Class LocoPanelTests
             Assert.True(DeviceProtocol.Logger.OnReadParameter(1, value))
             Assert.Equal(CByte(9), value)
             Assert.Empty(answers.Messages)
+            ' The step that programs the address (ProgramDevice): a DCC mode on a decoder type that also has SX1
+            ' writes the address to CV1 and to the decoder's SX1 record.
+            m = cs.Mark()
+            Assert.True(DeviceProtocol.Logger.OnCapabilityChanged(5, 9, DeviceProtocol.ProgCap.DCC_CV, DeviceProtocol.ProgCap.DCC_CV Or DeviceProtocol.ProgCap.SX1_STANDARD))
+            Assert.True(cs.WaitFor(m, "CV write 1 = 5", 1, 0))
+            Assert.True(cs.WaitFor(m, "REC write 5,", 1, 0))
         End Using
     End Sub
 

@@ -147,6 +147,9 @@ Public Class SxProgrammerTests
             ' Push input with single-input mode: config 0x20 to the first, 1 to the second address.
             Dim pp = Page(Of ProgrammingPanel)()
             pp.SingleInputCheckBox.Checked = True
+            ' The second address follows the first, and stays at the highest, 103.
+            pp.ADDR1UpDown.Value = 103
+            Assert.Equal(103D, pp.ADDR2UpDown.Value)
             pp.ADDR1UpDown.Value = 30
             Program(pp.ProgramButton, pp.ContinueButton, 2)
             Assert.Equal("Pairing Completed.", pp.StatusLabel.Text)
@@ -154,6 +157,10 @@ Public Class SxProgrammerTests
 
             ' Mix module: 64 to the sensor, mix module number 2 to the second address; it waits for that module too.
             Dim p4 = Page(Of ProgramControl4)()
+            p4.SeparateCheckBox.Checked = True
+            p4.Addr1UpDown.Value = 103
+            Assert.Equal(103D, p4.Addr2UpDown.Value)
+            p4.SeparateCheckBox.Checked = False
             p4.MixRadioButton.Checked = True
             p4.Addr1UpDown.Value = 40
             p4.Addr2UpDown.Value = 3

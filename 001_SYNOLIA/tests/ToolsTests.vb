@@ -37,6 +37,21 @@ Public Class ToolsTests
             PumpUntil(Function() seen.Contains("lost"))
             js.EndEdit()
             Assert.Equal({"down 4", "up 4", "lost"}, seen.Distinct())
+
+            ' A mapper that the bridge lets go of (Release, or Initialize again) stops listening to the session's shared
+            ' events. Its device's flag is read with hidden SQL, so here it stays unattached.
+            Startup.QuotedInstallPath = "Data Source=" & IO.Path.GetTempFileName()
+            If Startup.AppState Is Nothing Then Startup.AppState = New DecoderDataSetModule.SqlCeDataAccess()
+            Dim listeners = Function()
+                                Dim handlers = CType(GetType(DeviceProtocol.BelrebexDevice).GetField("_jlStates", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), [Delegate])
+                                Return If(handlers Is Nothing, 0, handlers.GetInvocationList().Length)
+                            End Function
+            Dim before As Integer = listeners()
+            Dim mapper As New JoystickBridge.DeviceMapper()
+            mapper.Attach(padId)
+            Assert.Equal(before + 1, listeners())
+            mapper.Detach()
+            Assert.Equal(before, listeners())
         Finally
             SlimDX.DirectInput.SimulatedDevices.Remove(pad)
         End Try
